@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl設計 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage設計1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage設計2 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 新規作成ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 重力式からデータをインポートToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 上書き保存ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 名前を付けて保存ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 帳票印刷ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem_RecentFile01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile05 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents システムの終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 入力IToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 設計条件ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 堤体寸法ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 外力ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 安全係数ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 疲労破壊ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 配筋計算帳票作成CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 自動配筋ルール付加ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 自動配筋ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 修正配筋ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 配筋編集RootToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 配筋編集ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 検討ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 不等沈下FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ヘルプHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 操作説明HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 商品概説GToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents バージョン情報VToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 更新履歴の確認ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

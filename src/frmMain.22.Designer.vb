@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 最新バージョンの確認ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 起動時に最新バージョンをチェックToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents 新規作成ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 開くToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 上書き保存ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 自動配筋ルール付加ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 自動配筋ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 修正配筋ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 帳票印刷ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 操作説明ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 設計条件ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 堤体寸法ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 外力ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 配筋編集ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 安全ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 疲労破壊ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioGen As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioKyo As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioBou As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioKei As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox函の検討方法 As System.Windows.Forms.GroupBox
+    Friend WithEvents Radio堤頭函 As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio標準函 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox堤頭函の方向 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioPtnB As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioPtnA As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckCutTei As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxWL As System.Windows.Forms.GroupBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents TxtXWL As System.Windows.Forms.TextBox
+    Friend WithEvents txtXWLName As System.Windows.Forms.TextBox
+    Friend WithEvents TxtInsideWL As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLWL As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHWL As System.Windows.Forms.TextBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents PicWL As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtBallast1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKakuY As System.Windows.Forms.TextBox
+    Friend WithEvents txtKouY As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuta As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSoku As System.Windows.Forms.TextBox
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtBallast2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMat As System.Windows.Forms.TextBox
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents txtSuna As System.Windows.Forms.TextBox
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents txtTei As System.Windows.Forms.TextBox
+    Friend WithEvents txtHanti As System.Windows.Forms.TextBox
+    Friend WithEvents txtKaku As System.Windows.Forms.TextBox
+    Friend WithEvents txtKou As System.Windows.Forms.TextBox
+    Friend WithEvents txtMae As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtKKatan As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox67 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents txtFuHanti1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuTuke1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuSen1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuHaba1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents txtFuHanti0 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuTuke0 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFuHaba0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents txtYJotan As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtKJotan As System.Windows.Forms.TextBox
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabControl寸法 As System.Windows.Forms.TabControl
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtBallast1Y As System.Windows.Forms.TextBox
+    Friend WithEvents txtFutaY As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtBallast2Y As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtSunaY As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents GrpR1Y As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtRSz1Y8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y7 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz1Y1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents GrpR1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtRSz18 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz17 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz16 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz15 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz13 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz12 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRSz11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+End Class

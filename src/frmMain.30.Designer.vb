@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AeC_GRID1 As AEC_GRID
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabControl外力 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage揚圧力 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage底版反力 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage波圧 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage土圧 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage積載荷重 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage動水圧 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox終局揚圧力標準 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYoPHyoNai2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai0 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents TxtYoPHyoNai6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox使用揚圧力標準 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYoPHyoNai14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai13 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai13 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai12 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents TxtYoPHyoNai10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoNai9 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai9 As System.Windows.Forms.TextBox
+End Class

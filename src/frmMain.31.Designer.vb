@@ -1,0 +1,50 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtYoPHyoNai8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPHyoGai8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Lbl底版全体幅 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox終局反力標準 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtHanBHyoHaba4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoHaba0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBHyoNai4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoNai0 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox静穏反力標準 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtHanBHyoHaba18 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoNai18 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label198 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBHyoHaba17 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoNai17 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai17 As System.Windows.Forms.TextBox
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBHyoHaba16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBHyoNai16 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBHyoHaba6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoHaba2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoNai6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoNai2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBHyoGai2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+End Class

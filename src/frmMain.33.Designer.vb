@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label229 As System.Windows.Forms.Label
+    Friend WithEvents Label230 As System.Windows.Forms.Label
+    Friend WithEvents Label231 As System.Windows.Forms.Label
+    Friend WithEvents Label232 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox終局揚圧力堤頭 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYoPTeiNai6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiNai5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiGai6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiGai5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiNai4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiGai4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label233 As System.Windows.Forms.Label
+    Friend WithEvents Label234 As System.Windows.Forms.Label
+    Friend WithEvents Label235 As System.Windows.Forms.Label
+    Friend WithEvents TxtYoPTeiNai2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiNai1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiGai2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiGai1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiNai0 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYoPTeiGai0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label236 As System.Windows.Forms.Label
+    Friend WithEvents Label237 As System.Windows.Forms.Label
+    Friend WithEvents Label238 As System.Windows.Forms.Label
+    Friend WithEvents Label239 As System.Windows.Forms.Label
+    Friend WithEvents Label240 As System.Windows.Forms.Label
+    Friend WithEvents Label241 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox72 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label242 As System.Windows.Forms.Label
+    Friend WithEvents Label243 As System.Windows.Forms.Label
+    Friend WithEvents RadioYoSw1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioYoSw0 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox73 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckYoDaiSw As System.Windows.Forms.CheckBox
+    Friend WithEvents Label244 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox使用反力堤頭 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label258 As System.Windows.Forms.Label
+    Friend WithEvents Label259 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBTeiHaba14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBTeiHaba10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBTeiNai14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBTeiGai14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBTeiNai10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBTeiGai10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label260 As System.Windows.Forms.Label
+    Friend WithEvents Label261 As System.Windows.Forms.Label
+    Friend WithEvents Label262 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanBTeiHaba13 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanBTeiHaba9 As System.Windows.Forms.TextBox
+End Class

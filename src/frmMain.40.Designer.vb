@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtKesu3_GmB0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label385 As System.Windows.Forms.Label
+    Friend WithEvents Label384 As System.Windows.Forms.Label
+    Friend WithEvents Label383 As System.Windows.Forms.Label
+    Friend WithEvents Label382 As System.Windows.Forms.Label
+    Friend WithEvents Label379 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu3_GmB7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_GmB5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_GmB1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label389 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu3_GmB3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_GmB2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label388 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox86 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label390 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu3_Gmi3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_Gmi2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label391 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu3_Gmi永続 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_Gmi地震 As System.Windows.Forms.TextBox
+    Friend WithEvents Label392 As System.Windows.Forms.Label
+    Friend WithEvents Label393 As System.Windows.Forms.Label
+    Friend WithEvents Label396 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox87 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtKesu3_Gmm5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_Gmm2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label397 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu3_Gmm4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_Gmm1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_Gmm3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu3_Gmm0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label404 As System.Windows.Forms.Label
+    Friend WithEvents Label406 As System.Windows.Forms.Label
+    Friend WithEvents Label414 As System.Windows.Forms.Label
+    Friend WithEvents Label415 As System.Windows.Forms.Label
+    Friend WithEvents Label408 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox88 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTate1_1 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_14 As System.Windows.Forms.TextBox
+    Friend WithEvents Label368 As System.Windows.Forms.Label
+    Friend WithEvents Label369 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label337 As System.Windows.Forms.Label
+    Friend WithEvents Label338 As System.Windows.Forms.Label
+End Class

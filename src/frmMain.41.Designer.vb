@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtKesu1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label347 As System.Windows.Forms.Label
+    Friend WithEvents Label348 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_33 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_32 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_30 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_28 As System.Windows.Forms.TextBox
+    Friend WithEvents lblYoko1_7 As System.Windows.Forms.Label
+    Friend WithEvents Label445 As System.Windows.Forms.Label
+    Friend WithEvents Label446 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label426 As System.Windows.Forms.Label
+    Friend WithEvents Label427 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_26 As System.Windows.Forms.TextBox
+    Friend WithEvents Label449 As System.Windows.Forms.Label
+    Friend WithEvents Label450 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_24 As System.Windows.Forms.TextBox
+    Friend WithEvents Label411 As System.Windows.Forms.Label
+    Friend WithEvents Label412 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_22 As System.Windows.Forms.TextBox
+    Friend WithEvents lblYoko1_6 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_9 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_8 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_7 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_6 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_5 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_4 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_3 As System.Windows.Forms.Label
+    Friend WithEvents lblTate1_2 As System.Windows.Forms.Label
+    Friend WithEvents Label380 As System.Windows.Forms.Label
+    Friend WithEvents Label381 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label394 As System.Windows.Forms.Label
+    Friend WithEvents Label395 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtKesu1_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label417 As System.Windows.Forms.Label
+    Friend WithEvents Label418 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu1_4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblYoko1_1 As System.Windows.Forms.Label
+    Friend WithEvents lblYoko1_2 As System.Windows.Forms.Label
+    Friend WithEvents lblYoko1_3 As System.Windows.Forms.Label
+    Friend WithEvents lblYoko1_4 As System.Windows.Forms.Label
+    Friend WithEvents lblYoko1_5 As System.Windows.Forms.Label
+    Friend WithEvents Label591 As System.Windows.Forms.Label
+    Friend WithEvents Label592 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label626 As System.Windows.Forms.Label
+    Friend WithEvents Label627 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label358 As System.Windows.Forms.Label
+    Friend WithEvents Label359 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label642 As System.Windows.Forms.Label
+    Friend WithEvents Label643 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label402 As System.Windows.Forms.Label
+    Friend WithEvents Label413 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label386 As System.Windows.Forms.Label
+    Friend WithEvents Label387 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_27 As System.Windows.Forms.TextBox
+    Friend WithEvents Label366 As System.Windows.Forms.Label
+    Friend WithEvents Label367 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_23 As System.Windows.Forms.TextBox
+    Friend WithEvents Label370 As System.Windows.Forms.Label
+    Friend WithEvents Label371 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_22 As System.Windows.Forms.TextBox
+    Friend WithEvents Label356 As System.Windows.Forms.Label
+    Friend WithEvents Label357 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label364 As System.Windows.Forms.Label
+    Friend WithEvents Label365 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_19 As System.Windows.Forms.TextBox
+    Friend WithEvents Label334 As System.Windows.Forms.Label
+    Friend WithEvents Label335 As System.Windows.Forms.Label
+End Class

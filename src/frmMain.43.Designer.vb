@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtKesu2_17 As System.Windows.Forms.TextBox
+    Friend WithEvents Label430 As System.Windows.Forms.Label
+    Friend WithEvents Label431 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label336 As System.Windows.Forms.Label
+    Friend WithEvents Label341 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_14 As System.Windows.Forms.TextBox
+    Friend WithEvents Label343 As System.Windows.Forms.Label
+    Friend WithEvents Label344 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_13 As System.Windows.Forms.TextBox
+    Friend WithEvents Label416 As System.Windows.Forms.Label
+    Friend WithEvents Label424 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label425 As System.Windows.Forms.Label
+    Friend WithEvents Label428 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label632 As System.Windows.Forms.Label
+    Friend WithEvents Label633 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_40 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_39 As System.Windows.Forms.TextBox
+    Friend WithEvents Label634 As System.Windows.Forms.Label
+    Friend WithEvents Label635 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_38 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_37 As System.Windows.Forms.TextBox
+    Friend WithEvents Label652 As System.Windows.Forms.Label
+    Friend WithEvents Label653 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_36 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_35 As System.Windows.Forms.TextBox
+    Friend WithEvents Label409 As System.Windows.Forms.Label
+    Friend WithEvents Label410 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_34 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_33 As System.Windows.Forms.TextBox
+    Friend WithEvents Label453 As System.Windows.Forms.Label
+    Friend WithEvents Label454 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_32 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_31 As System.Windows.Forms.TextBox
+    Friend WithEvents Label459 As System.Windows.Forms.Label
+    Friend WithEvents Label460 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_30 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_29 As System.Windows.Forms.TextBox
+    Friend WithEvents Label463 As System.Windows.Forms.Label
+    Friend WithEvents Label464 As System.Windows.Forms.Label
+    Friend WithEvents txtKesu2_26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKesu2_25 As System.Windows.Forms.TextBox
+    Friend WithEvents lblYoko2_8 As System.Windows.Forms.Label
+    Friend WithEvents lblYoko2_7 As System.Windows.Forms.Label
+    Friend WithEvents lblYoko2_6 As System.Windows.Forms.Label
+End Class

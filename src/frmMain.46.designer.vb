@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Cmb主4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk倍7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk倍6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk倍5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk倍4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label471 As System.Windows.Forms.Label
+    Friend WithEvents Label472 As System.Windows.Forms.Label
+    Friend WithEvents ButtonTS82 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS81 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS78 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS77 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS74 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS73 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS70 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS69 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS66 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS65 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS62 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS61 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS58 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS57 As System.Windows.Forms.Button
+    Friend WithEvents Label473 As System.Windows.Forms.Label
+    Friend WithEvents ButtonTS54 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS53 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS80 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS79 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS76 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS75 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS72 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS71 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS68 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS67 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS64 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS63 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS60 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS59 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS56 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS55 As System.Windows.Forms.Button
+    Friend WithEvents Label474 As System.Windows.Forms.Label
+    Friend WithEvents ButtonTS52 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS51 As System.Windows.Forms.Button
+    Friend WithEvents LblTS7 As System.Windows.Forms.Label
+    Friend WithEvents LblTS6 As System.Windows.Forms.Label
+    Friend WithEvents LblTS5 As System.Windows.Forms.Label
+    Friend WithEvents LblTS4 As System.Windows.Forms.Label
+    Friend WithEvents LblTS3 As System.Windows.Forms.Label
+    Friend WithEvents LblTS2 As System.Windows.Forms.Label
+    Friend WithEvents LblTS1 As System.Windows.Forms.Label
+    Friend WithEvents LblTS0 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox底版堤頭 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn戻す11 As System.Windows.Forms.Button
+    Friend WithEvents Btn方向一括反映11 As System.Windows.Forms.Button
+    Friend WithEvents Btn戻す10 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Btn方向一括反映10 As System.Windows.Forms.Button
+    Friend WithEvents Btn戻す9 As System.Windows.Forms.Button
+    Friend WithEvents Btn方向一括反映9 As System.Windows.Forms.Button
+    Friend WithEvents Btn戻す8 As System.Windows.Forms.Button
+    Friend WithEvents Btn方向一括反映8 As System.Windows.Forms.Button
+    Friend WithEvents Label476 As System.Windows.Forms.Label
+    Friend WithEvents Label478 As System.Windows.Forms.Label
+    Friend WithEvents Cmb副11 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb副10 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb副9 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb副8 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label480 As System.Windows.Forms.Label
+    Friend WithEvents Cmb主11 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb主10 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb主9 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb主8 As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk倍11 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk倍10 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk倍9 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk倍8 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label482 As System.Windows.Forms.Label
+    Friend WithEvents Label484 As System.Windows.Forms.Label
+    Friend WithEvents ButtonTS122 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS121 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS118 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS117 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS114 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS113 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS110 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS109 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS106 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS105 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS102 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS101 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS98 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS97 As System.Windows.Forms.Button
+    Friend WithEvents Label486 As System.Windows.Forms.Label
+    Friend WithEvents ButtonTS94 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS93 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS120 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS119 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS116 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS115 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS112 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS111 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS108 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS107 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS104 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS103 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS100 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS99 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTS96 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Label539 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox56 As GroupBox
+    Friend WithEvents Radio疲労Sw2 As RadioButton
+    Friend WithEvents Radio疲労Sw1 As RadioButton
+    Friend WithEvents GroupBox95 As GroupBox
+    Friend WithEvents Label546 As Label
+    Friend WithEvents txtHHanGaiS0 As TextBox
+    Friend WithEvents txtHHanGaiT0 As TextBox
+    Friend WithEvents Label543 As Label
+    Friend WithEvents Label544 As Label
+    Friend WithEvents txtHHanGaiY0 As TextBox
+    Friend WithEvents Label545 As Label
+    Friend WithEvents txtN0 As TextBox
+    Friend WithEvents txtHDMax0 As TextBox
+    Friend WithEvents Label542 As Label
+    Friend WithEvents Label541 As Label
+    Friend WithEvents txtMWL0 As TextBox
+    Friend WithEvents GroupBox96 As GroupBox
+    Friend WithEvents Label549 As Label
+    Friend WithEvents Label551 As Label
+    Friend WithEvents txtHTYo_0 As TextBox
+    Friend WithEvents Label553 As Label
+    Friend WithEvents txtHYYo_0 As TextBox
+    Friend WithEvents Label554 As Label
+    Friend WithEvents Label548 As Label
+    Friend WithEvents txtHHanHabaS0 As TextBox
+    Friend WithEvents txtHHanHabaT0 As TextBox
+    Friend WithEvents txtHHanHabaY0 As TextBox
+    Friend WithEvents Label547 As Label
+    Friend WithEvents txtHHanNaiS0 As TextBox
+    Friend WithEvents txtHHanNaiT0 As TextBox
+    Friend WithEvents txtHHanNaiY0 As TextBox
+    Friend WithEvents GroupBox97 As GroupBox
+    Friend WithEvents txtHiItem積F2 As TextBox
+    Friend WithEvents txtHiItem積F1 As TextBox
+    Friend WithEvents Label555 As Label
+    Friend WithEvents txtHiItem積F0 As TextBox
+    Friend WithEvents Label556 As Label
+    Friend WithEvents Label557 As Label
+    Friend WithEvents txtHiItem積K As TextBox
+    Friend WithEvents Label558 As Label
+    Friend WithEvents Label552 As Label
+    Friend WithEvents Label550 As Label
+    Friend WithEvents txtHiItem積F3 As TextBox
+    Friend WithEvents PanelSokuTei As System.Windows.Forms.Panel
+    Friend WithEvents BtnCSV側壁水平内側 As System.Windows.Forms.Button
+    Friend WithEvents BtnCSV側壁鉛直外側 As System.Windows.Forms.Button
+    Friend WithEvents BtnCSV側壁鉛直内側 As System.Windows.Forms.Button
+End Class

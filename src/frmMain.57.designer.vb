@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox115 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label567 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanK2_B09 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_R09 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_U09 As System.Windows.Forms.TextBox
+    Friend WithEvents Label569 As System.Windows.Forms.Label
+    Friend WithEvents Label575 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanK2_B08 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_B07 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_R08 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_U08 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_R07 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_U07 As System.Windows.Forms.TextBox
+    Friend WithEvents Label581 As System.Windows.Forms.Label
+    Friend WithEvents Label582 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanK2_B06 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_B05 As System.Windows.Forms.TextBox
+    Friend WithEvents Label583 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanK2_R06 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_U06 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_R05 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK2_U05 As System.Windows.Forms.TextBox
+    Friend WithEvents Label586 As System.Windows.Forms.Label
+    Friend WithEvents Label588 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox揚圧力XWL上載あり As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYKR212 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU212 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKR211 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU211 As System.Windows.Forms.TextBox
+    Friend WithEvents Label656 As System.Windows.Forms.Label
+    Friend WithEvents Label657 As System.Windows.Forms.Label
+    Friend WithEvents Label658 As System.Windows.Forms.Label
+    Friend WithEvents Label659 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox揚圧力LWL上載あり As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYKR112 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU112 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKR111 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU111 As System.Windows.Forms.TextBox
+    Friend WithEvents Label660 As System.Windows.Forms.Label
+    Friend WithEvents Label661 As System.Windows.Forms.Label
+    Friend WithEvents Label662 As System.Windows.Forms.Label
+    Friend WithEvents Label663 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox揚圧力HWL上載あり As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYKR012 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU012 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtYKR011 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU011 As System.Windows.Forms.TextBox
+    Friend WithEvents Label672 As System.Windows.Forms.Label
+    Friend WithEvents Label673 As System.Windows.Forms.Label
+    Friend WithEvents Label674 As System.Windows.Forms.Label
+    Friend WithEvents Label675 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox揚圧力XWL上載なし As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYKR202 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU202 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKR201 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU201 As System.Windows.Forms.TextBox
+    Friend WithEvents Label645 As System.Windows.Forms.Label
+    Friend WithEvents Label650 As System.Windows.Forms.Label
+    Friend WithEvents Label651 As System.Windows.Forms.Label
+    Friend WithEvents Label655 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox揚圧力LWL上載なし As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYKR102 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU102 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKR101 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU101 As System.Windows.Forms.TextBox
+    Friend WithEvents Label637 As System.Windows.Forms.Label
+    Friend WithEvents Label638 As System.Windows.Forms.Label
+    Friend WithEvents Label639 As System.Windows.Forms.Label
+    Friend WithEvents Label644 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox揚圧力HWL上載なし As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtYKR002 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU002 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKR001 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtYKU001 As System.Windows.Forms.TextBox
+    Friend WithEvents Label640 As System.Windows.Forms.Label
+    Friend WithEvents Label641 As System.Windows.Forms.Label
+    Friend WithEvents Label648 As System.Windows.Forms.Label
+    Friend WithEvents Label649 As System.Windows.Forms.Label
+    Friend WithEvents TxtRWL_X As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRWL_L As System.Windows.Forms.TextBox
+    Friend WithEvents Label679 As System.Windows.Forms.Label
+    Friend WithEvents Label683 As System.Windows.Forms.Label
+    Friend WithEvents Label700 As System.Windows.Forms.Label
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents RadioMHoseiSw2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label278 As System.Windows.Forms.Label
+    Friend WithEvents RadioMHoseiSw1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioMHoseiSw0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents PanelTeiK1 As System.Windows.Forms.Panel
+    Friend WithEvents Label730 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox37 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtHanK1_B4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK1_R4 As System.Windows.Forms.TextBox
+End Class

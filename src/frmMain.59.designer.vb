@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtHanK1_U4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label723 As System.Windows.Forms.Label
+    Friend WithEvents Label724 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanK1_B3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK1_B0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label726 As System.Windows.Forms.Label
+    Friend WithEvents TxtHanK1_R3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK1_U3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK1_R0 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHanK1_U0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label727 As System.Windows.Forms.Label
+    Friend WithEvents Label728 As System.Windows.Forms.Label
+    Friend WithEvents Label729 As System.Windows.Forms.Label
+    Friend WithEvents PanelTeiB1 As System.Windows.Forms.Panel
+    Friend WithEvents Label717 As System.Windows.Forms.Label
+    Friend WithEvents Label731 As System.Windows.Forms.Label
+    Friend WithEvents PanelTeiK2 As System.Windows.Forms.Panel
+    Friend WithEvents Label733 As System.Windows.Forms.Label
+    Friend WithEvents PanelYouB1 As System.Windows.Forms.Panel
+    Friend WithEvents Label589 As System.Windows.Forms.Label
+    Friend WithEvents PanelYouK1 As System.Windows.Forms.Panel
+    Friend WithEvents Label585 As System.Windows.Forms.Label
+    Friend WithEvents ChkKPtn As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxTeiBase As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxYouBase As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox66 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxExtra1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label277 As System.Windows.Forms.Label
+    Friend WithEvents Label279 As System.Windows.Forms.Label
+    Friend WithEvents Label346 As System.Windows.Forms.Label
+    Friend WithEvents Label350 As System.Windows.Forms.Label
+    Friend WithEvents Label351 As System.Windows.Forms.Label
+    Friend WithEvents Label684 As System.Windows.Forms.Label
+    Friend WithEvents TxtExtra8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra7 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtra1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label685 As System.Windows.Forms.Label
+    Friend WithEvents Label686 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxExtraA As System.Windows.Forms.GroupBox
+    Friend WithEvents Label687 As System.Windows.Forms.Label
+    Friend WithEvents Label688 As System.Windows.Forms.Label
+    Friend WithEvents Label689 As System.Windows.Forms.Label
+    Friend WithEvents Label690 As System.Windows.Forms.Label
+    Friend WithEvents Label691 As System.Windows.Forms.Label
+    Friend WithEvents Label692 As System.Windows.Forms.Label
+    Friend WithEvents TxtExtraH As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtraG As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtraF As System.Windows.Forms.TextBox
+End Class

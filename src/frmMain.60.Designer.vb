@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtExtraE As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtraD As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtraC As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtraB As System.Windows.Forms.TextBox
+    Friend WithEvents TxtExtraA As System.Windows.Forms.TextBox
+    Friend WithEvents Label693 As System.Windows.Forms.Label
+    Friend WithEvents Label694 As System.Windows.Forms.Label
+    Friend WithEvents Label696 As System.Windows.Forms.Label
+    Friend WithEvents Label697 As System.Windows.Forms.Label
+    Friend WithEvents Label695 As System.Windows.Forms.Label
+    Friend WithEvents 旧データを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Btn戻す3 As System.Windows.Forms.Button
+    Friend WithEvents Btn戻す2 As System.Windows.Forms.Button
+    Friend WithEvents Btn戻す1 As System.Windows.Forms.Button
+    Friend WithEvents Btn方向一括反映3 As System.Windows.Forms.Button
+    Friend WithEvents Btn方向一括反映2 As System.Windows.Forms.Button
+    Friend WithEvents Btn方向一括反映1 As System.Windows.Forms.Button
+    Friend WithEvents 重力式から堤頭方向の外力をインポートToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 荷重ファイルのインポートToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RadioHaryokuKou1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioHaryokuKou0 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioHaryokuKou2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioHaryokuKou4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioHaryokuKou5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioHaryokuKou6 As System.Windows.Forms.RadioButton
+    Friend WithEvents LblHaryokuKou As System.Windows.Forms.Label
+    Friend WithEvents LblHaryokuTei As System.Windows.Forms.Label
+    Friend WithEvents LblHaryokuHyo As System.Windows.Forms.Label
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtMj波の谷S As System.Windows.Forms.TextBox
+    Friend WithEvents txtMj波の谷M As System.Windows.Forms.TextBox
+    Friend WithEvents Label295 As System.Windows.Forms.Label
+    Friend WithEvents TxtMj波の山S As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents txtMj波の山M As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label698 As System.Windows.Forms.Label
+    Friend WithEvents Label699 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNDK As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioMaruSw0 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioMaruSw1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Panel92 As System.Windows.Forms.Panel
+    Friend WithEvents Label500 As System.Windows.Forms.Label
+    Friend WithEvents XlsxCreator1 As AdvanceSoftware.ExcelCreator.Xlsx.XlsxCreator
+    Friend WithEvents TxtZseSeigenti As System.Windows.Forms.TextBox
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txtg積KHB As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KHA As System.Windows.Forms.TextBox
+    Friend WithEvents Label706 As System.Windows.Forms.Label
+    Friend WithEvents Label707 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label294 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label299 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KSokuAH As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KSokuAL As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KSoku1X As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KSokuAX As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KSoku1L As System.Windows.Forms.TextBox
+    Friend WithEvents Label704 As System.Windows.Forms.Label
+    Friend WithEvents Label705 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KSoku1H As System.Windows.Forms.TextBox
+    Friend WithEvents Label708 As System.Windows.Forms.Label
+    Friend WithEvents Label709 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox積載1_8室 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label710 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KX8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label711 As System.Windows.Forms.Label
+    Friend WithEvents Label712 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KX7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label713 As System.Windows.Forms.Label
+    Friend WithEvents Label714 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KX6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label715 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KH1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KX5 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KH2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KL1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KX4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KL2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label716 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KX3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label718 As System.Windows.Forms.Label
+    Friend WithEvents Txtg積KH3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KX2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KH4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KL3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KX1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtg積KL4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label719 As System.Windows.Forms.Label
+End Class

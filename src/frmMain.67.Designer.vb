@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txtかぶり側壁堤幹側外0 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶり側壁堤頭側内0 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶり側壁堤頭側外0 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶり後壁内1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶり後壁外1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶり後壁内0 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶり後壁外0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label797 As System.Windows.Forms.Label
+    Friend WithEvents Label798 As System.Windows.Forms.Label
+    Friend WithEvents Label799 As System.Windows.Forms.Label
+    Friend WithEvents Txtかぶりフーチング上 As System.Windows.Forms.TextBox
+    Friend WithEvents Txtかぶりフーチング下 As System.Windows.Forms.TextBox
+    Friend WithEvents Label780 As System.Windows.Forms.Label
+    Friend WithEvents Label778 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox79 As System.Windows.Forms.GroupBox
+    Friend WithEvents Radio摩完底Sw1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio摩完底Sw0 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox交差側純かぶり As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTeiDn_Kousa As System.Windows.Forms.TextBox
+    Friend WithEvents Label794 As System.Windows.Forms.Label
+    Friend WithEvents txtTeiUp_Kousa As System.Windows.Forms.TextBox
+    Friend WithEvents txtSokuUt_Kousa As System.Windows.Forms.TextBox
+    Friend WithEvents txtSokuSt_Kousa As System.Windows.Forms.TextBox
+    Friend WithEvents Label803 As System.Windows.Forms.Label
+    Friend WithEvents Label804 As System.Windows.Forms.Label
+    Friend WithEvents Label805 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox82 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadiogKaburiKousaSw0 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadiogKaburiKousaSw1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtKOK4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label782 As System.Windows.Forms.Label
+    Friend WithEvents Label809 As System.Windows.Forms.Label
+    Friend WithEvents Label808 As System.Windows.Forms.Label
+    Friend WithEvents Label807 As System.Windows.Forms.Label
+    Friend WithEvents Label806 As System.Windows.Forms.Label
+    Friend WithEvents Label802 As System.Windows.Forms.Label
+    Friend WithEvents Label810 As System.Windows.Forms.Label
+    Friend WithEvents Label811 As System.Windows.Forms.Label
+    Friend WithEvents Label812 As System.Windows.Forms.Label
+    Friend WithEvents Label813 As System.Windows.Forms.Label
+    Friend WithEvents Label814 As System.Windows.Forms.Label
+    Friend WithEvents Label286 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox81 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label815 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm配筋編集
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblLeft6 As System.Windows.Forms.Label
+    Friend WithEvents LblLeft3 As System.Windows.Forms.Label
+    Friend WithEvents LblLeft4 As System.Windows.Forms.Label
+    Friend WithEvents LblLeft5 As System.Windows.Forms.Label
+    Friend WithEvents LblLeft0 As System.Windows.Forms.Label
+    Friend WithEvents LblLeft1 As System.Windows.Forms.Label
+    Friend WithEvents LblLeft2 As System.Windows.Forms.Label
+    Friend WithEvents LblUp0 As System.Windows.Forms.Label
+    Friend WithEvents LblUp10 As System.Windows.Forms.Label
+    Friend WithEvents LblUp20 As System.Windows.Forms.Label
+    Friend WithEvents LblUp30 As System.Windows.Forms.Label
+    Friend WithEvents LblUp40 As System.Windows.Forms.Label
+    Friend WithEvents LblAll As System.Windows.Forms.Label
+    Friend WithEvents CheckTF1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF10 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF9 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckTF2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents LblF0 As System.Windows.Forms.Label
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents LblF1 As System.Windows.Forms.Label
+    Friend WithEvents LblF2 As System.Windows.Forms.Label
+    Friend WithEvents LbLF3 As System.Windows.Forms.Label
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Lbl限界No_Md As System.Windows.Forms.Label
+    Friend WithEvents Lbl限界No_d As System.Windows.Forms.Label
+    Friend WithEvents Lbl限界No_Asn1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl限界No_As As System.Windows.Forms.Label
+    Friend WithEvents Lbl限界No_Mud As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+End Class
