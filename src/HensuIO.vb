@@ -14,6 +14,7 @@ Module HensuIO
 	Public SIMPLE_FILE_NAME As String
     Public FULL_DATA_PATH As String
     Public SystemVer As String
+    Public g_VerCheckFlag As Boolean
     Public OldFileVer1 As String
     Public OldFileVer2 As String
     Public FileVer As Integer

@@ -1524,7 +1524,7 @@ Partial Module IO
                         ' has four lines of 9 values: TKR, HKK1, HKK2, STA.
                         For PO = 0 To 1
                             wStr = LineInput(V1)
-                            For U = 0 To 82
+                            For U As Integer = 0 To 82
                                 Input(V1, U)
                                 wStr = LineInput(V1)
                                 For I = 1 To 5

@@ -1,5 +1,5 @@
 Module Marume
-    Public Function funMarume(ByVal Value As Double, ByVal mr As Double, Optional ByVal Sw As Integer = 0) As Double
+    Public Function funMarume(ByVal Value As Double, Optional ByVal mr As Double = 0.001, Optional ByVal Sw As Integer = 0) As Double
         Dim dblData As Double
         Dim dblSign As Double
         Dim t As Double

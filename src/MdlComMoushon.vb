@@ -12,7 +12,7 @@ Partial Module MdlComM
         ' stay in step; upper bounds are inclusive, so 0 To 9 covers ten entries.
         For aa = 0 To 9      'K_JTxt(m_Mode1, ms) 用
 
-            For ms = 0 To 5            'K_JTxt(m_Mode1, ms) 用
+            For ms As Integer = 0 To 5            'K_JTxt(m_Mode1, ms) 用
                 For os = 0 To 82
                     For ct = 0 To 4
                         For m = 0 To 1

@@ -18,7 +18,7 @@ Module basNetKey
 
         If My.Computer.FileSystem.FileExists("NetKey.DAT") = True Then
             '' ライセンスファイル読込
-            Dim stm1 As IO.StreamReader
+            Dim stm1 As System.IO.StreamReader
             stm1 = My.Computer.FileSystem.OpenTextFileReader("NetKey.DAT", System.Text.Encoding.GetEncoding("shift_jis"))
             AvoidMsg = stm1.ReadLine
             stm1.Close()
@@ -40,7 +40,7 @@ Module basNetKey
             AvoidMsg = Avoid(0) & "＊" & Avoid(1) & "＊" & Avoid(2) & "＊" & Avoid(3) & "＊ON" & "＊" & Avoid(5)
             ''再度、定期メンテナンス用データを含めてファイルを作成します
             AvoidMsg = g_WebLicense.ProtectedString(AvoidMsg)
-            Dim stm3 As IO.StreamWriter
+            Dim stm3 As System.IO.StreamWriter
             '' 書き込みモードでファイルを開く、文字コードを指定、第二引数がFalse(デフォルト)なら上書き、Trueなら追加
             stm3 = My.Computer.FileSystem.OpenTextFileWriter("NetKey.DAT", False, System.Text.Encoding.GetEncoding("shift_jis"))
             '' ファイル書込
@@ -63,8 +63,8 @@ Module basNetKey
         Dim strTmp As String = ""
 
         ''2.ファイルの読込
-        Dim stm1 As IO.StreamReader
-        Dim stm2 As IO.StreamWriter
+        Dim stm1 As System.IO.StreamReader
+        Dim stm2 As System.IO.StreamWriter
         '' ライセンスファイル読込
         stm1 = My.Computer.FileSystem.OpenTextFileReader("NetKey.DAT", System.Text.Encoding.GetEncoding("shift_jis"))
         ' No existence check is made here, so the caller must make sure NetKey.DAT exists.
@@ -105,8 +105,8 @@ Module basNetKey
             Return -1
         End If
         ''1.ファイルの読込
-        Dim stm1 As IO.StreamReader
-        Dim stm2 As IO.StreamWriter
+        Dim stm1 As System.IO.StreamReader
+        Dim stm2 As System.IO.StreamWriter
         '' ライセンスファイル読込
         stm1 = My.Computer.FileSystem.OpenTextFileReader("NetKey.DAT", System.Text.Encoding.GetEncoding("shift_jis"))
         Dim AvoidMsg = stm1.ReadLine
@@ -202,7 +202,7 @@ Module basNetKey
         ''定期メンテナンス用データを含めてファイルを作成します
         NowMsg = g_WebLicense.ProtectedString(NowMsg)
 
-        Dim stm3 As IO.StreamWriter
+        Dim stm3 As System.IO.StreamWriter
         '' 書き込みモードでファイルを開く、文字コードを指定、第二引数がFalse(デフォルト)なら上書き、Trueなら追加
         stm3 = My.Computer.FileSystem.OpenTextFileWriter("NetKey.DAT", False, System.Text.Encoding.GetEncoding("shift_jis"))
         '' ファイル書込
@@ -224,8 +224,8 @@ Module basNetKey
 
 
         ''1.ファイルの読込
-        Dim stm1 As IO.StreamReader
-        Dim stm2 As IO.StreamWriter
+        Dim stm1 As System.IO.StreamReader
+        Dim stm2 As System.IO.StreamWriter
         '' ライセンスファイル読込
         stm1 = My.Computer.FileSystem.OpenTextFileReader("NetKey.DAT", System.Text.Encoding.GetEncoding("shift_jis"))
         Dim AvoidMsg = stm1.ReadLine
@@ -375,7 +375,7 @@ Module basNetKey
         End If
 
         ''1.ファイルの読込
-        Dim stm1 As IO.StreamReader
+        Dim stm1 As System.IO.StreamReader
         '' ライセンスファイル読込
         stm1 = My.Computer.FileSystem.OpenTextFileReader("NetKey.DAT", System.Text.Encoding.GetEncoding("shift_jis"))
         Dim AvoidMsg = stm1.ReadLine

@@ -35,7 +35,7 @@ Module basProtectValues
 
         FileName = Dir("AECPRO.KEY", FileAttribute.Normal) ''NETKEYはネットモードでシリアル情報で認証される
         If Len(FileName) <> 0 Then ''キー読込
-            Using sr As New IO.StreamReader("AECPRO.KEY")
+            Using sr As New System.IO.StreamReader("AECPRO.KEY")
 
                 ''SRIAL_NO(暗号化)とNetMode 1,0が取得できる
                 aaa = sr.ReadLine
@@ -106,7 +106,7 @@ Module basProtectValues
     ''' <remarks></remarks>
     Public Function GetAppPath() As String
         '実行ファイルのディレクトリを取得する
-        Return IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
+        Return System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
     End Function
 
 

@@ -60,7 +60,7 @@ Partial Public Class frmMain
 	End Sub
 	
 	Private Sub Button19_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button19.Click
-		frm配筋編集スリット.ShowDialog()
+		frm配筋編集スリット柱.ShowDialog()
 	End Sub
 	
 	Private Sub 自動配筋ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 自動配筋ToolStripMenuItem.Click, 自動配筋ToolStripButton.Click, 修正配筋ToolStripMenuItem.Click, 修正配筋ToolStripButton.Click

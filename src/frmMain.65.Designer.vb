@@ -48,7 +48,7 @@ Partial Class frmMain
     Friend WithEvents Label779 As System.Windows.Forms.Label
     Friend WithEvents Panel他外力室名 As System.Windows.Forms.Panel
     Friend WithEvents Label751 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID他外力法直底 As GARDENIA_GRID
+    Friend WithEvents GardeNia_GRID他外力法直底 As AEC_GRID
     Friend WithEvents Txt他外力Name As System.Windows.Forms.TextBox
     Friend WithEvents Panel54 As System.Windows.Forms.Panel
     Friend WithEvents Label787 As System.Windows.Forms.Label
@@ -62,7 +62,7 @@ Partial Class frmMain
     Friend WithEvents Label800 As System.Windows.Forms.Label
     Friend WithEvents Panel66 As System.Windows.Forms.Panel
     Friend WithEvents Label801 As System.Windows.Forms.Label
-    Friend WithEvents GardeNia_GRID他外力法直フ As GARDENIA_GRID
+    Friend WithEvents GardeNia_GRID他外力法直フ As AEC_GRID
     Friend WithEvents GroupBox74 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel36 As System.Windows.Forms.Panel
     Friend WithEvents Label761 As System.Windows.Forms.Label

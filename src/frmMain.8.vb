@@ -14,7 +14,7 @@ Partial Public Class frmMain
 
     Private Sub PictureBox6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox6.Paint
         Dim x As Double, y As Double
-        Dim CenterX As Double, CenterY As Double
+        Dim CenterX As Single, CenterY As Single
         Dim i As Integer, j As Integer, Sx As Double, Sy As Double
 
         'レイアウトの中央をピクチャボックスの中央に合わせる(描画スタート点を拾う)
@@ -35,7 +35,7 @@ Partial Public Class frmMain
         r1 = (x - margX) / rnumA
         r2 = (y - margY) / rnum1
 
-        Dim r As Integer
+        Dim r
         ''スクエアモードの場合
         If r1 < r2 Then
             ' The smaller side lets square chambers fit both ways. A 400 x 250 box with 4 x 2

@@ -228,7 +228,6 @@ Partial Public Class frmMain
 
         ComEtc.TitleSet()
 
-        Dim NN As Double = HensuCal.Hokyou(1)
 
         ' The Using block disposes the editor once its modal dialog closes.
         Using newFrm As New frm配筋編集()

@@ -51,6 +51,9 @@ Partial Public Class frmMain
     ''' </summary>
     Dim DammyTxtGai(18) As TextBox '外グループボックスの表示箇所
     Dim DammyTxtNai(18) As TextBox '内グループボックスの表示箇所
+    Private DammyTxt() As TextBox
+    Private DammyRadio() As RadioButton
+    Private DammyCheck() As CheckBox
 
     Dim mb_GridSetSw As Boolean = False '処理中の再入防止
 

@@ -70,11 +70,9 @@ Partial Module mdlZuTei
         If 壁Sw = 1 Then
             PzRNum = RNum1
             pAMax = gAtu.Soku
-            pAMin = gAtu.Syade
         Else
             PzRNum = RNumA
             pAMax = gAtu.Soku
-            pAMin = gAtu.Syade
         End If
 
         Dim F3p As Integer
