@@ -60,4 +60,10 @@ Namespace AECLicense2
     End Class
 End Namespace
 Public Class Superpro
+    Public Function FindFirstUnit(developerID As Integer) As Integer
+        Return 3
+    End Function
+    Public Function ReleaseLicense() As Integer
+        Return 0
+    End Function
 End Class
