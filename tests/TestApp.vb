@@ -20,6 +20,9 @@ Friend Module TestApp
             Dim handler = GetType(TorveLio.My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic)
             handler.Invoke(app, {app, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New List(Of String)))})
             started = True
+            ' Without a licence Load asks whether to register: Yes opens the registration dialog,
+            ' which is cancelled.
+            Answer(DialogResult.Yes, DialogResult.Cancel)
         End If
         Dim f = TorveLio.My.Forms.frmMain
         If Not f.Visible Then f.Show()
