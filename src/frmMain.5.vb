@@ -124,7 +124,7 @@ Partial Public Class frmMain
         ChDrive(APP_PATH)
         ChDir(APP_PATH)
         'PDTの有無チェック
-        If Dir("*.PDT") = "" Then
+        If Dir("*.pdt") = "" Then
             ' Stops here when the calculated state is set but no report file exists in APP_PATH.
             MsgBox("表示する帳票がありません", MsgBoxStyle.Information, "確認")
             Exit Sub

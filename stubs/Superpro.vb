@@ -1,0 +1,12 @@
+' Stands for Superpro, the managed class of the SuperPro hardware key over SuperProNativeApi
+' (sx32w.dll, a Windows driver library that can't be had). There is no key here: it finds none.
+Public Class Superpro
+    ''' <summary>Status codes of the key calls.</summary>
+    Public Const SP_SUCCESS As Short = 0
+    Public Const SP_UNIT_NOT_FOUND As Short = 3
+
+    ''' <summary>Looks for the first key with the developer ID. None: SP_UNIT_NOT_FOUND.</summary>
+    Public Function FindFirstUnit(developerID As Integer) As Short
+        Return SP_UNIT_NOT_FOUND
+    End Function
+End Class
