@@ -608,34 +608,34 @@ Partial Public Class frmMain
             Dim gazou As Image
             ' Image.FromFile throws if the file under APP_PATH\Material is missing, and it keeps
             ' the file open while the image exists.
-            gazou = Image.FromFile(APP_PATH & "\Material\mng壁体HWLF.png")
+            gazou = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体HWLF.png"))
             PicWL.BackgroundImage = gazou
             PicWL.BackgroundImageLayout = ImageLayout.Center
         ElseIf sender.name = TxtLWL.Name Then       '低水位
             Dim gazou As Image
-            gazou = Image.FromFile(APP_PATH & "\Material\mng壁体LWLF.png")
+            gazou = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体LWLF.png"))
             PicWL.BackgroundImage = gazou
             PicWL.BackgroundImageLayout = ImageLayout.Center
         ElseIf sender.name = txtXWLName.Name Or sender.name = TxtXWL.Name Then       '設計高潮位
             Dim gazou As Image
-            gazou = Image.FromFile(APP_PATH & "\Material\mng壁体未選択F.png")
+            gazou = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体未選択F.png"))
             PicWL.BackgroundImage = gazou
             PicWL.BackgroundImageLayout = ImageLayout.Center
         ElseIf sender.name = TxtRWL_H.Name Or sender.name = TxtRWL_L.Name Or sender.name = TxtRWL_X.Name Then
             Dim gazou As Image
-            gazou = Image.FromFile(APP_PATH & "\Material\mng壁体RWLF.png")
+            gazou = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体RWLF.png"))
             PicWL.BackgroundImage = gazou
             PicWL.BackgroundImageLayout = ImageLayout.Center
         ElseIf sender.name = TxtInsideWL.Name Then
 
             Dim gazou As Image
-            gazou = Image.FromFile(APP_PATH & "\Material\mng壁体内部水位F.png")
+            gazou = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体内部水位F.png"))
             PicWL.BackgroundImage = gazou
             PicWL.BackgroundImageLayout = ImageLayout.Center
         ElseIf sender.name = TxtKissui.Name Then
 
             Dim gazou As Image
-            gazou = Image.FromFile(APP_PATH & "\Material\mng壁体喫水F.png")
+            gazou = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体喫水F.png"))
             PicWL.BackgroundImage = gazou
             PicWL.BackgroundImageLayout = ImageLayout.Center
 

@@ -100,7 +100,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TxtKH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKJotan.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M上端標高.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M上端標高.png")
 
         ' Load() with no argument reads the file named in ImageLocation right away.
         PictureBox5.Load()
@@ -108,161 +108,161 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TxtYH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYJotan.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M遊水部上端標高.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M遊水部上端標高.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "遊水部上端標高を設定します"
     End Sub
 
     Private Sub txtKKatan_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKKatan.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M下端標高.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M下端標高.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "ケーソン下端標高を設定します"
     End Sub
 
     Private Sub TxtMae_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMae.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M前壁.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M前壁.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "前壁厚を設定します"
     End Sub
 
     Private Sub TxtKou_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKou.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M後壁.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M後壁.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "後壁厚を設定します"
     End Sub
 
     Private Sub TxtKouY_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKouY.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M遊水部後壁.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M遊水部後壁.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "後壁－遊水部厚を設定します"
     End Sub
 
     Private Sub TxtSokuHyou_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSoku.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M側壁.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M側壁.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "側壁厚を設定します"
     End Sub
 
     Private Sub TxtKaku_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKaku.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M隔壁.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M隔壁.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "隔壁厚を設定します"
     End Sub
 
     Private Sub TxtKakuY_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKakuY.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M遊水部隔壁.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M遊水部隔壁.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "隔壁－遊水部厚を設定します"
     End Sub
 
     Private Sub TxtHanti_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHanti.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mハンチ.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mハンチ.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "ハンチ厚を設定します"
     End Sub
 
     Private Sub txtFuta_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFuta.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mふた.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mふた.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "ふた厚を設定します"
     End Sub
 
     Private Sub txtNakaSuna_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSuna.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M中詰砂.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M中詰砂.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "中詰砂厚を設定します"
     End Sub
 
     Private Sub txtBallast1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBallast1.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mバラスト1.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mバラスト1.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "バラスト材１厚を設定します"
     End Sub
 
     Private Sub txtBallast2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBallast2.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mバラスト2.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mバラスト2.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "バラスト材２厚を設定します"
     End Sub
 
     Private Sub TxtTei_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTei.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M底版.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M底版.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "底版厚を設定します"
     End Sub
 
     Private Sub TxtMat_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMat.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M摩擦増大マット.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M摩擦増大マット.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "摩擦増大マット厚を設定します"
     End Sub
 
     Private Sub txtFutaY_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFutaY.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mふた遊水部.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mふた遊水部.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "ふた厚-遊水部を設定します"
     End Sub
 
     Private Sub txtNakaSunaY_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSunaY.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M遊水部中詰砂.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M遊水部中詰砂.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "中詰砂厚-遊水部を設定します"
     End Sub
 
     Private Sub txtBallast1Y_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBallast1Y.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M遊水部バラスト1.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M遊水部バラスト1.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "バラスト材１厚-遊水部を設定します"
     End Sub
 
     Private Sub txtBallast2Y_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBallast2Y.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M遊水部バラスト2.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M遊水部バラスト2.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "バラスト材２厚-遊水部を設定します"
     End Sub
 
     Private Sub Txt3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFuHaba1.GotFocus, txtFuHaba0.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mフーチング幅.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mフーチング幅.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "フーチング幅を設定します"
     End Sub
 
     Private Sub Txt4_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFuSen0.GotFocus, txtFuSen1.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M先端高.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M先端高.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "フーチング先端高を設定します"
     End Sub
 
     Private Sub Txt5_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFuTuke0.GotFocus, txtFuTuke1.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\M付根高.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "M付根高.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "フーチング付根高を設定します"
     End Sub
 
     Private Sub Txt6_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFuHanti1.GotFocus, txtFuHanti0.GotFocus
-        PictureBox5.ImageLocation = APP_PATH & "\Material\Mフーチングハンチ.png"
+        PictureBox5.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mフーチングハンチ.png")
 
         PictureBox5.Load()
         ToolStripStatusLabel1.Text = "フーチングハンチを設定します"
@@ -275,13 +275,13 @@ Partial Public Class frmMain
         ToolStripStatusLabel1.Text = "スリット数を入力します"
     End Sub
     Private Sub TxtSlitH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSlitH.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット幅縦.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット幅縦.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "スリット長さを入力します"
     End Sub
     Private Sub TxtSlitKatan_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSlitKatan.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット下端位置.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット下端位置.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "スリット下端位置を入力します"
@@ -289,14 +289,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TxtUpHariH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtUpHariH.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット上部梁.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット上部梁.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "ケーソン下端～上部梁中心位置距離を入力します"
 
     End Sub
     Private Sub TxtDnHariH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDnHariH.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット下部梁.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット下部梁.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "ケーソン下端～下部梁中心位置距離を入力します"
@@ -304,19 +304,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TxtSlitKyori_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSlitKyori.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット間隔A.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット間隔A.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "スリット間距離Ａを入力します"
     End Sub
     Private Sub TxtSlitB_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSlitB.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット幅横.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット幅横.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "スリット幅を入力します"
     End Sub
     Private Sub TxtSlitKankaku_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSlitKankaku.GotFocus
-        PictureBox9.ImageLocation = APP_PATH & "\Material\Mスリット間隔B.png"
+        PictureBox9.ImageLocation = System.IO.Path.Combine(APP_PATH, "Material", "Mスリット間隔B.png")
 
         PictureBox9.Load()
         ToolStripStatusLabel1.Text = "スリット間距離Ｂを入力します"

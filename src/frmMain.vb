@@ -324,7 +324,7 @@ Partial Public Class frmMain
 
         ' Image.FromFile throws when the file is missing and keeps the file open while the image
         ' is in use.
-        img = Image.FromFile(APP_PATH & "\Material\mng壁体未選択F.png")
+        img = Image.FromFile(System.IO.Path.Combine(APP_PATH, "Material", "mng壁体未選択F.png"))
 
 
         Me.PicWL.BackgroundImage = img
