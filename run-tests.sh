@@ -7,4 +7,4 @@ XUNIT="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools
 export MONO_IOMAP=all LANG=ja_JP.SJIS
 # The registry of VB's GetSetting/SaveSetting lives under $HOME/.mono: keep the tests' own.
 export HOME_FOR_TESTS=$(mktemp -d)
-HOME=$HOME_FOR_TESTS xvfb-run -a -s "-screen 0 1024x768x24" mono "$XUNIT" tests/bin/Release/net48/Tests.dll -parallel none "$@" 2>&1 | tee tests/xunit-out.txt
+HOME=$HOME_FOR_TESTS xvfb-run -a -s "-screen 0 1024x768x24" mono "$XUNIT" tests/bin/Release/net48/Tests.dll -parallel none -noshadow "$@" 2>&1 | tee tests/xunit-out.txt
