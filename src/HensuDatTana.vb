@@ -133,6 +133,7 @@ Partial Module mdl疲労
                 For j = 1 To 2
                     l = J__(i, j, 1)
                     k = K__(i, j, 1)
+                    DanG(i, j, 1) = l : DanGh(i, j, 1) = k   'Put_HM の検討点表示
                     ' Folds the two results at each grid point into a positive slot HMM(i, j, 1)
                     ' and a negative slot HMM(i + 2, j, 1). If both have the same sign, the larger
                     ' magnitude goes to its slot and the other slot gets 0. If the signs differ,
@@ -284,6 +285,7 @@ Partial Module mdl疲労
                 For j = 1 To 2
                     l = J__(i, j, 2)
                     k = K__(i, j, 2)
+                    DanG(i, j, 2) = l : DanGh(i, j, 2) = k   'Put_HM の検討点表示
                     ' This is the same positive/negative folding as the slab case, here over the
                     ' upward result A(1) and the downward result A(2). For rooms, J__ and K__ are
                     ' read with third index 2.

@@ -1,4 +1,9 @@
 Module Marume
+    ''' <summary>funMarume の丸め処理スイッチ(Sw)</summary>
+    Public Enum E_Round
+        Junsa = 0   '四捨五入
+    End Enum
+
     Public Function funMarume(ByVal Value As Double, Optional ByVal mr As Double = 0.001, Optional ByVal Sw As Integer = 0) As Double
         Dim dblData As Double
         Dim dblSign As Double

@@ -24,7 +24,7 @@ Partial Module MdlZuSoku
 		'
 		STITLE = "KSlitZu" & Format(gMCounter, "0") & ".pzk"
 		' The "$0" line naming this drawing file goes to PdtFNo before the file itself is created.
-		Print_r(PdtFNo, "$0                   " & STITLE)
+		PrintLine(PdtFNo, "$0                   " & STITLE)
 		'
 		Dim sx As Integer
 		Dim sy As Integer

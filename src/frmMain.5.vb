@@ -140,7 +140,7 @@ Partial Public Class frmMain
             ' Polls every 10 ms until the viewer exits, so this handler does not return while the
             ' viewer is open.
             If Hp.HasExited = True Then Exit While
-            Sleep(10)
+            System.Threading.Thread.Sleep(10)
         End While
         ' The viewer has already exited, so this only releases this process object.
         Hp.Close()

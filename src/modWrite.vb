@@ -504,9 +504,8 @@ Partial Module mdl照査G
                             If i = 1 Then
                                 PrintLine(wFNPdt, "00  " & FNAME(K) & HH(i))
                             Else
-                                ' This row uses the same alignment as the other lower-face rows,
-                                ' but takes the width from IsZenkakuCount.
-                                PrintLine(wFNPdt, "00  " & Space(IsZenkakuCount(FNAME(K))) & HH(i))
+                                ' This row uses the same alignment as the other lower-face rows.
+                                PrintLine(wFNPdt, "00  " & Space(LenB(FNAME(K))) & HH(i))
                             End If
                             PrintLine(wFNPdt, "12  " & Format_DP(4, 2, Sendan(i, K, j).Fwyd))
                             PrintLine(wFNPdt, "14  " & Format_DP(5, 1, Sendan(i, K, j).Z))
@@ -636,7 +635,7 @@ Partial Module mdl照査G
                         If i = 1 Then
                             PrintLine(wFNPdt, "00  " & FNAME(K) & HH(i))
                         Else
-                            PrintLine(wFNPdt, "00  " & Space(IsZenkakuCount(FNAME(K))) & HH(i))
+                            PrintLine(wFNPdt, "00  " & Space(LenB(FNAME(K))) & HH(i))
                         End If
                         PrintLine(wFNPdt, "11  " & Format_DP(8, KetaMSw, Sendan(i, K, j).Vd))
                         PrintLine(wFNPdt, "12  " & Format_DP(8, KetaMSw, Sendan(i, K, j).Vcd07))
