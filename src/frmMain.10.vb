@@ -253,9 +253,9 @@ Partial Public Class frmMain
 		' before the Dir checks below, while Kill is given the full path.
 		ChDrive(APP_PATH)
 		ChDir(APP_PATH)
-		If Dir("C*.PDT") <> "" Then Kill(APP_PATH & "\C*.PDT")
-		If Dir("K*.PDT") <> "" Then Kill(APP_PATH & "\K*.PDT")
-		If Dir("K*.PZK") <> "" Then Kill(APP_PATH & "\K*.PZK")
+		If Dir("C*.pdt") <> "" Then Kill(APP_PATH & "\C*.pdt")
+		If Dir("K*.pdt") <> "" Then Kill(APP_PATH & "\K*.pdt")
+		If Dir("K*.pzk") <> "" Then Kill(APP_PATH & "\K*.pzk")
 		If System.IO.File.Exists(APP_PATH & "\Chk_Mo_So.csv") Then Kill(APP_PATH & "\Chk_Mo_So.csv")
 		If System.IO.File.Exists(APP_PATH & "\Chk_Mo_Te.csv") Then Kill(APP_PATH & "\Chk_Mo_Te.csv")
 		If System.IO.File.Exists(APP_PATH & "\Chk_SyousaKyoN.csv") Then Kill(APP_PATH & "\Chk_SyousaKyoN.csv")

@@ -249,6 +249,7 @@ Partial Module mdl疲労
                 Vsum = .Vpd + .Vrd + .Vcd
                 If .Aw > 0 And Vsum > 0 Then
                     Base = FunZwpd(.Vpd + .Vrd, .K2, .Vcd, .S_, .Aw, .αs, .Z)
+                    If Base < 0 Then Base = 0.0 'k2･Vcd がせん断力を受け持つ
                     .Swrd = funMarume(Base * .Vrd / Vsum, 0.001)
                     .Swpd = funMarume(Base * (.Vpd + .Vcd) / Vsum, 0.001)
                 End If

@@ -1,0 +1,121 @@
+Imports TorveLio
+
+''' <summary>
+''' 自動配筋 (job 19) through frmMain's own handler: a 2 x 2 chamber caisson with footings on both
+''' sides (with shear reinforcement), under 許容応力度法 and under 限界状態設計法 (防波堤, fatigue
+''' from the 疲労破壊 tab), then the reports it writes are read.
+''' </summary>
+Public Class CalcTests
+
+    Private Shared ReadOnly AppDir As String = GetAppPath()
+
+    Private Shared Function Run(gen As Boolean) As frmMain
+        Dim f = TestApp.Main()
+        Hensu.Syokika()
+        mdl変数IO設計条件外力.設計Sw = If(gen, 1, 0)
+        mdl変数IO設計条件外力.係防Sw = 2
+        HensuG.疲労Sw = 2
+        With mdl変数IO設計条件外力.gWL
+            .HWL = 1.5 : .LWL = 0.0 : .RWL(0) = 1.5 : .RWL(1) = 0.0
+        End With
+        Hensu寸法潮位.RNumA = 2 : Hensu寸法潮位.RNum1 = 2
+        Hensu寸法潮位.RSzA(0) = 4.0 : Hensu寸法潮位.RSzA(1) = 4.0
+        Hensu寸法潮位.RSz1(0) = 4.5 : Hensu寸法潮位.RSz1(1) = 4.5
+        Hensu寸法潮位.gKJotan = 2.0 : Hensu寸法潮位.gKKatan = -12.0
+        With Hensu寸法潮位.gAtu
+            .Mae = 0.4 : .Kou = 0.4 : .Soku = 0.4 : .Kaku = 0.25 : .Hanti = 0.2 : .Tei = 0.6
+            .Futype(0, 0) = 1 : .Futype(0, 1) = 1 : .FuHaba(0, 0) = 1.5 : .FuHaba(0, 1) = 1.5
+            .FuSen(0, 0) = 0.6 : .FuSen(0, 1) = 0.6 : .FuTuke(0, 0) = 0.9 : .FuTuke(0, 1) = 0.9
+        End With
+        With Hensu寸法潮位.gKaburi
+            .SokuSt = 0.1 : .SokuUt = 0.1 : .TeiDn = 0.1 : .TeiUp = 0.1 : .FuDn = 0.1 : .FuUp = 0.1
+        End With
+        For k = 0 To 18   '底版反力 0-15:波浪時 16-18:静穏時、揚圧力
+            With mdl変数IO設計条件外力.gHanB(k, 0)
+                .Max = 150 + 5 * k : .Min = 60 + 2 * k : .Haba = If(k < 16, 9.0, 11.6) : .Muki = 1
+            End With
+            If k <= 15 Then mdl変数IO設計条件外力.gYoP(k, 0) = 20 + k
+        Next
+        With HensuG.Hi_Item(0)   '疲労：最大波と静穏時
+            .SMWL = 0.8 : .Kn(1) = 1000 : .Hmax(1) = 6.0
+            .SHMax = 130 : .SHMin = 90 : .SHHaba = 11.6 : .SHMuki = 1
+            .YHMax(1) = 180 : .YHMin(1) = 50 : .YHHaba(1) = 10.0 : .YHMuki(1) = 1 : .YYo(1) = 25
+            .THMax(1) = 120 : .THMin(1) = 110 : .THHaba(1) = 11.6 : .THMuki(1) = 1 : .TYo(1) = 5
+        End With
+        For i = 1 To 2
+            With HensuCal.Hokyou(i)
+                .Kin = 13 : .S = 250 : .αs = 90 : .Hon = 4
+            End With
+        Next
+        f.SetValue()
+        Hensu.DataFlg = 0
+        '計算確認 Yes、計算終了 OK、（防波堤・限界）疲労破壊の結果画面
+        TestApp.Answer(DialogResult.Yes, DialogResult.OK, DialogResult.OK)
+        f.自動配筋ToolStripMenuItem.PerformClick()
+        Return f
+    End Function
+
+    ' Read back the way the program writes (FileOpen, in the same code page), one line per vbLf.
+    Private Shared Function Read(name As String) As String
+        Dim fn = FreeFile(), s = ""
+        FileOpen(fn, System.IO.Path.Combine(AppDir, name), OpenMode.Input)
+        Do Until EOF(fn)
+            s &= LineInput(fn) & vbLf
+        Loop
+        FileClose(fn)
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub Allowable_run_writes_dated_reports_and_dimensioned_section()
+        Run(False)
+        Dim K20 = Read("K20荷重.pdt").Split(vbLf)
+        Assert.Matches("^\d{4}/\d{2}/\d{2} \d{2}:\d{2}:\d{2}  K20荷重\.pdt$", K20(1))
+        Assert.True(System.IO.File.Exists(System.IO.Path.Combine(AppDir, "K40照査許.pdt")))
+        Assert.False(System.IO.File.Exists(System.IO.Path.Combine(AppDir, "K40照査限.pdt")))
+        ' 寸法線：室寸法 4000 と隔壁 250 の値が断面図に書かれる
+        Dim zu = Read("K2断面図.pzk")
+        Assert.Contains(vbLf & "4,000" & vbLf, zu)
+        Assert.Contains(vbLf & "250" & vbLf, zu)
+    End Sub
+
+    <Fact>
+    Public Sub Limit_state_breakwater_run_writes_slab_loads_and_fatigue()
+        Run(True)
+        Assert.False(System.IO.File.Exists(System.IO.Path.Combine(AppDir, "K40照査許.pdt")))
+        ' GKTeiBo：断面破壊 (k=0) は荷重の向きで係数 (0)/(2)、使用性 (k=8) は係数 (1) = 1.0
+        Assert.Contains("KBW00.pzk", Read("K20荷重.pdt"))
+        Assert.Matches("\d\.\dD\\D0\+\d\.\dΔR\+\d\.\dU", Read("KBW00.pzk"))
+        Assert.Contains("1.0D\D0+1.0ΔR+1.0U", Read("KBW80.pzk"))
+        Assert.DoesNotContain("1.0D\D0+1.0ΔR+1.0U", Read("KBW00.pzk"))
+        ' GHTeiBo：波の山・谷・静穏時の荷重図、Put_HM の検討点 (Ⅰ～Ⅲ と段)
+        Dim K50 = Read("K50疲労.pdt")
+        Assert.StartsWith("安全性(疲労破壊)の検討", K50)
+        For Each fig In {"KHTei10.pzk", "KHTei-10.pzk", "KHTei00.pzk"}
+            Assert.Contains(fig, K50)
+            Assert.Contains("設計荷重", Read(fig))
+        Next
+        Assert.Matches("(?m)^20  [ⅠⅡⅢ] \d", K50)
+        ' Get_NiSFu：フーチングのせん断疲労、補強筋ありの頁まで
+        Assert.Contains("せん断力に対する疲労寿命", K50)
+        Assert.Contains("Hirou10F-2.pfm", K50)
+        With HensuCal.SendanH(2, 2)
+            Assert.Equal(.VMax - .Vpd, .Vrd, 6)
+            If .Vrd > 0 Then Assert.Equal(11.0 * (1.0 - .Vrd / (.Vcd - .Vpd)), Math.Log10(.Ni1), 6)
+            Assert.Equal(1, .HoSw)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub Point_offsets_follow_the_segment()
+        Dim x, y As Single
+        ' 右向きの線分の終点から、正の距離は（画面座標で）下側、負は上側
+        CalTool.funCal_vrt(0, 0, 10, 0, 5, x, y)
+        Assert.Equal({10.0F, 5.0F}, {x, y})
+        CalTool.funCal_vrt(10, 0, 0, 0, 5, x, y)
+        Assert.Equal({0.0F, -5.0F}, {x, y})
+        ' 線分の向きに終点の先へ
+        CalTool.funCal_hrz(0, 0, 0, 10, 3, x, y)
+        Assert.Equal({0.0F, 13.0F}, {x, y})
+    End Sub
+End Class
