@@ -9,7 +9,7 @@ Partial Module IO
     '============================
     '   ファイルからデーターを読み込む
     '============================
-    Function DFileRead(ByVal FullFileName As String, Optional ByVal OnlyPathName As String = "", Optional ByVal OnlyFileName As String = "") As Object 'ADD 2016/01/21
+    Function DFileRead(ByVal FullFileName As String, Optional ByVal OnlyPathName As String = "", Optional ByVal OnlyFileName As String = "", Optional ByVal KsnSw As Integer = -1) As Object 'ADD 2016/01/21 'KsnSw 0,1:重力式からインポート(KSNRead)
         Dim V1 As Integer
         Dim FileVer As Integer
         Dim d As Double
@@ -25,7 +25,7 @@ Partial Module IO
         End If
 
         'データ初期化
-        Call Syokika()
+        If KsnSw < 0 Then Call Syokika() 'インポートは今のデータに重ねる
         V1 = FreeFile()
         FileOpen(V1, FullFileName, OpenMode.Input)   'ファイルオープン
 
@@ -46,6 +46,7 @@ Partial Module IO
                 ' no label is simply skipped, which is how unknown sections and leftover lines are
                 ' passed over one line at a time.
                 wTitle = LineInput(V1)  'タイトル行読込
+                If KsnSw = 1 AndAlso Array.IndexOf(堤頭方向の節, wTitle) < 0 Then wTitle = ""
                 Select Case wTitle    'タイトルより分岐
 
                     '[ファイルバージョン]
