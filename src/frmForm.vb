@@ -215,8 +215,14 @@ Partial Public Class frm配筋編集
         sender1 = sender
         ' The tag's tens digit is the row and its units digit is the column; Tag = 47 gives it = 4
         ' and jt = 7.
-        it = Int(sender1.Tag * 0.1)
-        jt = CInt(sender1.Tag - it * 10)
+        If T_Sw = 0 Then
+            ' Footing labels LblF0 to LbLF3 are tagged 2 * (K - 1) + (J - 1), as Load names them.
+            it = sender1.Tag \ 2
+            jt = sender1.Tag Mod 2
+        Else
+            it = Int(sender1.Tag * 0.1)
+            jt = CInt(sender1.Tag - it * 10)
+        End If
 
         ' A tens digit of 5 or a units digit of 9 leaves the cell unchanged.
         If it <> 5 And jt <> 9 Then
@@ -278,6 +284,8 @@ Partial Public Class frm配筋編集
                         kk = Return_KSw(kk, gKOK(1), σst(T_Sw - 42), SikiiV)
                     End If
                 End If
+                ' The footing also checks its shear bars against the required Ab, as Load does.
+                If T_Sw = 0 AndAlso Sendan(jt + 1, it + 1, 1).Ab > 0.0001 Then kk = Return_KSw(kk, Hokyou(it + 1).As_, Sendan(jt + 1, it + 1, 1).Ab, SikiiV)
 
                 ' The clicked cell is marked from the combined result, separately from the
                 ' individual labels above.
@@ -371,6 +379,12 @@ Partial Public Class frm配筋編集
                         kk = Return_KSw(kk, 1, NukeR(T_Sw - 42).HNT, SikiiV)
                     End If
                 End If
+                ' The footing also checks its shear, as Load does.
+                If T_Sw = 0 Then
+                    kk = Return_KSw(kk, 1, Sendan(jt + 1, it + 1, 1).HNT2, SikiiV)
+                    If せん断Sw <> 2 Then kk = Return_KSw2(ZseSeigenti, "＜", Sendan(jt + 1, it + 1, 2).Zwd, SikiiV, kk)
+                    If JFlg = 1 Then kk = Return_KSw(kk, 1, Sendan(jt + 1, it + 1, 3).HNT2, SikiiV)
+                End If
                 Lbl_KSw(kk, sender1)
 
                 ' The "*" is appended after the colour is set and only in limit-state mode. With
@@ -391,6 +405,121 @@ Partial Public Class frm配筋編集
             ' Pw is refreshed only for cells that passed the tag check above.
             LblPw.Text = PPW(jt + 1, it + 1, T_Sw, H_Sw)
         End If
+    End Sub
+
+    '################################################################################
+    '　フーチングラベルクリック
+    '################################################################################
+    ''' <summary>
+    ''' Shows the footing cell's check values in GroupBoxInfo許容Fu or 限界Fu, as lblT個別_Click does
+    ''' for the wall cells. The footing is T_Sw 0, and the label's Tag 2 * (K - 1) + (J - 1) names
+    ''' point J of side K (1 sea side, 2 land side). The shear values come from Sendan(J, K, n): n 1
+    ''' is the ultimate check, 2 the serviceability check and 3 the seismic one.
+    ''' </summary>
+    Private Sub Lblフーチング編集_ClickAction(ByVal sender As Object)
+        Dim L As Label = sender
+        Dim J As Integer = L.Tag Mod 2 + 1
+        Dim K As Integer = L.Tag \ 2 + 1
+        Dim kk As Integer
+
+        ' Only the clicked cell is pale green.
+        LblF0.BackColor = Color.White
+        LblF1.BackColor = Color.White
+        LblF2.BackColor = Color.White
+        LbLF3.BackColor = Color.White
+        L.BackColor = Color.PaleGreen
+
+        If mdl変数IO設計条件外力.設計Sw = 0 Then
+            Lbl許容Fu_M.Text = GB2(J, K, 0, 1, H_Sw)
+            Lbl許容Fu_d.Text = YKA(J, K, 0, H_Sw)
+            Lbl許容Fu_S.Text = Sendan(J, K, 1).Vd
+            Lbl許容Fu_Asn.Text = HTR(J, K, 0, 1, H_Sw)
+            Lbl許容Fu_Pit.Text = HKP(J, K, 0, H_Sw)
+            Lbl許容Fu_As.Text = TKR(J, K, 0, H_Sw)
+            Lbl許容Fu_J.Text = JJJ(J, K, 0, H_Sw)
+            Lbl許容Fu_Zs.Text = N7(J, K, 0, H_Sw)
+            Lbl許容Fu_Zc.Text = B4(J, K, 0, H_Sw)
+            Lbl許容Fu_Tau.Text = Sendan(J, K, 1).Tau
+            Lbl許容Fu_As補.Text = Hokyou(K).As_
+            Lbl許容Fu_Ab.Text = Sendan(J, K, 1).Ab
+            kk = Return_KSw(0, gKOK(1), N7(J, K, 0, H_Sw), SikiiV)
+            Lbl_KSw(kk, Lbl許容Fu_Zs)
+            kk = Return_KSw(0, gKOK(2), B4(J, K, 0, H_Sw), SikiiV)
+            Lbl_KSw(kk, Lbl許容Fu_Zc)
+            ' The shear bars are judged only where Ab is needed, as in Load.
+            kk = 0
+            If Sendan(J, K, 1).Ab > 0.0001 Then kk = Return_KSw(0, Hokyou(K).As_, Sendan(J, K, 1).Ab, SikiiV)
+            Lbl_KSw(kk, Lbl許容Fu_Ab)
+        Else
+            Lbl限界Fu_Md.Text = GB2(J, K, 0, 1, H_Sw)
+            Lbl限界Fu_d.Text = YKA(J, K, 0, H_Sw)
+            Lbl限界Fu_Asn.Text = HTR(J, K, 0, 1, H_Sw)
+            Lbl限界Fu_As.Text = TKR(J, K, 0, H_Sw)
+            Lbl限界Fu_Mud.Text = SDT(J, K, 0, 1, H_Sw)
+            Lbl限界Fu_GiMd_Mud.Text = Format(HNT(J, K, 0, 1, H_Sw), "0.00")
+            kk = Return_KSw(0, 1, HNT(J, K, 0, 1, H_Sw), SikiiV)
+            Lbl_KSw(kk, Lbl限界Fu_GiMd_Mud)
+            If JFlg = 1 Then
+                Lbl限界Fu_Mdj.Text = GB2(J, K, 0, 3, H_Sw)
+                Lbl限界Fu_dj.Text = YKA(J, K, 0, H_Sw)
+                Lbl限界Fu_Asnj.Text = HTR(J, K, 0, 3, H_Sw)
+                Lbl限界Fu_Asj.Text = TKR(J, K, 0, H_Sw)
+                Lbl限界Fu_Mudj.Text = SDT(J, K, 0, 3, H_Sw)
+                Lbl限界Fu_GiMd_Mudj.Text = Format(HNT(J, K, 0, 3, H_Sw), "0.00")
+                kk = Return_KSw(0, 1, HNT(J, K, 0, 3, H_Sw), SikiiV)
+                Lbl_KSw(kk, Lbl限界Fu_GiMd_Mudj)
+            End If
+
+            ' Shear: γiVd/Vcd is the case without shear bars and γiVd/Vyd the one with them; only
+            ' the latter is judged, as in Load.
+            Lbl限界Fu_VdSiki1.Text = Sendan(J, K, 1).Vyd & " = " & Sendan(J, K, 1).Vcd & " + " & Sendan(J, K, 1).Vsd
+            Lbl限界Fu_Vd1.Text = Sendan(J, K, 1).Vd
+            Lbl限界Fu_GiVd_Vcd1.Text = Format(Sendan(J, K, 1).HNT, "0.00")
+            Lbl限界Fu_GiVd_Vyd1.Text = Format(Sendan(J, K, 1).HNT2, "0.00")
+            kk = Return_KSw(0, 1, Sendan(J, K, 1).HNT2, SikiiV)
+            Lbl_KSw(kk, Lbl限界Fu_GiVd_Vyd1)
+            Lbl限界Fu_VdSiki3.Text = Sendan(J, K, 3).Vyd & " = " & Sendan(J, K, 3).Vcd & " + " & Sendan(J, K, 3).Vsd
+            Lbl限界Fu_Vd3.Text = Sendan(J, K, 3).Vd
+            Lbl限界Fu_GiVd_Vcd3.Text = Format(Sendan(J, K, 3).HNT, "0.00")
+            Lbl限界Fu_GiVd_Vyd3.Text = Format(Sendan(J, K, 3).HNT2, "0.00")
+            kk = Return_KSw(0, 1, Sendan(J, K, 3).HNT2, SikiiV)
+            Lbl_KSw(kk, Lbl限界Fu_GiVd_Vyd3)
+            Lbl使用Vd.Text = Sendan(J, K, 2).Vd
+            Lbl07Vcd.Text = Sendan(J, K, 2).Vcd07
+            LblZwd.Text = Sendan(J, K, 2).Zwd
+            LblZseSeigenti.Text = ZseSeigenti
+            kk = 0
+            If せん断Sw <> 2 Then kk = Return_KSw2(ZseSeigenti, "＜", Sendan(J, K, 2).Zwd, SikiiV)
+            Lbl_KSw(kk, LblZwd)
+
+            Lbl限界Fu_Ms.Text = GB2(J, K, 0, 2, H_Sw)
+            Lbl限界Fu_ds.Text = YKA(J, K, 0, H_Sw)
+            Lbl限界Fu_Ass.Text = TKR(J, K, 0, H_Sw)
+            Lbl限界Fu_Zse.Text = Zse(J, K, 0, H_Sw)
+            Lbl限界Fu_W.Text = WWW(J, K, 0, H_Sw)
+            Lbl限界Fu_Wlim.Text = WL(0, H_Sw)
+            kk = Return_KSw(0, WL(0, H_Sw), WWW(J, K, 0, H_Sw), SikiiV)
+            Lbl_KSw(kk, Lbl限界Fu_W)
+
+            Lbl限界Fu_Ms圧縮.Text = GB2(J, K, 0, 4, H_Sw)
+            Lbl限界Fu_04fck.Text = Format(0.4 * FCK, "0.00")
+            Lbl限界Fu_GiZc.Text = Format(GiGc(J, K, 0, H_Sw), "0.00")
+            kk = Return_KSw(0, 0.4 * FCK, GiGc(J, K, 0, H_Sw), SikiiV)
+            Lbl_KSw(kk, Lbl限界Fu_GiZc)
+        End If
+        LblPw.Text = PPW(J, K, 0, H_Sw)
+    End Sub
+
+    '################################################################################
+    '　フーチングラベルダブルクリック
+    '################################################################################
+    ''' <summary>
+    ''' Applies the chosen bars to the footing cell and recomputes it as lblT0_DoubleClick does for
+    ''' the wall cells, then shows the new values in the footing info box.
+    ''' </summary>
+    Private Sub Lblフーチング編集_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblF0.DoubleClick, LblF1.DoubleClick, LblF2.DoubleClick, LbLF3.DoubleClick
+        lblT0_DoubleClick(sender, e)
+        Lblフーチング編集_ClickAction(sender)
     End Sub
 
 End Class
