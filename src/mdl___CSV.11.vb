@@ -383,7 +383,7 @@ Partial Module mdl配筋図CSV
                     ' Mirror of the downward stop: the last bar stays at least half a base pitch
                     ' below BYEnd.
                     Do Until Y1 > BYEnd - TekPit * 10 / 2
-                        LY1 = GetLYNum(BY1, BX1, BWid, 0)
+                        LY1 = GetLYNum(Y1, BX1, BWid, 0)
                         LV2 = LY
                         If LY = MomentVN Then
                             If TKR(LY, LY1, LNo, 0) < TKR(LY + 1, LY1, LNo, 0) Then
