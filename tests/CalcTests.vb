@@ -55,15 +55,9 @@ Public Class CalcTests
         Return f
     End Function
 
-    ' Read back the way the program writes (FileOpen, in the same code page), one line per vbLf.
+    ' Reports are written in the ANSI code page (Shift-JIS); one line per vbLf.
     Private Shared Function Read(name As String) As String
-        Dim fn = FreeFile(), s = ""
-        FileOpen(fn, System.IO.Path.Combine(AppDir, name), OpenMode.Input)
-        Do Until EOF(fn)
-            s &= LineInput(fn) & vbLf
-        Loop
-        FileClose(fn)
-        Return s
+        Return System.IO.File.ReadAllText(System.IO.Path.Combine(AppDir, name), System.Text.Encoding.GetEncoding(932)).Replace(vbCrLf, vbLf)
     End Function
 
     <Fact>

@@ -1,15 +1,10 @@
 Imports TorveLio
 
 Public Class KsnTests
-    ''' <summary>Writes a .ksn with the program's own file functions, as its sibling program does.</summary>
+    ''' <summary>Writes a .ksn in the ANSI code page (Shift-JIS), as its sibling program does.</summary>
     Private Shared Function WriteKsn(lines As IEnumerable(Of String)) As String
         Dim ksn = System.IO.Path.ChangeExtension(System.IO.Path.GetTempFileName(), ".ksn")
-        Dim n = FreeFile()
-        FileOpen(n, ksn, OpenMode.Output)
-        For Each l In lines
-            PrintLine(n, l)
-        Next
-        FileClose(n)
+        System.IO.File.WriteAllLines(ksn, lines, System.Text.Encoding.GetEncoding(932))
         Return ksn
     End Function
 
