@@ -53,9 +53,9 @@ Partial Public Class frmMain
 		End If
 		
 		' These patterns are relative to the current directory, which Sub自動配筋 sets to APP_PATH.
-		If Dir("*.PDT") <> "" Then Kill("*.PDT")
+		If Dir("*.pdt") <> "" Then Kill("*.pdt")
 		
-		If Dir("*.PZK") <> "" Then Kill("*.PZK")
+		If Dir("*.pzk") <> "" Then Kill("*.pzk")
 		
 	End Sub
 	

@@ -35,8 +35,8 @@ Partial Public Class frmMain
         ' Kill raises an error when nothing matches, so Dir checks for a match first. Both
         ' patterns are relative to the current directory, which 帳票印刷 sets to APP_PATH. Removing
         ' leftover report files means printing reports no report until a new one is written.
-        If Dir("*.PDT") <> "" Then Kill("*.PDT")
-        If Dir("*.PZK") <> "" Then Kill("*.PZK")
+        If Dir("*.pdt") <> "" Then Kill("*.pdt")
+        If Dir("*.pzk") <> "" Then Kill("*.pzk")
 
     End Sub
 
@@ -71,8 +71,8 @@ Partial Public Class frmMain
             配筋編集ToolStripButton.Enabled = False
         End If
         ' Leftover report files are removed here as in 新規作成, after the file has been opened.
-        If Dir("*.PDT") <> "" Then Kill("*.PDT")
-        If Dir("*.PZK") <> "" Then Kill("*.PZK")
+        If Dir("*.pdt") <> "" Then Kill("*.pdt")
+        If Dir("*.pzk") <> "" Then Kill("*.pzk")
     End Sub
 
     ''' <summary>
@@ -99,8 +99,8 @@ Partial Public Class frmMain
             配筋編集ToolStripButton.Enabled = False
         End If
         ' Leftover report files are removed here as in 開く.
-        If Dir("*.PDT") <> "" Then Kill("*.PDT")
-        If Dir("*.PZK") <> "" Then Kill("*.PZK")
+        If Dir("*.pdt") <> "" Then Kill("*.pdt")
+        If Dir("*.pzk") <> "" Then Kill("*.pzk")
     End Sub
 
     ''' <summary>

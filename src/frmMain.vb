@@ -424,8 +424,8 @@ Partial Public Class frmMain
 
         ' The Dir test is needed because Kill raises an error when no file matches the wildcard.
         ' Every matching file in the application folder is removed.
-        If Dir("*.PDT") <> "" Then Kill("*.PDT")
-        If Dir("*.PZK") <> "" Then Kill("*.PZK")
+        If Dir("*.pdt") <> "" Then Kill("*.pdt")
+        If Dir("*.pzk") <> "" Then Kill("*.pzk")
 
 
         Label468.Text = "　←港外側　港内側→" & vbCrLf & _

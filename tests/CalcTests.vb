@@ -48,10 +48,7 @@ Public Class CalcTests
             End With
         Next
         f.SetValue()
-        Hensu.DataFlg = 0
-        '計算確認 Yes、計算終了 OK、（防波堤・限界）疲労破壊の結果画面
-        TestApp.Answer(DialogResult.Yes, DialogResult.OK, DialogResult.OK)
-        f.自動配筋ToolStripMenuItem.PerformClick()
+        TestApp.Calculate(f)
         Return f
     End Function
 

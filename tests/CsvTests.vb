@@ -2,15 +2,8 @@ Public Class CsvTests
     <Fact>
     Public Sub CSV作図データ出力_after_自動配筋_writes_the_bars_of_the_design()
         Dim f = TestApp.Main()
-        ' A small design: 12 m high, 2 x 2 chambers of 3.5 m.
-        f.txtKJotan.Text = "2.0" : f.txtKKatan.Text = "-10.0"
-        f.txtMae.Text = "0.4" : f.txtKou.Text = "0.4" : f.TxtSoku.Text = "0.4" : f.txtKaku.Text = "0.2"
-        f.txtHanti.Text = "0.2" : f.txtTei.Text = "0.6"
-        f.txtSokuSt.Text = "7" : f.txtSokuUt.Text = "5" : f.txtTeiDn.Text = "7" : f.txtTeiUp.Text = "5"
-        f.ComboRNA.SelectedIndex = 1 : f.ComboRN1.SelectedIndex = 1
-        f.TxtRSzA1.Text = "3.5" : f.TxtRSzA2.Text = "3.5" : f.TxtRSz11.Text = "3.5" : f.TxtRSz12.Text = "3.5"
-        TestApp.Answer(DialogResult.No, DialogResult.Yes, DialogResult.OK)    ' 保存確認, 計算確認, 計算終了
-        f.自動配筋ToolStripMenuItem.PerformClick()
+        TestApp.EnterDesign(f)
+        TestApp.Calculate(f)
         TestApp.Answer(DialogResult.OK, DialogResult.OK)     ' 出力確認, 出力しました
         GetType(frmMain).GetMethod("Button3_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.Button3, EventArgs.Empty})
 

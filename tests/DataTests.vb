@@ -31,8 +31,8 @@ Public Class DataTests
     <Fact>
     Public Sub Excel_bar_list_holds_the_calculated_bars()
         Dim f = TestApp.Main()
-        TestApp.Answer(DialogResult.Yes, DialogResult.OK)
-        f.自動配筋ToolStripMenuItem.PerformClick()
+        TestApp.EnterDesign(f)
+        TestApp.Calculate(f)
         Dim file = TorveLio.APP_PATH & "\配筋一覧.xlsx"
         Assert.Equal(0, TorveLio.配筋DataExcelCreator(f.XlsxCreator1, file, TorveLio.APP_PATH & "\Haikin_Itiran_Template.xlsx"))
         ' First sheet, first case (member 2), first column: Pos(1, 1) heading, bars from Pos(1, 3)

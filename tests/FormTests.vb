@@ -60,8 +60,7 @@ Public Class FormTests
         For i = 0 To TorveLio.Hensu寸法潮位.RNumA - 1 : TorveLio.Hensu寸法潮位.RSzA(i) = 4 : Next
         For i = 0 To TorveLio.Hensu寸法潮位.RNum1 - 1 : TorveLio.Hensu寸法潮位.RSz1(i) = 4 : Next
         f.SetValue()
-        TestApp.Answer(DialogResult.Yes, DialogResult.OK)
-        f.自動配筋ToolStripMenuItem.PerformClick()
+        TestApp.Calculate(f)
         Assert.Equal(1, TorveLio.HensuIO.KSSw)
 
         ' The footing editor as ButtonTS0 opens it, shown non-modally.

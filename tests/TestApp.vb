@@ -9,7 +9,9 @@ Friend Module TestApp
     Private started As Boolean
     Private WithEvents Closer As New Timer With {.Interval = 200}
     Private ReadOnly Answers As New Queue(Of DialogResult)
-    ''' <summary>Texts of the modal boxes that Answer closed, in order.</summary>
+    ''' <summary>Answers by a box's title, taken before the queue, until cleared.</summary>
+    Friend ReadOnly ByTitle As New Dictionary(Of String, DialogResult)
+    ''' <summary>Texts of the modal boxes that were closed, in order.</summary>
     Friend ReadOnly Seen As New List(Of String)
 
     Friend Function Main() As TorveLio.frmMain
@@ -20,8 +22,7 @@ Friend Module TestApp
             Dim handler = GetType(TorveLio.My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic)
             handler.Invoke(app, {app, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New List(Of String)))})
             started = True
-            ' Without a licence Load asks whether to register: Yes opens the registration dialog,
-            ' which is cancelled.
+            ' No licence here: Load asks whether to register (Yes opens FrmSrial, cancelled).
             Answer(DialogResult.Yes, DialogResult.Cancel)
         End If
         Dim f = TorveLio.My.Forms.frmMain
@@ -43,11 +44,38 @@ Friend Module TestApp
 
     Private Sub Closer_Tick(sender As Object, e As EventArgs) Handles Closer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Modal AndAlso Answers.Count > 0 Then
+            If f.Modal AndAlso (ByTitle.ContainsKey(f.Text) OrElse Answers.Count > 0) Then
                 Seen.Add(f.Text & ":" & String.Join("|", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                f.DialogResult = Answers.Dequeue()
+                Console.WriteLine("BOX " & Seen.Last())
+                f.DialogResult = If(ByTitle.ContainsKey(f.Text), ByTitle(f.Text), Answers.Dequeue())
             End If
         Next
-        If Answers.Count = 0 Then Closer.Stop()
+        If Answers.Count = 0 AndAlso ByTitle.Count = 0 Then Closer.Stop()
+    End Sub
+
+    ''' <summary>A small design entered on 堤体寸法: 12 m high, 2 x 2 chambers of 3.5 m.</summary>
+    Friend Sub EnterDesign(f As TorveLio.frmMain)
+        f.txtKJotan.Text = "2.0" : f.txtKKatan.Text = "-10.0"
+        f.txtMae.Text = "0.4" : f.txtKou.Text = "0.4" : f.TxtSoku.Text = "0.4" : f.txtKaku.Text = "0.2"
+        f.txtHanti.Text = "0.2" : f.txtTei.Text = "0.6"
+        f.txtSokuSt.Text = "7" : f.txtSokuUt.Text = "5" : f.txtTeiDn.Text = "7" : f.txtTeiUp.Text = "5"
+        f.ComboRNA.SelectedIndex = 1 : f.ComboRN1.SelectedIndex = 1
+        f.TxtRSzA1.Text = "3.5" : f.TxtRSzA2.Text = "3.5" : f.TxtRSz11.Text = "3.5" : f.TxtRSz12.Text = "3.5"
+    End Sub
+
+    ''' <summary>
+    ''' 自動配筋 (index 1) or 修正配筋 (2) on the current input, through the menu as a user runs it:
+    ''' the input is not saved, the run is confirmed, a bar overflow goes on with the largest
+    ''' bar, and the closing boxes are closed.
+    ''' </summary>
+    Friend Sub Calculate(f As TorveLio.frmMain, Optional index As Integer = 1)
+        ByTitle("保存確認") = DialogResult.No
+        ByTitle("計算確認") = DialogResult.Yes
+        ByTitle("警告！") = DialogResult.Yes
+        ByTitle("確認") = DialogResult.OK
+        ByTitle("疲労強度の照査") = DialogResult.OK
+        Closer.Start()
+        If index = 1 Then f.自動配筋ToolStripMenuItem.PerformClick() Else f.修正配筋ToolStripMenuItem.PerformClick()
+        ByTitle.Clear()
     End Sub
 End Module
