@@ -10,6 +10,7 @@ Public Class PrintTests
         System.IO.File.WriteAllText(pdt, "")
         Dim ks = TorveLio.KSSw
         TorveLio.KSSw = 1
+        TorveLio.Hensu.DataFlg = 0     ' nothing to save: no 保存確認
         Dim boxes = TestApp.Seen.Count
         TestApp.Answer(DialogResult.Cancel)     ' closes a box, should one open, instead of hanging
         Try
