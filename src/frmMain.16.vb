@@ -1030,22 +1030,22 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub 更新履歴の確認ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 更新履歴の確認ToolStripMenuItem.Click
         Dim FilePath As String
+        Dim FileNo As Integer = FreeFile()
 
         ChDrive(APP_PATH)
         ChDir(APP_PATH)
 
-        ' File number 1 is fixed, so it must not already be open when this runs.
-        FileOpen(1, "AutoVerUp.inf", OpenMode.Input)
-        LineInput(1)
-        LineInput(1)
-        LineInput(1)
-        LineInput(1)
-        LineInput(1)
-        LineInput(1)
+        FileOpen(FileNo, "AutoVerUp.inf", OpenMode.Input)
+        LineInput(FileNo)
+        LineInput(FileNo)
+        LineInput(FileNo)
+        LineInput(FileNo)
+        LineInput(FileNo)
+        LineInput(FileNo)
         ' The seventh line holds the path and the first six are read and discarded, so the file
         ' must have at least seven lines. Only Process.Start is inside the Try below.
-        FilePath = LineInput(1)
-        FileClose(1)
+        FilePath = LineInput(FileNo)
+        FileClose(FileNo)
 
         Try
             ' Process.Start with a file path opens it with the program associated with its type.
