@@ -56,10 +56,10 @@ Partial Public Class frmMain
                 'Appを抜けてくるので
                 proc.Close()
                 proc.Dispose()
-                ' Exit code 3 ends this program. AUTO_SW is set first, Application.Exit closes the
-                ' forms, and End stops the process so nothing after it runs.
+                ' Exit code 3 ends this program. AUTO_SW is set first, Close runs the closing
+                ' handlers, and End stops the process so nothing after it runs.
                 AUTO_SW = True
-                Call Application.Exit()
+                Me.Close()
                 End
             Else
                 proc.Close()
