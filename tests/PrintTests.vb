@@ -10,7 +10,6 @@ Public Class PrintTests
         System.IO.File.WriteAllText(pdt, "")
         Dim ks = TorveLio.KSSw
         TorveLio.KSSw = 1
-        TorveLio.Hensu.DataFlg = 0     ' nothing to save: no 保存確認
         Dim boxes = TestApp.Seen.Count
         TestApp.ByTitle("保存確認") = DialogResult.No    ' input left changed by another test is not saved
         TestApp.Answer(DialogResult.Cancel)     ' closes another box, should one open, instead of hanging
