@@ -19,7 +19,7 @@ Partial Public Class frm不等沈下
                 sw.Write(CStr(Saki) & csvk)
                 sw.WriteLine("ファイルバージョン")
 
-                sw.Write(CStr(FB.係防Sw) & csvk)
+                sw.Write(CStr(FB.KN) & csvk)
                 sw.WriteLine("検討方向1:法平、2:法直")
 
                 sw.Write(CStr(FB.W_) & csvk)
