@@ -20,6 +20,9 @@ Partial Public Class frmMain
     '横Y方向
     Dim HKK2_B As Integer(,,,) = New Integer(9, 5, 82, 1) {}
 
+    '状態(倍ピッチ)　frm配筋編集が使うHensuForm.STA_Bとは別に持つ
+    Dim STA_B As Integer(,,,) = New Integer(9, 5, 82, 1) {}
+
     Public SlitOnSw As Integer = 0 '0:スリット無 1:スリット有
 
     ''' <summary>
