@@ -88,7 +88,7 @@ Partial Public Class frmMain
 		' The first pass runs with 計算Sw = 1; a -1 return, or a -1 left in 計算Sw, ends the rule run
 		' with 計算Sw put back to 0.
 		If Sub自動配筋(1) = -1 Then
-			If 計算Sw = -1 Then 計算Sw = 0
+			計算Sw = 0
 			Exit Sub
 		End If
 		If 計算Sw = -1 Then
