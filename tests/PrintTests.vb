@@ -6,6 +6,7 @@ Public Class PrintTests
     <Fact>
     Public Sub Print_starts_the_viewer_and_returns_when_it_exits()
         Dim f = TestApp.Main()
+        f.新規作成ToolStripMenuItem.PerformClick()     ' no unsaved data left by an earlier test: no save prompt
         Dim pdt = TorveLio.APP_PATH & "\K99帳票.pdt"
         System.IO.File.WriteAllText(pdt, "")
         Dim ks = TorveLio.KSSw
