@@ -22,6 +22,7 @@ Friend Module TestApp
             Dim handler = GetType(TorveLio.My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic)
             handler.Invoke(app, {app, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New List(Of String)))})
             started = True
+            AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf KeepFormsFromFinalizer
             ' No licence here: Load asks whether to register (Yes opens FrmSrial, cancelled).
             Answer(DialogResult.Yes, DialogResult.Cancel)
         End If
@@ -30,6 +31,22 @@ Friend Module TestApp
         Application.DoEvents()
         Return f
     End Function
+
+    ''' <summary>
+    ''' Dialogs keep their owner when they close; finalized when the test domain unloads, each
+    ''' would take itself out of its owner's controls after GDI+ is gone, and the runner would
+    ''' crash. The run is over then: the program's forms (default instances and open ones) are left
+    ''' to the process's end.
+    ''' </summary>
+    Private Sub KeepFormsFromFinalizer(sender As Object, e As EventArgs)
+        Dim forms = TorveLio.My.Forms.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Select(Function(fi) TryCast(fi.GetValue(TorveLio.My.Forms), Form))
+        For Each f In forms.Concat(Application.OpenForms.Cast(Of Form)).Where(Function(x) x IsNot Nothing)
+            GC.SuppressFinalize(f)
+            For Each owned In f.OwnedForms
+                GC.SuppressFinalize(owned)
+            Next
+        Next
+    End Sub
 
     ''' <summary>
     ''' Queues answers for the next modal boxes (MsgBox, ShowDialog) that the code under test opens:
