@@ -14,7 +14,7 @@ Partial Public Class frmMain
 
     Private Sub PictureBox6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox6.Paint
         Dim x As Double, y As Double
-        Dim CenterX As Single, CenterY As Single
+        Dim CenterX As Double, CenterY As Double
         Dim i As Integer, j As Integer, Sx As Double, Sy As Double
 
         'レイアウトの中央をピクチャボックスの中央に合わせる(描画スタート点を拾う)
@@ -35,7 +35,7 @@ Partial Public Class frmMain
         r1 = (x - margX) / rnumA
         r2 = (y - margY) / rnum1
 
-        Dim r
+        Dim r As Integer
         ''スクエアモードの場合
         If r1 < r2 Then
             ' The smaller side lets square chambers fit both ways. A 400 x 250 box with 4 x 2
@@ -514,3 +514,19 @@ Partial Public Class frmMain
     End Sub
 
 End Class
+
+''' <summary>
+''' The room sketch computes its points in Double. Graphics takes them as Integer or Single, and
+''' VB finds no one overload for Double: these pass them on as Single, as GDI+ draws them.
+''' </summary>
+Module Graphics座標
+    <System.Runtime.CompilerServices.Extension>
+    Sub DrawLine(g As Graphics, pen As Pen, x1 As Double, y1 As Double, x2 As Double, y2 As Double)
+        g.DrawLine(pen, CSng(x1), CSng(y1), CSng(x2), CSng(y2))
+    End Sub
+
+    <System.Runtime.CompilerServices.Extension>
+    Sub DrawRectangle(g As Graphics, pen As Pen, x As Double, y As Double, width As Double, height As Double)
+        g.DrawRectangle(pen, CSng(x), CSng(y), CSng(width), CSng(height))
+    End Sub
+End Module
