@@ -42,6 +42,7 @@ Partial Class frmMain
         Me.PictureBox9.Size = New System.Drawing.Size(197, 400)
         Me.PictureBox9.TabIndex = 22
         Me.PictureBox9.TabStop = False
+        Me.PictureBox9.WaitOnLoad = True
         '
         'GroupBox19
         '
@@ -435,7 +436,7 @@ Partial Class frmMain
         '
         'Label780
         '
-        Me.Label780.AutoSize = True
+        Me.Label780.AutoSize = False
         Me.Label780.BackColor = System.Drawing.Color.Black
         Me.Label780.ForeColor = System.Drawing.Color.Cyan
         Me.Label780.Location = New System.Drawing.Point(667, 29)
@@ -447,7 +448,7 @@ Partial Class frmMain
         '
         'Label778
         '
-        Me.Label778.AutoSize = True
+        Me.Label778.AutoSize = False
         Me.Label778.BackColor = System.Drawing.Color.Black
         Me.Label778.ForeColor = System.Drawing.Color.Cyan
         Me.Label778.Location = New System.Drawing.Point(667, 484)
@@ -1403,6 +1404,7 @@ Partial Class frmMain
         Me.PictureBox5.Size = New System.Drawing.Size(400, 415)
         Me.PictureBox5.TabIndex = 7
         Me.PictureBox5.TabStop = False
+        Me.PictureBox5.WaitOnLoad = True
         '
         'GroupBox67
         '
