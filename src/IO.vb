@@ -121,10 +121,11 @@ Partial Module IO
             'MRUリストを表示します。
             For i = 0 To UBound(ListArray)
 
-                ' Column 1 of the GetAllSettings array holds the value. RecentFile is used from
-                ' index 1.
-                RecentFile(i + 1).Text = ListArray(i, 1)
-                RecentFile(i + 1).Visible = True
+                ' Column 1 of the GetAllSettings array holds the value, column 0 the key. Mono's
+                ' registry lists the keys in no set order, so each goes to the slot its
+                ' RecentFile<n> names.
+                RecentFile(Val(Mid(ListArray(i, 0), 11))).Text = ListArray(i, 1)
+                RecentFile(Val(Mid(ListArray(i, 0), 11))).Visible = True
             Next i
         End If
     End Sub
