@@ -2,13 +2,6 @@ Imports TorveLio
 
 Public Class GridTests
     ''' <summary>Types text into a cell as the user does: edit, then commit.</summary>
-    Private Shared Sub TypeInto(g As AEC_GRID, col As Integer, row As Integer, text As String)
-        g.CurrentCell = g.Rows(row).Cells(col)
-        g.BeginEdit(True)
-        g.EditingControl.Text = text
-        g.EndEdit()
-    End Sub
-
     <Fact>
     Public Sub 他外力_typed_value_is_shown_in_its_format_and_kept_through_GetValue_and_SetValue()
         Dim f = TestApp.Main()
@@ -16,7 +9,7 @@ Public Class GridTests
         Dim g = f.AeC_GRID他外力法直底
         Assert.Equal(8, g.ColumnCount)
         Assert.Equal(2, g.RowCount)
-        TypeInto(g, 3, 1, "1.23456")
+        TestApp.TypeInto(g, 3, 1, "1.23456")
         Assert.Equal("1.235", g.Rows(1).Cells(3).Value)
         Assert.Equal(g.AEC_CellColorCheckOn, g.Rows(1).Cells(3).Style.BackColor)
         f.GetValue(0)
@@ -33,15 +26,15 @@ Public Class GridTests
         f.SetValue()
         Dim g = f.AeC_GRID波圧
         Assert.Equal("", g.Rows(9).HeaderCell.Value)
-        TypeInto(g, 0, 9, "2.5")
-        TypeInto(g, 1, 9, "10")
+        TestApp.TypeInto(g, 0, 9, "2.5")
+        TestApp.TypeInto(g, 1, 9, "10")
         Assert.Equal("10", g.Rows(9).HeaderCell.Value)
         Assert.Equal("10.000", g.Rows(9).Cells(1).Value)
         f.GetValue(0)
         Assert.Equal(2.5, gH_Soku(0, 0).Iti(9))
         Assert.Equal(10.0, gH_Soku(0, 0).P(9))
-        TypeInto(g, 0, 9, "")
-        TypeInto(g, 1, 9, "")
+        TestApp.TypeInto(g, 0, 9, "")
+        TestApp.TypeInto(g, 1, 9, "")
         Assert.Equal("", g.Rows(9).HeaderCell.Value)
         f.GetValue(0)
         Assert.Equal(-999.0, gH_Soku(0, 0).Iti(9))
@@ -52,8 +45,8 @@ Public Class GridTests
         Dim f = TestApp.Main()
         f.SetValue()
         Dim g = f.AeC_GRID1
-        TypeInto(g, 0, 0, "2.7")
-        TypeInto(g, 0, 2, "0.5")
+        TestApp.TypeInto(g, 0, 0, "2.7")
+        TestApp.TypeInto(g, 0, 2, "0.5")
         Assert.Equal("3", g.Rows(0).Cells(0).Value)
         Assert.Equal("0.500", g.Rows(2).Cells(0).Value)
     End Sub
@@ -70,7 +63,7 @@ Public Class GridTests
         Assert.Equal(14, g.ColumnCount)
         Assert.Equal(32, g.RowCount)
         Assert.Equal("4.000", g.Rows(0).Cells(0).Value)
-        TypeInto(g, 0, 1, "6.5")
+        TestApp.TypeInto(g, 0, 1, "6.5")
         d.Button1.PerformClick()
         Assert.Equal(6.5, Hi_Item(1).Hmax(2))
         Assert.Equal(4.0, Hi_Item(1).Kn(2))

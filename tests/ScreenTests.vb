@@ -29,13 +29,6 @@ Public Class ScreenTests
         End Using
     End Function
 
-    Private Shared Sub TypeInto(g As AEC_GRID, col As Integer, row As Integer, text As String)
-        g.CurrentCell = g.Rows(row).Cells(col)
-        g.BeginEdit(True)
-        g.EditingControl.Text = text
-        g.EndEdit()
-    End Sub
-
     <Fact>
     Public Sub 設計条件_menu_shows_the_page_its_level_pictures_and_a_typed_level_survives_a_tab_change()
         Dim f = Fresh()
@@ -178,8 +171,8 @@ Public Class ScreenTests
         Dim f = Fresh()
         f.外力ToolStripButton.PerformClick()
         f.RadioHaryokuHyo0.Checked = True
-        TypeInto(f.AeC_GRID波圧, 0, 2, "3.25")
-        TypeInto(f.AeC_GRID波圧, 1, 2, "7")
+        TestApp.TypeInto(f.AeC_GRID波圧, 0, 2, "3.25")
+        TestApp.TypeInto(f.AeC_GRID波圧, 1, 2, "7")
         f.RadioHaryokuKou1.Checked = True
         Assert.Equal("", f.AeC_GRID波圧.Rows(2).Cells(0).Value)
         Assert.Equal(3.25, gH_Soku(0, 0).Iti(2))
@@ -209,8 +202,8 @@ Public Class ScreenTests
         f.疲労破壊ToolStripButton.PerformClick()
         Assert.True(f.TabControl疲労.Visible)
         f.TabControl疲労.SelectedTab = f.TabPage疲労標準方向
-        TypeInto(f.AeC_GRID2, 0, 0, "4.5")
-        TypeInto(f.AeC_GRID2, 1, 0, "12")
+        TestApp.TypeInto(f.AeC_GRID2, 0, 0, "4.5")
+        TestApp.TypeInto(f.AeC_GRID2, 1, 0, "12")
         f.TabControl疲労.SelectedTab = f.TabPage最大波高
         Assert.Equal(4.5, Hi_Item(0).YHa(1).Iti(0))
         Assert.Equal(12.0, Hi_Item(0).YHa(1).P(0))

@@ -70,6 +70,14 @@ Friend Module TestApp
         If Answers.Count = 0 AndAlso ByTitle.Count = 0 Then Closer.Stop()
     End Sub
 
+    ''' <summary>Types a value into a grid cell as a user does: edit, type, leave the cell.</summary>
+    Friend Sub TypeInto(g As TorveLio.AEC_GRID, col As Integer, row As Integer, text As String)
+        g.CurrentCell = g.Rows(row).Cells(col)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
+    End Sub
+
     ''' <summary>A small design entered on 堤体寸法: 12 m high, 2 x 2 chambers of 3.5 m.</summary>
     Friend Sub EnterDesign(f As TorveLio.frmMain)
         f.txtKJotan.Text = "2.0" : f.txtKKatan.Text = "-10.0"
