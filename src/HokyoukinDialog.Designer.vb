@@ -166,7 +166,7 @@ Partial Class frmせん断補強筋
         Me.LblAbValue.Location = New System.Drawing.Point(157, 217)
         Me.LblAbValue.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblAbValue.Name = "LblAbValue"
-        Me.LblAbValue.Size = New System.Drawing.Size(81, 15)
+        Me.LblAbValue.Size = New System.Drawing.Size(81, 22)
         Me.LblAbValue.TabIndex = 15
         Me.LblAbValue.Text = "123.456"
         '
@@ -177,7 +177,7 @@ Partial Class frmせん断補強筋
         Me.LblAwValue.Location = New System.Drawing.Point(157, 184)
         Me.LblAwValue.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblAwValue.Name = "LblAwValue"
-        Me.LblAwValue.Size = New System.Drawing.Size(81, 15)
+        Me.LblAwValue.Size = New System.Drawing.Size(81, 22)
         Me.LblAwValue.TabIndex = 16
         Me.LblAwValue.Text = "123.456"
         '

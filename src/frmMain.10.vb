@@ -28,6 +28,10 @@ Partial Public Class frmMain
 					DeleteSetting("WKST5X", "Recent Files", "RecentFile" & K)
 				End If
 			Next 
+			' Hides the slots so that GetRecentFile shows only the files that remain.
+			For K = 0 To 4
+				RecentFile(K).Visible = False
+			Next
 			GetRecentFile()
 			Exit Sub
 		End If

@@ -54,9 +54,10 @@ Partial Public Class frmMain
     ''' </summary>
     Dim DammyTxtGai(18) As TextBox '外グループボックスの表示箇所
     Dim DammyTxtNai(18) As TextBox '内グループボックスの表示箇所
-    Private DammyTxt() As TextBox
-    Private DammyRadio() As RadioButton
-    Private DammyCheck() As CheckBox
+    ' Shared: Mono's GC lost these arrays, reassigned by ReDim, as fields of the very large frmMain.
+    Private Shared DammyTxt() As TextBox
+    Private Shared DammyRadio() As RadioButton
+    Private Shared DammyCheck() As CheckBox
 
     Dim mb_GridSetSw As Boolean = False '処理中の再入防止
 

@@ -1197,7 +1197,7 @@ Partial Class frm疲労各波高
         'frm疲労各波高
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1007, 693)
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.Lbl注釈揚圧力)

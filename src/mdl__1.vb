@@ -78,7 +78,7 @@ Module mdl帳票1
                     PrintLine(fnum, "01  " & String.Format("{0,9:+0.000;-0.000;±0.000}", mdl変数IO設計条件外力.gWL.XWL) & "(m)")
                     PrintLine(fnum, "$0  CS1.pfm")
                     PrintLine(fnum, "00  " & sm & "R.W.L(" & mdl変数IO設計条件外力.gWL.XWLName & ")")
-                    PrintLine(fnum, "01  " & String.Format("{0,9:+0.000;-0.000;±0.000}", mdl変数IO設計条件外力.gWL.RWL(1)) & "(m)")
+                    PrintLine(fnum, "01  " & String.Format("{0,9:+0.000;-0.000;±0.000}", mdl変数IO設計条件外力.gWL.RWL(2)) & "(m)")
                 End If
             End If
         Else

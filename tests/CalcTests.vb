@@ -109,4 +109,18 @@ Public Class CalcTests
         CalTool.funCal_hrz(0, 0, 0, 10, 3, x, y)
         Assert.Equal({0.0F, 13.0F}, {x, y})
     End Sub
+
+    ''' <summary>K10設計条件.pdt prints the R.W.L of the named water level from RWL(2), as the screen and the load use it.</summary>
+    <Fact>
+    Public Sub K10_prints_the_named_levels_own_RWL()
+        TestApp.Main()
+        Hensu.Syokika()
+        mdl変数IO設計条件外力.係防Sw = 1 : mdl変数IO設計条件外力.KeiExtendSw = 1
+        mdl変数IO設計条件外力.gkntFnl.XWL = 1
+        With mdl変数IO設計条件外力.gWL
+            .XWLName = "XWL旧" : .RWL(0) = 0.15 : .RWL(1) = 0.05 : .RWL(2) = 0.1
+        End With
+        mdl帳票1.帳票1()
+        Assert.Contains("R.W.L(XWL旧)" & vbLf & "01     +0.100(m)", Read("K10設計条件.pdt"))
+    End Sub
 End Class

@@ -186,6 +186,7 @@ Public Class EditTests
         TestApp.Calculate(f)
         Page(0)
         Dim shown = "", aw = "", info = ""
+        Dim fits As Boolean
         Dim saved As HokyouKin
         Modal(Of frm配筋編集)(Sub() f.ButtonTS0.PerformClick(),
                           Sub(d)
@@ -196,6 +197,7 @@ Public Class EditTests
                                                        h.ComboBox補強筋.SelectedIndex = h.ComboBox補強筋.Items.IndexOf("16")
                                                        h.Txt間隔S.Text = "250" : h.Txt角度α.Text = "90" : h.TxtAs_本数.Text = "4"
                                                        aw = h.LblAwValue.Text
+                                                       fits = h.LblAwValue.ClientSize.Height >= h.LblAwValue.Font.Height AndAlso h.LblAbValue.ClientSize.Height >= h.LblAbValue.Font.Height
                                                        h.Button1.PerformClick()
                                                    End Sub)
                               saved = HensuCal.Hokyou(2)
@@ -204,6 +206,7 @@ Public Class EditTests
                           End Sub)
         Assert.Equal("13 300 45 2", shown)
         Assert.Equal(CStr(Marume.funMarume(Dan1(16) * 4, 1, 0)), aw)
+        Assert.True(fits)    ' Aw and Ab boxes are tall enough for their text to be drawn
         Assert.Equal({16.0, 250, 90, 4}, {saved.Kin, saved.S, saved.αs, saved.Hon})
         Assert.Equal(Marume.funMarume(Val(aw) * 0.01, 0.01, 0), saved.As_)
         Assert.Equal(CStr(saved.As_), info)

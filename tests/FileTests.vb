@@ -163,6 +163,7 @@ Public Class FileTests
         Assert.Equal("", GetSetting("WKST5X", "Recent Files", "RecentFile3"))
         Assert.Equal(a, f.MenuItem_RecentFile02.Text)
         Assert.Equal(c, f.MenuItem_RecentFile03.Text)
+        Assert.False(f.MenuItem_RecentFile04.Available)    ' the removed name is no longer offered
     End Sub
 
     <Fact>

@@ -62,6 +62,8 @@ Public Class GridTests
         Dim g = d.AeC_GRIDHirou
         Assert.Equal(14, g.ColumnCount)
         Assert.Equal(32, g.RowCount)
+        ' the last caption (波の谷 幅) stands level with row 32, whatever the font
+        Assert.InRange(d.Panel41.Bottom - (g.Top + 32 * g.Rows(31).Height), -3, 3)
         Assert.Equal("4.000", g.Rows(0).Cells(0).Value)
         TestApp.TypeInto(g, 0, 1, "6.5")
         d.Button1.PerformClick()
