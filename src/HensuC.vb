@@ -1261,6 +1261,8 @@ Module HensuC
             VB = 0.0#
             Vc = 0.0#
             Ab = 0.0#
+            j_ = 0.0#
+            d_ = 0.0#
             Gs = 0.0#
             Gc = 0.0#
             Gi = 0.0#
@@ -1283,6 +1285,7 @@ Module HensuC
             Av = 0.0#
             Fdd = 0.0#
             Bw = 0.0#
+            Alfa = 0.0#
             Vcd07 = 0.0#
             Vpd = 0.0#
             Zwd = 0.0#
