@@ -37,13 +37,14 @@ Partial Module IO
         For k = 0 To 82
             For j = 1 To 5
                 For i = 1 To 9
-                    ' Only the double-pitch bit (value 2) of STA is kept, so every state written
-                    ' to the file is 0 or 1.
+                    ' The double-pitch bit (value 2) and the usability bit (value 1) of STA are
+                    ' kept, so every state written to the file is 0 to 3.
                     If (STA(i, j, k, ken) And 2) = 2 Then
-                        gHaisen(i, j, k) = 1
+                        gHaisen(i, j, k) = 2
                     Else
                         gHaisen(i, j, k) = 0
                     End If
+                    If (STA(i, j, k, ken) And 1) = 1 Then gHaisen(i, j, k) += 1
                 Next
             Next
         Next
@@ -406,7 +407,9 @@ Partial Module IO
 
         WriteLine(fileNo, "底版(算数字:常に1～5、ローマ数字:方向に関わらず常にⅠ、Ⅱ、Ⅲとする、法線直角方向室数分、港外側(海側)がA室)")
         Dim idx As Integer = 20 + (Hensu寸法潮位.RNumA * 4)
-        For k = 51 To idx
+        ' The labels count k from 21, while the data of room A lies in planes 51 to 54, so the data
+        ' is read from plane k + 30.
+        For k = 21 To idx
             If k = 21 Then
                 WriteLine(fileNo, "A室")
             ElseIf k = 25 Then
@@ -444,27 +447,27 @@ Partial Module IO
                 ' Only i = 1..5 is read here, and the fifth value ends the row.
                 For i = 1 To 5
                     If i < 5 Then
-                        Write(fileNo, gHaisen(i, j, k))
+                        Write(fileNo, gHaisen(i, j, k + 30))
                     Else
-                        WriteLine(fileNo, gHaisen(i, j, k))
+                        WriteLine(fileNo, gHaisen(i, j, k + 30))
                     End If
                 Next
                 Write(fileNo, "")
                 Write(fileNo, "主筋")
                 For i = 1 To 5
                     If i < 5 Then
-                        Write(fileNo, HKK1(i, j, k, ken))
+                        Write(fileNo, HKK1(i, j, k + 30, ken))
                     Else
-                        WriteLine(fileNo, HKK1(i, j, k, ken))
+                        WriteLine(fileNo, HKK1(i, j, k + 30, ken))
                     End If
                 Next
                 Write(fileNo, "")
                 Write(fileNo, "副筋")
                 For i = 1 To 5
                     If i < 5 Then
-                        Write(fileNo, HKK2(i, j, k, ken))
+                        Write(fileNo, HKK2(i, j, k + 30, ken))
                     Else
-                        WriteLine(fileNo, HKK2(i, j, k, ken))
+                        WriteLine(fileNo, HKK2(i, j, k + 30, ken))
                     End If
                 Next
             Next
