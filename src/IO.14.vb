@@ -13,6 +13,7 @@ Partial Module IO
         ' A missing file, or a file shorter than the layout read below, raises an exception to the
         ' caller.
         FileOpen(fileNum, FName, OpenMode.Input)
+        Try
 
         Dim Ver As Integer
 
@@ -411,6 +412,10 @@ Partial Module IO
         dReadData = LineInput(fileNum)
 
         FileClose()
+        Catch
+            FileClose(fileNum)
+            Throw
+        End Try
 
     End Function
 
