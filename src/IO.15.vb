@@ -64,7 +64,7 @@ Partial Module IO
                 Next ii
             End Using
         Catch ex As Exception
-
+            Return -1
         End Try
 
     End Function
