@@ -311,7 +311,7 @@ Partial Module IO
         Next II
         For II = 0 To 1
             For JJ = 0 To 7
-                If (II = ex自重額(II)) = II Then Extra自重改(JJ, 0) = ex自重改(II)
+                If ex自重額(II) <> 0 Then Extra自重改(JJ, II) = ex自重改(II)
             Next JJ
         Next II
         Input(FNum, MomentVN)
