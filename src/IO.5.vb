@@ -310,7 +310,7 @@ Partial Module IO
         Next
         For i = 0 To 1
             For k = 0 To 7
-                If (i = Yeff(i)) = i Then Extra自重改(k, 0) = Ykei(i)
+                If Yeff(i) <> 0 Then Extra自重改(k, i) = Ykei(i)
             Next
         Next
         Input(FNum, MomentVN)
