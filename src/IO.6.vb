@@ -66,20 +66,20 @@ Partial Module IO
         src_ext = Path.GetExtension(SIMPLE_FILE_NAME)
         '指定された拡張子が対応形式以外ならば「名前を付けて保存」にジャンプする
         If frmMain.Text = My.Application.Info.Title & " Ver." & SystemVer & " - 無題" Then
-            DFile_SaveAs()
+            If DFile_SaveAs() Then File_Save = -1
         Else
             ' This list holds all eight casings of ".wks". Such files always go through Save As
             ' under a ".kv2" name.
             Select Case src_ext
                 Case ".wks", ".WKS", ".Wks", ".wKs", ".wkS", ".WKs", _
                     ".wKS", ".WkS"
-                    DFile_SaveAs()
+                    If DFile_SaveAs() Then File_Save = -1
                 Case Else
                     sname = SIMPLE_FILE_NAME
                     If sname <> "" Then
                         Call frmMain.GetValue(0)
                         sname = FULL_DATA_PATH & sname
-                        Call DFileWrite_Stream(sname, "")
+                        If DFileWrite_Stream(sname, "") <> 0 Then Exit Function
                         ' Returns -1 on a save and 0 when nothing was written.
                         File_Save = -1
                         Call GetFilePath(sname, FULL_DATA_PATH, SIMPLE_FILE_NAME)
@@ -150,7 +150,7 @@ Jump1:
             'シートの表示データをファイルへ書き込んでいく
 
             Call frmMain.GetValue(0)
-            Call DFileWrite_Stream(temp_sheet_name, base_path)
+            If DFileWrite_Stream(temp_sheet_name, base_path) <> 0 Then Return False
 
             DFile_SaveAs = True
             Call UpdateFileMenu(temp_sheet_name)
