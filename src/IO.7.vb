@@ -1148,7 +1148,8 @@ Partial Module IO
                 End If
             End Using
         Catch ex As Exception
-
+            MsgBox(DataFileName & "を保存できません。" & vbCrLf & ex.Message, vbCritical + vbOKOnly, "保存エラー")
+            Return -1
         End Try
 
         ' The companion files are copied only when an earlier data file name is given. With no
