@@ -37,7 +37,7 @@ Partial Module IO
 
         ' Each pass reads one title line and then the whole body of that section. A body cut short
         ' by end of file makes Input or LineInput raise an end-of-stream error, which the handler
-        ' below does not catch, so it leaves the function.
+        ' below passes on after closing the file, so it leaves the function.
         Do While Not EOF(V1)
             Try
 
@@ -73,7 +73,7 @@ Partial Module IO
                         ' Only the text before the last comma is kept, so the line's final field
                         ' is dropped while commas inside the name stay. A line with no comma makes
                         ' LastIndexOf return -1, and Substring then throws an error that the
-                        ' handler below does not catch.
+                        ' handler below passes on after closing the file.
                         S業務名称 = wStr.Substring(0, wStr.LastIndexOf(","))
                         If FileVer <= 108 Then
                             ' Files up to version 108 keep the double quotes around this text, and
@@ -1511,8 +1511,11 @@ Partial Module IO
                         wStr = LineInput(V1)
                         ' A value of 0 closes the file and returns 0 at once. Everything after
                         ' this section, including the reinforcement blocks, is not read, and
-                        ' titles already collected in SanteiToJyoken are not reported.
+                        ' titles already collected in SanteiToJyoken are reported first.
                         If KPSw = 0 Then
+                            If Not SanteiToJyoken = "" Then
+                                MsgBox(SanteiToJyoken & vbCrLf & "で非数値を読み込みました" & vbCrLf, vbCritical + vbOKOnly, "読み込みエラー！")
+                            End If
                             FileClose(V1)
                             Return 0
                         End If
@@ -1570,6 +1573,9 @@ Partial Module IO
                 ' then read as titles, match nothing, and are skipped, so the fields after the bad
                 ' one keep the values set by Syokika.
                 SanteiToJyoken += wTitle + vbCrLf
+            Catch ex As Exception
+                FileClose(V1)
+                Throw
             End Try
         Loop
 
