@@ -1955,10 +1955,6 @@ Partial Module IO
         PrintLine(FileN, "01  " & String.Format("{0,9:0.000}", gDoS))
 
         PrintLine(FileN, "$0  CS1.pfm")
-        PrintLine(FileN, "00  ◎設計震度k")
-        PrintLine(FileN, "01  " & String.Format("{0,9:0.000}", gDoS))
-
-        PrintLine(FileN, "$0  CS1.pfm")
         PrintLine(FileN, "00  ◎作用範囲上限高")
         ' gDoJogenSw = 0 prints the words ケーソン天端 instead of an elevation. Any other value prints
         ' gDoJogenHM in the signed three-section format.
@@ -2175,7 +2171,7 @@ Partial Module IO
 
             PrintLine(FileN, "$0  CS1.pfm")
             PrintLine(FileN, "00  ◎施工時静水圧－側壁(浮遊時)")
-            PrintLine(FileN, "01  " & String.Format("{0,4:0.0}", Bo.S.SeiSui1(0)) & "(" & String.Format("{0,4:0.0}", Bo.S.SeiSui1(1)) & ")")
+            PrintLine(FileN, "01  " & String.Format("{0,4:0.0}", Bo.S.SeiSui2(0)) & "(" & String.Format("{0,4:0.0}", Bo.S.SeiSui2(1)) & ")")
 
             PrintLine(FileN, "$0  CS1.pfm")
             PrintLine(FileN, "00  ◎施工時隔室間静水圧差－隔壁")
