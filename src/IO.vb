@@ -66,12 +66,12 @@ Partial Module IO
 
         Dim FInfo As New System.IO.FileInfo(FullPathStr)
 
-        FullDir = ""
-        SimpleFName = ""
         ' ファイルの存在チェック
         If FInfo.Exists = False Then
             Return 1
         End If
+        FullDir = ""
+        SimpleFName = ""
 
         FullDir = FInfo.DirectoryName
 
