@@ -331,6 +331,8 @@ Module MdlCalTool
 
         PEN1.Dispose()
         Brush1.Dispose()
+        Font_Renamed.Dispose()
+        Haki.Dispose()
         Return 0
     End Function
 
@@ -1031,11 +1033,11 @@ Module MdlCalTool
         Dim Kyori As Double, Kaθ As Double, MKaθ As Double
         '
         Kyori = Math.Sqrt((X - GX) ^ 2 + (Y - GY) ^ 2)
-        If Math.Abs(X - Kyori) < 0.00000000000000001 Then
-            Kaθ = 1.570796326794895
+        If Math.Abs((X - GX) - Kyori) < 0.00000000000000001 Then
+            Kaθ = 0
         Else
-            ' atan(-u/√(1-u²)) + π/2 equals acos(u), where u is X/Kyori.
-            Kaθ = Math.Atan(-(X / Kyori) / Math.Sqrt(-(X / Kyori) * (X / Kyori) + 1)) + 2 * Math.Atan(1#)    '90degree's
+            ' The start angle is taken from the offset to the center, with the sign of Y kept.
+            Kaθ = Math.Atan2(Y - GY, X - GX)
         End If
         ' 0.017453292519943278 is π/180, converting Kθ from degrees.
         MKaθ = Kaθ + Kθ * 0.017453292519943278
