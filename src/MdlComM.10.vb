@@ -73,7 +73,7 @@ Partial Module MdlComM
                 ' The same GP value is passed as both load arguments.
                 M帳票(PdtFno, 2, LX2, LY2, CDbl(PTAB), CDbl(PTAB), Zo)
                 'A2配列の内容をA(RowA)にCSV出力
-                A2(3 + 4 * RowA, Syu, KanSw) = HensuCal.A1(0)
+                A2(3 + 4 * RowA, Syu, KanSw).Clone(HensuCal.A1(0))
                 MoCsvOut(2, LL(RowA) & "-浮", HensuCal.A1(0), HensuCal.A1(0), Syu, 0)
             End If
             ' These are reset so that a Syu outside 1 to 4 leaves zeros, and then no part one is
@@ -384,7 +384,7 @@ Partial Module MdlComM
             Else
                 PrintLine(PdtFno, "$0  L4.pfm")
             End If
-            KPFlg = 0
+            KPFlg = 1
             PrintLine(PdtFno, "00  " & pm(1))
             PrintLine(PdtFno, "01  " & pm(2))
             PrintLine(PdtFno, "02  " & pm(3))
