@@ -50,7 +50,7 @@ Partial Module MdlComM
                 U3 = U2
                 Exit For
             End If
-            If U1 > RmdT(m) Then
+            If U1 >= RmdT(m) Then
                 U2 = RmdT(m)
                 U3 = U2
                 Exit For
