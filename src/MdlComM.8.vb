@@ -398,9 +398,9 @@ Partial Module MdlComM
             Call SokatuSDash(PdtFno, N1, Syu, FirstSw)
             If FirstSw = 0 Then FirstSw = 1
         End If
-        ' This block depends only on Get_SokuType(0) being 2 or more and is written without a
-        ' ChkMo test.
-        If Get_SokuType(0) >= 2 Then
+        ' This block needs Syu other than 3 and Get_SokuType(0) of 2 or more, and is written
+        ' without a ChkMo test.
+        If Syu <> 3 And Get_SokuType(0) >= 2 Then
             For i = 0 To 5
                 MsG(i).ini()
             Next i
