@@ -215,6 +215,7 @@ Partial Module MdlComM
                 Smd(1).Clone(A1Y(ICnt, iNo, 1))
                 Smd(2).Clone(A1Y(ICnt, iNo, 2))
                 Smd(3).Clone(A1Y(ICnt, iNo, 3))
+                Smd(4).Clone(A1Y(ICnt, iNo, 6))
                 Smd(5).Clone(A1Y(JCnt, jNo, 2)) '曲げモーメント
                 Smd(6).Clone(A1Y(JCnt, jNo, 3))
             ElseIf Syu = 3 Then
