@@ -260,9 +260,12 @@ Partial Module MdlComM
             ' and 1 otherwise.
             i = 1
             ' BA and BB take a copy of the part-1 results before part 2 recomputes A1(0) and
-            ' A1Sub, and MHikaku4 receives both pairs. When part 1 was skipped, they hold whatever
-            ' A1(0) and A1Sub held at that point.
-            BA.Clone(A1(0)) : BB.Clone(A1Sub)
+            ' A1Sub, and MHikaku4 receives both pairs. When part 1 was skipped, they are reset.
+            If Math.Abs(PH1) > 0.0001 Or Math.Abs(PH1A) > 0.0001 Then
+                BA.Clone(A1(0)) : BB.Clone(A1Sub)
+            Else
+                BA.ini() : BB.ini()
+            End If
             SubName = "    " & H1Name(0) & H3Name(0) & " 波圧"
             FN = "外:完成後－外から"
             PH1 = SSK(Syu).H2(X).PU : PH1A = SSK(Syu).H2(X).PS
@@ -534,7 +537,11 @@ Partial Module MdlComM
                 PrintLine(PdtFNo, "01          波高が小さいため考慮しない")
             End If
             i = 1
-            BA.Clone(A1(0)) : BB.Clone(A1Sub)
+            If Math.Abs(PH1) > 0.0001 Or Math.Abs(PH1A) > 0.0001 Then
+                BA.Clone(A1(0)) : BB.Clone(A1Sub)
+            Else
+                BA.ini() : BB.ini()
+            End If
             FN = "外:完成後－外から"
             PH1 = SSK(Syu).H2(X).PU : PH1A = SSK(Syu).H2(X).PS
             If Math.Abs(PH1) > 0.0001 Or Math.Abs(PH1A) > 0.0001 Then
@@ -702,7 +709,11 @@ Partial Module MdlComM
                 PrintLine(PdtFNo, "01          波高が小さいため考慮しない")
             End If
             i = 1
-            BA.Clone(A1(0)) : BB.Clone(A1Sub)
+            If Math.Abs(PH1) > 0.0001 Or Math.Abs(PH1A) > 0.0001 Then
+                BA.Clone(A1(0)) : BB.Clone(A1Sub)
+            Else
+                BA.ini() : BB.ini()
+            End If
             FN = "外:完成後－外から"
             PH1 = SSK(Syu).H2(X).PU : PH1A = SSK(Syu).H2(X).PS
             If Math.Abs(PH1) > 0.0001 Or Math.Abs(PH1A) > 0.0001 Then
