@@ -419,9 +419,9 @@ Partial Module MdlKajyuCom
 
                         If dL1 < dL2 Then
                             Px = Pe
+                            dP2 = Py
                             Py = 0.0#
                             dP1 = 0.0#
-                            dP2 = Py
                             If FNum > 0 Then
                                 PrintLine(PdtFNo, "$0  L1.pfm")
                                 PrintLine(PdtFNo, "00        凸部分を近い方の作用点に振る、反対側は三角形荷重とする")
@@ -628,9 +628,9 @@ Partial Module MdlKajyuCom
                     Else
 
                         If dL1 < dL2 Then
+                            dP1 = Px
                             Px = Pe
                             Py = 0.0#
-                            dP1 = 0.0#
                             dP2 = Py
                             If FNum > 0 Then
                                 PrintLine(PdtFNo, "$0  L1.pfm")
