@@ -476,9 +476,9 @@ Partial Module MdlKajyuCom
 
                     ElseIf L1 < L2 Then               '  後方に凸部分があるため後方に寄せる
                         Q = P1
+                        Pes1 = P
                         P = 0.0#
                         Pes0 = 0.0#
-                        Pes1 = P
                         '-<< 計算書出力 >>-
                         If PdtFNo > 0 Then
                             PrintLine(PdtFNo, "$0  L1.pfm")
@@ -718,9 +718,9 @@ Partial Module MdlKajyuCom
                         End If
 
                     ElseIf L1 < L2 Then               '  後方に凸部分があるため後方に寄せる
+                        Pes0 = Q
                         Q = P1
                         P = 0.0#
-                        Pes0 = 0.0#
                         Pes1 = P
                         '-<< 計算書出力 >>-
                         If PdtFNo > 0 Then
