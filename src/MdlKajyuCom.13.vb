@@ -88,7 +88,7 @@ Partial Module MdlKajyuCom
         GetSitu = 0
     End Function
 
-    Public Function SanKen_Henkan(ByVal MG As Double, ByVal HD As Double, ByVal Ai As Double, ByVal HH1 As Double, ByVal HH2 As Double, ByVal HH3 As Double, ByVal SS1 As Double, ByVal SS2 As Double, ByVal SS3 As Double, ByVal LD As Double, ByVal HH4 As Double, ByVal XXX As Double, ByVal KFlg As Integer) As Integer
+    Public Function SanKen_Henkan(ByVal MG As Double, ByVal HD As Double, ByVal Ai As Double, ByVal HH1 As Double, ByVal HH2 As Double, ByVal HH3 As Double, ByVal SS1 As Double, ByVal SS2 As Double, ByVal SS3 As Double, ByVal LD As Double, ByRef HH4 As Double, ByRef XXX As Double, ByVal KFlg As Integer) As Integer
         '   出力
         '   XXX:　MG,HDの代表値
         '   HH4:   京都土中の時の地下水位
