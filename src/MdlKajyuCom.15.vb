@@ -3,7 +3,7 @@ Partial Module MdlKajyuCom
     ''' <summary>
     ''' Computes slit-column, partition-wall and side-wall loads, stores them in SlitK, and writes
     ''' report lines and diagrams to file PdtFNo. The floating and column wave blocks print only
-    ''' when PdtFNo &gt; 0.
+    ''' when PdtFNo &gt; 0; the impact, partition-wall wave and side-wall blocks run only then.
     ''' </summary>
     Public Sub Set_Slit_W(ByVal PdtFNo As Integer)
         Dim Wa As Double
@@ -320,9 +320,9 @@ Partial Module MdlKajyuCom
                             If Math.Abs(TmpKanKa - PF2(j).X) <= 0.001 Then
                                 'Fm^20131022 設計条件の標高変更に従い、単位変更。向き反対。
                                 '上泥土排出(上2点)
-                                Dim PHa1K As Double = P21(RTanki) * Kankaku2(j)
+                                Dim PHa1K As Double = P21(RTanki) * PF2(j).Y
                                 '下泥土排出(下2点)
-                                Dim PHa3K As Double = H21(RTanki) * Kankaku2(j)
+                                Dim PHa3K As Double = H21(RTanki) * PF2(j).Y
 
                                 If PdtFNo > 0 And iLMaxSw(j) Then
                                     '波圧高さの判定（浮遊があれば浮遊の面積とする）
@@ -336,7 +336,7 @@ Partial Module MdlKajyuCom
                                     PrintLine(PdtFNo, "04  " & Format_DP(7, KetaKSw, P21(RTanki)))      'Fm^20131022 単位変更
                                     PrintLine(PdtFNo, "06  " & Format_DP(7, KetaKSw, H21(RTanki)))      'Fm^20131022 単位変更
 
-                                    PrintLine(PdtFNo, "10  " & Format_DP(7, 3, TmpKanKa))                                           'Fm^20131105スリット柱幅(m)
+                                    PrintLine(PdtFNo, "10  " & Format_DP(7, 3, PF2(j).Y))                                           'Fm^20131105スリット柱幅(m)
                                     PrintLine(PdtFNo, "11  " & Format_DP(7, KetaKSw, PHa1K))      '上端の圧力
                                     PrintLine(PdtFNo, "12  " & Format_DP(7, KetaKSw, PHa3K))      '下端の圧力
 
@@ -347,8 +347,8 @@ Partial Module MdlKajyuCom
 
 
                                 'B,L隣接で切り分ける
-                                SlitK(j, i).PHaUp = PHa1K
-                                SlitK(j, i).PHaDn = PHa3K
+                                SlitK(j, RTanki).PHaUp = PHa1K
+                                SlitK(j, RTanki).PHaDn = PHa3K
                             End If
                         Next
                     Next
@@ -497,8 +497,8 @@ Partial Module MdlKajyuCom
 
                         For j = 0 To PFN2 - 1
                             If Math.Abs(TmpKanKa - PF2(j).X) <= 0.001 Then
-                                Dim PHa1K As Double = P21(RTanki) * Kankaku2(j)
-                                Dim PHa3K As Double = H21(RTanki) * Kankaku2(j)
+                                Dim PHa1K As Double = P21(RTanki) * PF2(j).Y
+                                Dim PHa3K As Double = H21(RTanki) * PF2(j).Y
 
                                 If PdtFNo > 0 And iLMaxSw(j) Then
                                     '波圧高さの判定（浮遊があれば浮遊の面積とする）
@@ -512,7 +512,7 @@ Partial Module MdlKajyuCom
                                     PrintLine(PdtFNo, "04  " & Format_DP(7, KetaKSw, P21(RTanki)))      '単位変更
                                     PrintLine(PdtFNo, "06  " & Format_DP(7, KetaKSw, H21(RTanki)))      '単位変更
 
-                                    PrintLine(PdtFNo, "10  " & Format_DP(7, 3, TmpKanKa))                                           'Fm^20131105スリット柱幅(m)
+                                    PrintLine(PdtFNo, "10  " & Format_DP(7, 3, PF2(j).Y))                                           'Fm^20131105スリット柱幅(m)
                                     PrintLine(PdtFNo, "11  " & Format_DP(7, KetaKSw, PHa1K))      '上端の圧力
                                     PrintLine(PdtFNo, "12  " & Format_DP(7, KetaKSw, PHa3K))      '下端の圧力
 
@@ -522,8 +522,8 @@ Partial Module MdlKajyuCom
                                 End If
 
                                 'B,L隣接で切り分ける
-                                SlitK(j, i).PHaUp = PHa1K
-                                SlitK(j, i).PHaDn = PHa3K
+                                SlitK(j, RTanki).PHaUp = PHa1K
+                                SlitK(j, RTanki).PHaDn = PHa3K
                             End If
                         Next
                     Next
@@ -531,7 +531,7 @@ Partial Module MdlKajyuCom
             Next
         End If
 
-        If SyoGekiSw = 1 And SlitSw = 1 Then
+        If SyoGekiSw = 1 And SlitSw = 1 And PdtFNo > 0 Then
             '衝撃荷重
             If PdtSwitch_FM = 0 Then
                 PrintLine(PdtFNo, "$M1 スリット柱")       'アウトライン
@@ -625,7 +625,7 @@ Partial Module MdlKajyuCom
                 PdtSwitch_LYo = 1
             End If
         End If
-        If 係防Sw = 2 Then
+        If 係防Sw = 2 And PdtFNo > 0 Then
             '波圧
             If PdtFNo > 0 Then
                 PrintLine(PdtFNo, "$M2 波圧作用時")         'ＭＥＭＯ
@@ -812,7 +812,7 @@ Partial Module MdlKajyuCom
                     HAKA = P7 * (L7 + L10 / 2)
                     PrintLine(PdtFNo, "$R  6")          '出力範囲に収めるための改頁
 
-                    PrintLine(PdtFNo, "$0  KSlit" & BSN2 & ".pfm") 'Fm^20140321
+                    PrintLine(PdtFNo, "$0  KSlit" & BY1N & ".pfm") 'Fm^20140321
                     PrintLine(PdtFNo, "00  " & Format_DP(7, KetaKSw, P7))
                     PrintLine(PdtFNo, "01  " & Format_DP(7, 3, L7))
                     PrintLine(PdtFNo, "02  " & Format_DP(7, 3, L10))
