@@ -20,8 +20,9 @@ Partial Module MdlKajyuCom
 
         ir = FreeFile()
         ' OpenMode.Output creates the file or truncates an existing one. The handle is released
-        ' only by the FileClose at the end.
+        ' by the FileClose in the Finally block.
         FileOpen(ir, APP_PATH & "\" & PZKFName, OpenMode.Output)
+        Try
         PrintLine(ir, "  スリット柱設計荷重")
         PrintLine(ir, "46 7")
 
@@ -34,8 +35,10 @@ Partial Module MdlKajyuCom
         Dy = 1
         ' The load scale is 300 divided by |PMax|, passed through funMarume, so a load equal to
         ' PMax draws about 300 units long. For example, PMax = 150 gives a quotient of 2. A PMax
-        ' of zero makes the quotient infinite.
-        Dy = funMarume(300 / Math.Abs(PMax), 0.02, 0)
+        ' of zero keeps the scale at 1.
+        If PMax <> 0 Then
+            Dy = funMarume(300 / Math.Abs(PMax), 0.02, 0)
+        End If
         SPACE = " "
         ' Drawn leftwards from a baseline at OrgX+300 only when PUp is above -0.0001 and PDn is
         ' above 0.0001. Any other pair is drawn rightwards from OrgX. Both cases use absolute
@@ -234,7 +237,9 @@ Partial Module MdlKajyuCom
         PrintLine(ir, "L " & Format(OX1, "0") & SPACE & Format(OY1, "0") & SPACE & _
                              Format(OX2, "0") & SPACE & Format(OY2, "0") & " 0 1")
 
-        FileClose(ir)
+        Finally
+            FileClose(ir)
+        End Try
     End Sub
 
     Public Sub SlitKajuZuB(ByVal P As Double, ByVal HAll As Double, ByVal HUp As Double, ByVal HDn As Double, ByVal PZKFName As String)
