@@ -155,7 +155,7 @@ Partial Module MdlKajyuCom
                         Else
                             gTKI08.Z(i).P(ii) = gTKI06.Z(i).P(ii) + gTKI03.Z(i).P(ii) + gTKI07.Z(i).P(ii) + gTKI22.Z(i).P(ii) + gTKIETC.Z(i).P(ii)
                             If (((i = 0) And (gAtu.Futype(Nst, 0) = 1) And (YoSw = 0)) Or ((i = Ned + 1) And (gAtu.Futype(Nst, 1) = 1) And (YoSw = 0))) Then
-                                gTKI08.Z(i).P(ii) = gTKI06.Z(i).P(ii) + gTKI03.Z(i).P(ii) + gTKIETC.Z(i).P(ii)
+                                gTKI08.Z(i).P(ii) = gTKI06.Z(i).P(ii) + gTKI03.Z(i).P(ii) + gTKI22.Z(i).P(ii) + gTKIETC.Z(i).P(ii)
                             End If
                             gTKI08.Z(i).P(ii) = funMarume(gTKI08.Z(i).P(ii), KMKeta, 0)
                         End If
@@ -164,7 +164,7 @@ Partial Module MdlKajyuCom
                         Else
                             gTKI08.Z(i).PE(ii) = gTKI06.Z(i).PE(ii) + gTKI03.Z(i).P(ii) + gTKI07.Z(i).P(ii) + gTKI22.Z(i).P(ii) + gTKIETC.Z(i).P(ii)
                             If (((i = 0) And (gAtu.Futype(Nst, 0) = 1) And (YoSw = 0)) Or ((i = Ned + 1) And (gAtu.Futype(Nst, 1) = 1) And (YoSw = 0))) Then
-                                gTKI08.Z(i).PE(ii) = gTKI06.Z(i).PE(ii) + gTKI03.Z(i).P(ii) + gTKIETC.Z(i).P(ii)
+                                gTKI08.Z(i).PE(ii) = gTKI06.Z(i).PE(ii) + gTKI03.Z(i).P(ii) + gTKI22.Z(i).P(ii) + gTKIETC.Z(i).P(ii)
                             End If
                             gTKI08.Z(i).PE(ii) = funMarume(gTKI08.Z(i).PE(ii), KMKeta, 0)
                         End If
