@@ -177,7 +177,7 @@ Partial Module MdlKajyuCom
         End If
         ' Bubble sort of the profile by height, highest first, keeping each pressure paired with
         ' its height. The count and segment loop below depend on this order.
-        For i = 8 To 0 Step -1
+        For i = 9 To 1 Step -1
             For k = 0 To i - 1
                 If gH2(k + 1) > gH2(k) Then
                     TmpH = gH2(k)
