@@ -312,7 +312,7 @@ Partial Module MdlKajyuCom
         '/////////////////////////////////////////////////////////////////////////////
         '//  Ｈの区間波力の面積
         '/////////////////////////////////////////////////////////////////////////////
-        For Cnt = 8 To 0 Step -1
+        For Cnt = 9 To 0 Step -1
 
             ' Bubble sort of the rows by height, highest first, with each pressure moved together
             ' with its height. 自然2 and Ｐ serve as swap temporaries, so their earlier values are
@@ -511,7 +511,7 @@ Partial Module MdlKajyuCom
                     PrintLine(PdtFNo, "01  " & Format(資料(0), "0.0"))
                     PrintLine(PdtFNo, "02  " & Format(資料(1), "0.0"))
                     PrintLine(PdtFNo, "17  " & Format_DP(7, 3, U(9)))
-                    PrintLine(PdtFNo, "23  " & Format_DP(8, 3, U(11)))
+                    PrintLine(PdtFNo, "23  " & Format_DP(8, 3, U(12)))
                     PrintLine(PdtFNo, "24  " & Format_DP(8, KetaKSw, Total_積))
                     PrintLine(PdtFNo, "25  " & Format_DP(8, KetaKSw, U(16)))
                     PrintLine(PdtFNo, "26  " & Format_DP(8, KetaKSw, U(70)))
