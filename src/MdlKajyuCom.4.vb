@@ -26,9 +26,9 @@ Partial Module MdlKajyuCom
         GP1 = TT1 : GP2 = TT2
 
         If KaSw = 1 Then  '左側優先検討
-            ' A case replaces the first only when its end sum strictly exceeds both others. With
-            ' sums 5, 8, 8 the first case is kept.
-            If TT1 + TT2 < TT3 + TT4 And TT5 + TT6 < TT3 + TT4 Then
+            ' A case replaces the first only when its end sum exceeds the first's and is the
+            ' largest. With sums 5, 8, 8 the second case is taken.
+            If TT1 + TT2 < TT3 + TT4 And TT5 + TT6 <= TT3 + TT4 Then
                 GP1 = TT3 : GP2 = TT4
             End If
             If TT1 + TT2 < TT5 + TT6 And TT3 + TT4 < TT5 + TT6 Then
@@ -37,12 +37,12 @@ Partial Module MdlKajyuCom
         ElseIf KaSw = 2 Then
             ' Mode 2 takes each end's maximum on its own, so GP1 and GP2 may come from different
             ' cases.
-            If TT1 < TT3 And TT5 < TT3 Then
+            If TT1 < TT3 And TT5 <= TT3 Then
                 GP1 = TT3
             ElseIf TT1 < TT5 And TT3 < TT5 Then
                 GP1 = TT5
             End If
-            If TT2 < TT4 And TT6 < TT4 Then
+            If TT2 < TT4 And TT6 <= TT4 Then
                 GP2 = TT4
             ElseIf TT2 < TT6 And TT4 < TT6 Then
                 GP2 = TT6
