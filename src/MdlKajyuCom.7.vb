@@ -533,8 +533,8 @@ Partial Module MdlKajyuCom
             N = 1
             For i = 1 To NMax - 1
                 ' N starts at 1 and becomes i+1 whenever the sum P(0)+P(1) of segment i+1 exceeds
-                ' that of segment i.
-                If AAA.Z(i + 1).P(0) + AAA.Z(i + 1).P(1) > AAA.Z(i).P(0) + AAA.Z(i).P(1) Then N = i + 1
+                ' that of segment N.
+                If AAA.Z(i + 1).P(0) + AAA.Z(i + 1).P(1) > AAA.Z(N).P(0) + AAA.Z(N).P(1) Then N = i + 1
             Next
             TKITool = N
         ElseIf Sw = 4 Then 'maxmin を求める
