@@ -514,7 +514,7 @@ Partial Module MdlKajyuCom
                 End If
             Next
 
-            For LM = 0 To Hensu寸法潮位.RNumA - 2
+            For LM = 0 To Hensu寸法潮位.RNum1 - 2
                 ' L3ST+L3ED
                 LxL = Hensu寸法潮位.gB4Span(LM, 1) - Hensu寸法潮位.gB4Span(LM, 0)
                 LxR = Hensu寸法潮位.gB4Span(LM + 1, 1) - Hensu寸法潮位.gB4Span(LM + 1, 0)
