@@ -28,7 +28,7 @@ Partial Module MdlKajyuCom
             Next I
         Else
             RNum = Hensu寸法潮位.RNumA
-            For I = 0 To 1
+            For I = 0 To RNum - 1
                 For J = 0 To 1
                     gZ4Span(I, J) = Hensu寸法潮位.gZ4Span(I, J)
                 Next J
