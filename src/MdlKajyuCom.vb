@@ -125,8 +125,8 @@ Partial Module MdlKajyuCom
         End If
 
         ' The land-side surcharge switch on section 3 clears both the mooring surcharge and KDD,
-        ' except for Syu = 3.
-        If 陸側載荷重Sw = 1 And HekiSw = 3 And (Syu <> 3) Then
+        ' except for |Syu| = 3.
+        If 陸側載荷重Sw = 1 And HekiSw = 3 And (System.Math.Abs(Syu) <> 3) Then
             KFuka = 0 : KDD = 0
         End If
 
@@ -790,8 +790,12 @@ Partial Module MdlKajyuCom
                         End If
                     End If
                 End If
-                ' This zeroing runs after the report lines are written and only inside the Syu >=
-                ' 0 block. With negative Syu, U(70) and U(72) keep the value computed above.
+                ' This zeroing runs after the report lines are written inside the Syu >=
+                ' 0 block. With negative Syu, the same zeroing runs in the Else branch below.
+                If (U(i * 2 + 70) < 0.0001) Then U(i * 2 + 70) = 0
+            Next i
+        Else
+            For i = 0 To 1
                 If (U(i * 2 + 70) < 0.0001) Then U(i * 2 + 70) = 0
             Next i
         End If
