@@ -567,7 +567,7 @@ Partial Module MdlKajyuG
                 PrintLine(PdtFNo, "17  " & Format_DP(7, 3, HensuForm.U(9)))
                 PrintLine(PdtFNo, "00  " & Format_DP(8, KetaKSw, HensuC.d(i).Btm))
                 PrintLine(PdtFNo, "01  " & Format(Ji1(0), "0.0"))
-                PrintLine(PdtFNo, "02  " & Format_DP(8, KetaKSw, HensuC.S(i).Btm))
+                PrintLine(PdtFNo, "02  " & Format_DP(8, KetaKSw, HensuC.S2(i).Btm))
                 PrintLine(PdtFNo, "03  " & Format(Ji1(1), "0.0"))
                 PrintLine(PdtFNo, "04  " & Format_DP(8, KetaKSw, HensuC.Ji.Btm))
                 PrintLine(PdtFNo, "05  " & Format(Ji1(4), "0.0"))
@@ -577,13 +577,13 @@ Partial Module MdlKajyuG
                     PrintLine(PdtFNo, "00  " & Format_DP(8, KetaKSw, Val("0")))
                 End If
             End If
-            ' The zero clamp runs after the report lines and only when Syu >= 0. The report
-            ' therefore shows the unclamped value, and silent runs keep small values as
-            ' computed.
+            ' The zero clamp runs after the report lines, so the report shows the unclamped
+            ' value. Silent runs (Syu < 0) are clamped below.
             If HensuForm.U(70) < 0.0001 Then
                 HensuForm.U(70) = 0.0
             End If
         End If
+        If Syu < 0 And HensuForm.U(70) < 0.0001 Then HensuForm.U(70) = 0.0
 
         ' Always returns 5, whatever the inputs.
         KSD = 5
