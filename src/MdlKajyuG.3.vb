@@ -332,7 +332,7 @@ Partial Module MdlKajyuG
             PrintLine(PdtFNo, "$0  " & "L4.pfm")
             PrintLine(PdtFNo, "01         " & "動水圧 Pdw")
             PrintLine(PdtFNo, "02          " & "pdw = 7/8･k･γw･√(H･y)")
-            PrintLine(PdtFNo, "03          k = " & gDoS & ", γw = " & TTJ(5) & "(kN/m$U3$Z), H = " & (Ji.XWL - gDoH) & "(m), y:各検討箇所")
+            PrintLine(PdtFNo, "03          k = " & gDoS & ", γw = " & TTJ(5) & "(kN/m$U3$Z), H = " & (H(0).XWL - gDoH) & "(m), y:各検討箇所")
             PdwNo = 0
             For i = 0 To 4
                 ' Only segments that start from zero (triangle) or strictly increase (trapezoid)
@@ -380,6 +380,7 @@ Partial Module MdlKajyuG
             End If
         End If
 
+        If OutSw < 0 And DoJogen_Pdw_S > 0.0001 Then Pdox_ = Pdox_ - DoJogen_Pdw_S
         ' Each component is weighted by its dp factor. When 設計Sw is not 1 all factors are 1.0, so
         ' pdo is a plain sum.
         pdo = Marume.funMarume(dp(0) * pd1 + dp(1) * pdwz + dp(4) * Pdox_, Keta, 0)
@@ -413,6 +414,7 @@ Partial Module MdlKajyuG
             U(71) = Marume.funMarume(d(0).Btm * dp(0) + S(0).Btm * dp(1) + Ji.Btm * dp(4), Keta, 0)
             U(70) = Marume.funMarume(2 * pdo / U(9) - U(71), Keta, 0)
         End If
+        If OutSw < 0 And U(70) < 0.0001 Then U(70) = 0
 
         If OutSw >= 0 Then
             PrintLine(PdtFNo, "$0  " & "L4.pfm")
