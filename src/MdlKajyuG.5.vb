@@ -286,7 +286,7 @@ Partial Module MdlKajyuG
 
                                 L = 1
                                 Call M補正2Dash(A1X(Wfi, Wfj, Buzai), A1X(Wfi, 1, Buzai))
-                                Call MoCsvOut_Futuriai(MHosei.Ttl(I) & "－静穏時", A1X(Wfi, Wfj, Buzai), A1X(Mpi, Mpj, Buzai), 2)
+                                Call MoCsvOut_Futuriai(MHosei.Ttl(I) & "－静穏時", A1X(Wfi, Wfj, Buzai), A1X(Mpi, Mpj, Buzai), 1)
                             Else
                                 '補正無し
                                 Dim Ip As Integer
@@ -728,11 +728,12 @@ Partial Module MdlKajyuG
                                 PrintLine(Wf, "$0  L2.pfm")
                                 PrintLine(Wf, "01" & "  " & "▼" & MHosei.Ttl(I))
                                 'ｃｌｅｓｅ
-                                If I = 0 Then
+                                If I = 1 Then
                                     Ip = 0
                                     A1Y(Wfi, Wfj, Buzai).Clone(A1Y(0, 0, Buzai))
                                     A1Y(Mpi, Mpj, Buzai).Clone(A1Y(1, 0, Buzai))
                                 ElseIf I = 3 Then
+                                    Ip = 2
                                     A1Y(Wfi, Wfj, Buzai).Clone(A1Y(0, 1, Buzai))
                                     A1Y(Mpi, Mpj, Buzai).Clone(A1Y(2, 0, Buzai))
                                 End If
@@ -759,11 +760,12 @@ Partial Module MdlKajyuG
                                 PrintLine(Wf, "$0  L2.pfm")
                                 PrintLine(Wf, "01" & "  " & "▼" & MHosei.Ttl(I))
                                 'ｃｌｅｓｅ
-                                If I = 0 Then
+                                If I = 1 Then
                                     Ip = 0
                                     A1Y(Wfi, Wfj, Buzai).Clone(A1Y(0, 0, Buzai))
                                     A1Y(Mpi, Mpj, Buzai).Clone(A1Y(1, 0, Buzai))
                                 ElseIf I = 3 Then
+                                    Ip = 2
                                     A1Y(Wfi, Wfj, Buzai).Clone(A1Y(0, 1, Buzai))
                                     A1Y(Mpi, Mpj, Buzai).Clone(A1Y(2, 0, Buzai))
                                 End If
