@@ -246,6 +246,7 @@ Module MdlKajyuK
         GP(19) = U(71)
         SSK(1).U(i2).PU = U(70)
         SSK(1).U(i2).PS = U(71)
+        SSK(1).U(i2).Z = "完成後内から"
 
         If CHakou(0, i2) < 0.0001 Then
             Call SKZ(fno, d(0).Top, d(0).Btm, S(0).Btm, S2(0).Btm, ΔS(0).Btm, U(70), U(71), 0, 0, U(9), 12, XWL, 0, i2, 0.0)
@@ -593,7 +594,7 @@ Module MdlKajyuK
         For i = 0 To 3
             For j = 0 To 2
                 gBTKISEI(i, j).ini()
-                gBTKISEI(i, j).Clone(gTKI0)
+                gBTKISEI(i, j).Clone(gBKI0)
             Next
         Next
 
