@@ -541,9 +541,12 @@ Module MdlPltZu
                     End If
                 Next
                 ' This is the closing piece, from the end of the last slit to g底全(1). If no row
-                ' has slits, xx and yy still hold the end of the overall width chain, and the
-                ' piece starts there.
-                xx0 = xx : yy0 = yy
+                ' has slits, the piece starts at 0 on the x = 0 edge and runs the full length.
+                If SokuId = 0 Then
+                    xx0 = 0 : yy0 = 0
+                Else
+                    xx0 = xx : yy0 = yy
+                End If
                 xx = xx0 : yy = g底全(1)
                 Call KzToPlt(xx0, yy0, ax, ay, ZuIndex)
                 Call KzToPlt(xx, yy, bx, by, ZuIndex)
