@@ -7,6 +7,7 @@ Module MdlSlitKajyu
         FileOpen(PdtFno, HensuIO.APP_PATH & "\K25荷重Slit.pdt", OpenMode.Output)
 
         SlitKajyu浮遊時(PdtFno)
+        FileClose(PdtFno)
 
         SlitKajyuMain = 0
     End Function
@@ -89,7 +90,7 @@ Module MdlSlitKajyu
         End If
 
         ''高さの高い順に並べ替え
-        For k = 8 To 0 Step -1
+        For k = 9 To 0 Step -1
             ' Sorts descending by height, carrying each pressure with its height, so unused slots
             ' at -990 or below sink to the end.
             For i = 0 To k - 1
