@@ -59,6 +59,7 @@ Partial Module MdlZuSoku
         Dim FNo As Integer
         FNo = FreeFile()
         FileOpen(FNo, APP_PATH & "\" & FileName, OpenMode.Output)
+        Try
 
         PrintLine(FNo, FileName & "  β版")
         PrintLine(FNo, "46 20")
@@ -1016,7 +1017,7 @@ Partial Module MdlZuSoku
         PrintLine(FNo, "L " & Format(Px, "0") & Sp1 & Format(Py, "0") & Sp1 & Format(Px_S, "0") & Sp1 & Format(Py_S, "0") & " 0 1")
 
         If RNumA = 1 Then
-            Px = XS
+            Px = XS + It + ir + Hs
             Py = YS
             Px_S = XS + It + ir + Hs
             Py_S = YS + Max(ip, iq)
@@ -1509,7 +1510,9 @@ Partial Module MdlZuSoku
             Call DrawSunpo_pzk(FNo, Px, Py, Px_S, Py_S, iq1, "", ir4, gb, FGS, 1, 0, 2, 0, 0, 0, 0, 0)
         End If
 
-        FileClose(FNo)
+        Finally
+            FileClose(FNo)
+        End Try
 
         ' The return value is always 0, whatever was drawn.
         SDZ_Syogeki = 0
