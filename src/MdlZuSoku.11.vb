@@ -1009,7 +1009,7 @@ Partial Module MdlZuSoku
         ' / 2 strip, with its own corner cut, the lines at ym12s and ym12s - ym6s2, and break
         ' marks.
         If RNumA = 1 Then
-            LX = DKL
+            LX = DKL + ym6s + ym2s + ym7s
             ToY = DKT
             ToX = DKL + ym6s + ym2s + ym7s
             TeN = DKT + Math.Max(ym4s, ym4sP)
