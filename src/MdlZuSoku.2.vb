@@ -266,9 +266,9 @@ Partial Module MdlZuSoku
             Zy = (0 + BY) * KonKa
             Zx2 = (2200 + BX) * KonKa
             Zy2 = (1500 + BY) * KonKa
+            Call PrintLine(TFN, "Q " & Format(zx, "0") & M_St & Format(Zy, "0") & M_St _
+            & Format(Zx2, "0") & M_St & Format(Zy2, "0") & " 0 1")
         End If
-        Call PrintLine(TFN, "Q " & Format(zx, "0") & M_St & Format(Zy, "0") & M_St _
-        & Format(Zx2, "0") & M_St & Format(Zy2, "0") & " 0 1")
 
         ' KetaKSw = 2 prints levels to two decimals. Any other value prints three.
         If mdl変数IO設計条件外力.KetaKSw = 2 Then
