@@ -164,7 +164,7 @@ Partial Module MdlZuSoku
             '目地以降を描画    'L型桁断面対応
             If (Hensu寸法潮位.RNumA = 1) Then
                 '肩上端            (0,1)-(2,1)
-                L1 = sw : H1 = sh : L2 = sw + Mae + ih + Kou : H2 = sh + Math.Max(iJotanTei, iYoJotanTei)
+                L1 = sw + Mae + ih + Kou : H1 = sh : L2 = sw + Mae + ih + Kou : H2 = sh + Math.Max(iJotanTei, iYoJotanTei)
                 PrintLine(KFN, "L " & Format(L1, "0") & Kpow & Format(H1, "0") & Kpow & Format(L2, "0") & Kpow & Format(H2, "0") & " 0 1")
                 '底面線(上肩下部まで)
                 L1 = sw : H1 = sh + Math.Max(iJotanTei, iYoJotanTei) : L2 = sw + Mae + ih + Kou : H2 = sh + Math.Max(iJotanTei, iYoJotanTei)
