@@ -476,7 +476,7 @@ Partial Module MdlZuSoku
         Xs = X1s + Bmae + RSzBk : Ys = YNull : Xe = X1s + Bmae + RSzBk + Bkoub : Ye = YNull
         PrintLine(K_Num, "L " & Format(Xs, "0") & Sp & Format(Ys, "0") & Sp & Format(Xe, "0") & Sp & Format(Ye, "0") & " 0 1")
         If RNumA = 1 Then '[KOU]のときは杭長を入力している。
-            Xs = X1s : Ys = YNull : Xe = X1s + Bmae + RSzBk + Bkoub : Ye = YNull + Math.Max(WHK, WHY)
+            Xs = X1s + Bmae + RSzBk + Bkoub : Ys = YNull : Xe = X1s + Bmae + RSzBk + Bkoub : Ye = YNull + Math.Max(WHK, WHY)
             PrintLine(K_Num, "L " & Format(Xs, "0") & Sp & Format(Ys, "0") & Sp & Format(Xe, "0") & Sp & Format(Ye, "0") & " 0 1")
             Xs = X1s : Ys = YNull + Math.Max(WHK, WHY) : Xe = X1s + Bmae + RSzBk + Bkoub : Ye = YNull + Math.Max(WHK, WHY)
             PrintLine(K_Num, "L " & Format(Xs, "0") & Sp & Format(Ys, "0") & Sp & Format(Xe, "0") & Sp & Format(Ye, "0") & " 0 1")
@@ -552,7 +552,7 @@ Partial Module MdlZuSoku
             End If
             Xs = Xe : Ys = Ye : Xe = Xs - WSOKU : Ye = Ys + WSOKU
             PrintLine(K_Num, "L " & Format(Xs, "0") & Sp & Format(Ys, "0") & Sp & Format(Xe, "0") & Sp & Format(Ye, "0") & " 0 1")
-            Xs = X1s : Ys = Ys : Xe = X1s + WSOKU : Ye = Ys
+            Xs = X1s : Ys = Ye : Xe = X1s + WSOKU : Ye = Ys
             PrintLine(K_Num, "L " & Format(Xs, "0") & Sp & Format(Ys, "0") & Sp & Format(Xe, "0") & Sp & Format(Ye, "0") & " 0 1")
         End If
         '----------------------------------------
