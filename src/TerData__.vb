@@ -284,7 +284,7 @@ SkipB09:
         'テストデータ書き込み
 
 
-        WriteLine(wFNPdt)
+        WriteLine(wFNumW)
         Write(wFNumW, "部材")
         Write(wFNumW, "箇所")
         Write(wFNumW, "M")
@@ -647,7 +647,7 @@ SkipB09:
         j = 1
         Do While j <= 3
             For K = 1 To MomentVN + 1
-                Write(wFNumW, "法直隔壁(横隔壁)鉛直")
+                Write(wFNumW, "法平隔壁鉛直")
                 Write(wFNumW, wPointName(j) & "-" & CStr(K))
                 Write(wFNumW, Format_DP(8, KetaMSw, GB2(K, j, L1, RF, KanSw)))
                 Write(wFNumW, Format_DP(8, 3, N7(K, j, L1, KanSw)))
@@ -660,7 +660,7 @@ SkipB09:
         L1 = 45 '隔壁
         For K = 1 To MomentVN + 1
             For j = 3 To 1 Step -1
-                Write(wFNumW, "法直隔壁(横隔壁)水平")
+                Write(wFNumW, "法平隔壁水平")
                 Write(wFNumW, wPointName(j) & "-" & CStr(K))
                 Write(wFNumW, Format_DP(8, KetaMSw, GB2(K, j, L1, RF, KanSw)))
                 Write(wFNumW, Format_DP(8, 3, N7(K, j, L1, KanSw)))
@@ -970,6 +970,9 @@ SkipB09:
                 Tau = Marume.funMarume(Vd / (1000 * jd * dd), 0.01, 0) 'Vは常にプラスで考える
 
                 Dim Vc, VB, Ab As Double
+                Vc = Marume.funMarume(0.5 * gKOK(3) * 1000 * jd * dd, 0.001, 0)
+                VB = Marume.funMarume(Vd - Vc, 0.001, 0)
+                If VB < 0 Then VB = 0
                 S = Hokyou(K).S
                 αs = Hokyou(K).αs
                 Ab = Get_Ab(Vd, dd, jd, S, αs)
