@@ -219,7 +219,7 @@ Partial Public Class frm不等沈下
 
 			XL1 = XL01 + SS(0) + Lltu + LT10
 			YL1 = YL01
-			XL2 = XL1 + Lltu
+			XL2 = XL1 + LLHT0
 			YL2 = YL1
 			PrintLine(FNumOfs, "L " & Format(XL1, "0") & sp & Format(YL1, "0") & sp & Format(XL2, "0") & sp & Format(YL2, "0") & " 0 1")
 
@@ -669,9 +669,9 @@ Partial Public Class frm不等沈下
 		PrintLine(FNumOfs, "Y " & Format(XL1, "0") & sp & Format(YL1, "0") & sp & Format(XL2, "0") & sp & Format(YL2, "0") & sp & Format(-25 * MAG, "0") & sp & Format(50 * MAG, "0") & " 1")
 
 		XL1 = CInt(yy + FB.Ao中 * Ao * MAG + 200 * MAG - 50 * MAG)
-		YL1 = CInt(YL01 + LWD(1) / 2 / 2 + (Len(Format(FB.D1(2) / 2, "0")) / 2 * (mojioo / 2)))
+		YL1 = CInt(YL01 + LWD(1) / 2 / 2 + (Len(Format(FB.D1(1) / 2, "0")) / 2 * (mojioo / 2)))
 		PrintLine(FNumOfs, "K " & Format(XL1, "0") & sp & Format(YL1, "0") & sp & Format(mojioo, "0") & sp & Format(mojioo, "0") & " 90 3")
-		PrintLine(FNumOfs, Format(FB.D1(2) / 2, "0"))
+		PrintLine(FNumOfs, Format(FB.D1(1) / 2, "0"))
 
 		XL1 = yy
 		YL1 = CInt(YL01 + FB.YT / 100 * scale * MAG)
@@ -686,7 +686,7 @@ Partial Public Class frm不等沈下
 		PrintLine(FNumOfs, "Y " & Format(XL1, "0") & sp & Format(YL1, "0") & sp & Format(XL2, "0") & sp & Format(YL2, "0") & sp & Format(25 * MAG, "0") & sp & Format(50 * MAG, "0") & " 2")
 
 		XL1 = CInt(yy + FB.Ao中 * Ao * MAG + 200 * MAG - 50 * MAG)
-		YL1 = CInt(YL01 + (FB.YT + FB.D1(1)) / 100 / 2 * scale * MAG + (Len(Format(FB.YT - FB.D1(1) / 2, "0")) / 2 * (mojioo / 2)))
+		YL1 = CInt(YL01 + (FB.YT + FB.D1(1) / 2) / 100 / 2 * scale * MAG + (Len(Format(FB.YT - FB.D1(1) / 2, "0")) / 2 * (mojioo / 2)))
 		PrintLine(FNumOfs, "K " & Format(XL1, "0") & sp & Format(YL1, "0") & sp & Format(mojioo, "0") & sp & Format(mojioo, "0") & " 90 3")
 		PrintLine(FNumOfs, Format(FB.YT - FB.D1(1) / 2, "0"))
 
