@@ -69,6 +69,8 @@ Partial Public Class frm不等沈下
 
             End Using
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            FutouWrite = -1
         End Try
     End Function
 #End Region

@@ -4,7 +4,7 @@ Partial Public Class frm不等沈下
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         GetValueFutou()
         Get_FGrid(Hensu不等沈下.FB.DN, Me.AeC_GRID不等沈下)
-        FutouWrite(APP_PATH + "/DataFileB.FTW")
+        If FutouWrite(APP_PATH + "/DataFileB.FTW") = -1 Then Exit Sub
 
         If (IO.File比較(APP_PATH + "/DataFileA.FTW", APP_PATH + "/DataFileB.FTW")) = 1 Then  '戻り値 0:ファイル内容は一致 1:ファイル内容は不一致
             If MsgBox("データは更新されています。保存しますか？", vbQuestion + vbOKCancel + vbAbortRetryIgnore + vbCritical, "保存確認") = vbYes Then
