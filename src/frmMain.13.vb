@@ -60,8 +60,8 @@ Partial Public Class frmMain
         '踵中抜き
         If Hensu寸法潮位.gAtu.Futype(0, 1) = 1 Then
             If Abs(Hensu寸法潮位.gAtu.FuSen(0, 1) - Hensu寸法潮位.gAtu.FuTuke(0, 1)) < 0.001 Then
-                Call KzToGz(Hensu寸法潮位.g底全(0) - Hensu寸法潮位.gAtu.FuHaba(0, 1) + Hensu寸法潮位.gAtu.FuHanti(0, 0), 0, x2, y2, ZuIndex)
-                Call KzToGz(Hensu寸法潮位.g底全(0) - Hensu寸法潮位.gAtu.FuHaba(0, 1) + Hensu寸法潮位.gAtu.FuHanti(0, 0), Hensu寸法潮位.g底全(1), x1, y1, ZuIndex)
+                Call KzToGz(Hensu寸法潮位.g底全(0) - Hensu寸法潮位.gAtu.FuHaba(0, 1) + Hensu寸法潮位.gAtu.FuHanti(0, 1), 0, x2, y2, ZuIndex)
+                Call KzToGz(Hensu寸法潮位.g底全(0) - Hensu寸法潮位.gAtu.FuHaba(0, 1) + Hensu寸法潮位.gAtu.FuHanti(0, 1), Hensu寸法潮位.g底全(1), x1, y1, ZuIndex)
                 graph.DrawLine(Pn, x2, y2, x1, y1)
             End If
         End If
