@@ -581,6 +581,7 @@ Partial Public Class frmMain
         ' LineInput takes the rest of that line. The first value goes into OPT_Work and is not
         ' used further.
         FileOpen(FileNo, TxtKOptFile, OpenMode.Input, OpenAccess.Default)
+        Try
         '***************************************************************************************************
         '   No.001  V9.1    底面反力度追加
         Input(FileNo, OPT_Work)                                             '   H28.11.11
@@ -597,13 +598,16 @@ Partial Public Class frmMain
         ' The message box appears before the file is closed.
         MsgBox(Msgstr, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Nothing)
 
+        Finally
         FileClose(FileNo)
+        End Try
     End Sub
 
     Private Sub TxtHWL_GotFocus(sender As Object, e As EventArgs) Handles TxtKissui.GotFocus, TxtRWL_X.GotFocus, TxtRWL_L.GotFocus, TxtRWL_H.GotFocus, TxtLWL.GotFocus, TxtInsideWL.GotFocus, TxtHWL.GotFocus, TxtXWL.GotFocus, txtXWLName.GotFocus
 
         ' HWL, LWL, the inside water level and TxtKissui each have their own picture. TxtXWL and
         ' txtXWLName share one picture, and the three RWL fields share another.
+        Dim oldGazou As Image = PicWL.BackgroundImage
         If sender.name = TxtHWL.Name Then           '高水位
             Dim gazou As Image
             ' Image.FromFile throws if the file under APP_PATH\Material is missing, and it keeps
@@ -640,6 +644,7 @@ Partial Public Class frmMain
             PicWL.BackgroundImageLayout = ImageLayout.Center
 
         End If
+        If oldGazou IsNot Nothing AndAlso oldGazou IsNot PicWL.BackgroundImage Then oldGazou.Dispose()
 
     End Sub
 
