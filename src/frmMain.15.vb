@@ -178,7 +178,7 @@ Partial Public Class frmMain
                 WStr += "フーチング下側かぶりが未入力です:【堤体寸法】－【寸法(1)】" & vbCrLf
             End If
 
-            If Hensu寸法潮位.gKaburi.FuDn < 0.001 Then
+            If Hensu寸法潮位.gKaburi.FuUp < 0.001 Then
                 WStr += "フーチング上側かぶりが未入力です:【堤体寸法】－【寸法(1)】" & vbCrLf
             End If
             Dim Side As Integer
@@ -369,10 +369,10 @@ Partial Public Class frmMain
         Call SetComboSub(Combo下限, 0)
 
         If KSw = 1 Then
-            If mdl変数IO設計条件外力.KMax > 10 Then
+            If mdl変数IO設計条件外力.KMax > 9 Then
                 mdl変数IO設計条件外力.KMax = 9
             End If
-            If mdl変数IO設計条件外力.KMin > 10 Then
+            If mdl変数IO設計条件外力.KMin > 9 Then
                 mdl変数IO設計条件外力.KMin = 9
             End If
         End If
