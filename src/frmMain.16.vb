@@ -559,10 +559,10 @@ Partial Public Class frmMain
             TxtYoPTeiNai12.Enabled = False
             TxtYoPTeiNai13.Enabled = False
             TxtYoPTeiNai14.Enabled = False
-            txtHYYo2_0.Enabled = True
-            txtHTYo2_0.Enabled = True
-            txtHYYo2_1.Enabled = True
-            txtHTYo2_1.Enabled = True
+            txtHYYo2_0.Enabled = False
+            txtHTYo2_0.Enabled = False
+            txtHYYo2_1.Enabled = False
+            txtHTYo2_1.Enabled = False
 
         End If
     End Sub
