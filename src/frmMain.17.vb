@@ -50,7 +50,9 @@ Partial Public Class frmMain
                 proc.Close()
                 proc.Dispose()
             ElseIf proc.ExitCode = 259 Then
-                'なにもしない
+                'プロセスの解放のみ行う
+                proc.Close()
+                proc.Dispose()
             ElseIf proc.ExitCode = 3 Then
                 'アップデートファイルが無い場合でも
                 'Appを抜けてくるので
