@@ -2024,11 +2024,11 @@ Partial Public Class frmMain
             GetValue = 1
         End If
 
-        ' VB's Or does not short-circuit, so CInt runs even when CKSw = 0. TxtSlitN must therefore
-        ' hold text CInt accepts; a blank or non-numeric entry throws InvalidCastException. CInt
-        ' rounds half to even, so "2.5" compares as 2.
-        If SlitCom.N = CInt(TxtSlitN.Text) Or CKSw = 0 Then
-            SlitCom.N = TxtSlitN.Text
+        ' VB's Or does not short-circuit, so CInt runs even when CKSw = 0. The text is read
+        ' through Val, so a blank or non-numeric entry counts as 0. CInt rounds half to even, so
+        ' "2.5" compares as 2.
+        If SlitCom.N = CInt(Val(TxtSlitN.Text)) Or CKSw = 0 Then
+            SlitCom.N = CInt(Val(TxtSlitN.Text))
         Else
             GetValue = 1
         End If
