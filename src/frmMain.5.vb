@@ -46,7 +46,7 @@ Partial Public Class frmMain
     Private Sub 開くOToolStripMenuItem_Click(sender As Object, e As EventArgs) _
             Handles 開くToolStripMenuItem.Click, 開くToolStripButton.Click
 
-        ' 開く asks to save in the same way as 新規作成. 旧データを開く has no such prompt.
+        ' 開く asks to save in the same way as 新規作成. 旧データを開く asks in the same way.
         If SP_MODE = -1 Then
         Else
             '保存確認処理(キャンセルなら終了)
@@ -80,6 +80,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub 旧データを開くToolStripMenuItem_Click(sender As Object, e As EventArgs) _
             Handles 旧データを開くToolStripMenuItem.Click
+
+        If SP_MODE = -1 Then
+        Else
+            '保存確認処理(キャンセルなら終了)
+            If IO.SaveCheck() = MsgBoxResult.Cancel Then Exit Sub
+        End If
 
         'オープン(キャンセルなら終了)
         If IO.DFile_Open(1, 1, "") <> 0 Then Exit Sub
