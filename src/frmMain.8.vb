@@ -207,6 +207,8 @@ Partial Public Class frmMain
                 sf.Alignment = System.Drawing.StringAlignment.Center
                 sf.LineAlignment = System.Drawing.StringAlignment.Center
                 e.Graphics.DrawString(buf, fnt, System.Drawing.Brushes.Magenta, (Sx + 0.5 * r), Sy + 0.5 * r, sf)
+                sf.Dispose()
+                fnt.Dispose()
                 ' The captions are cleared and set again in every cell, so their final text
                 ' depends only on the radio buttons; both stay blank unless RadioBou and Radio堤頭函
                 ' are both checked.
@@ -266,7 +268,8 @@ Partial Public Class frmMain
         Dim i As Integer, j As Integer
         For i = 0 To Grid.ColumnCount - 1
             SlitPar(i).N = Val(Grid.Rows(0).Cells(i).Value)
-            ' N must be at most 6, since the grid has only 13 rows and slit s reads rows up to
+            If SlitPar(i).N > 6 Then SlitPar(i).N = 6
+            ' N is cut to 6, since the grid has only 13 rows and slit s reads rows up to
             ' 2s+2. A blank or non-numeric count gives N = 0 and the chamber is skipped.
             For j = 0 To SlitPar(i).N - 1
                 SlitPar(i).Kankaku(j) = Grid.Rows(j * 2 + 1).Cells(i).Value
