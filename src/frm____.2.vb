@@ -34,7 +34,8 @@ Partial Public Class frm不等沈下
     End Sub
     Function FutouRead()
         ' The relative name resolves against the current working directory. The function returns
-        ' -1 only here; the first line of this file holds the design file path.
+        ' -1 when this file is missing or a file below cannot be read; the first line of this file
+        ' holds the design file path.
         If System.IO.File.Exists("DataPath.Dat") = False Then
             MsgBox("DataPath.Datを開けません。移動または削除されている可能性があります", MsgBoxStyle.Critical, "読み込みエラー")
             FutouRead = -1
@@ -49,7 +50,7 @@ Partial Public Class frm不等沈下
 
         End Try
         ' The path may be written in double quotes, so they are removed before use.
-        FB.FuFileR = FB.FuFileR.Trim(Chr(34))
+        FB.FuFileR = If(FB.FuFileR, "").Trim(Chr(34))
         ' For example, a design file named a.dat gives a results file named a.FTW in the same
         ' folder.
         FB.FuFileW = System.IO.Path.ChangeExtension(FB.FuFileR, ".FTW")
@@ -160,7 +161,9 @@ Partial Public Class frm不等沈下
                 FB.KMain.KOK(3) = CDbl(stArray(2))
             End Using
         Catch ex As Exception
-
+            MsgBox("設計ファイルを読み込めません。" & ex.Message, MsgBoxStyle.Critical, "読み込みエラー")
+            FutouRead = -1
+            Exit Function
         End Try
 
         Dim I As Integer
@@ -243,7 +246,8 @@ Partial Public Class frm不等沈下
                     End If
                 End Using
             Catch ex As Exception
-
+                MsgBox("計算結果ファイルを読み込めません。" & ex.Message, MsgBoxStyle.Critical, "読み込みエラー")
+                FutouRead = -1
             End Try
         Else
             FB.Flg2007 = 0
