@@ -67,10 +67,11 @@ Partial Public Class frm不等沈下
 
         ' ''ﾌｧｲﾙNO：１ F-1 説明.pfm ***** ***** *****
         Dim pn As Integer
-        ' The file is opened for Output, so each run replaces FT.pdt. Every Exit Sub below closes
-        ' pn first, and a new exit path must do the same.
+        ' The file is opened for Output, so each run replaces FT.pdt. The Finally at the end closes
+        ' pn on every way out, an exception included.
         pn = FreeFile()
         FileOpen(pn, APP_PATH & "/FT.pdt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        Try
 
         ' Lines starting with $ name a .pfm layout or a control mark. The two-digit codes that
         ' follow are keyed to that layout, so codes and order must change together.
@@ -969,11 +970,11 @@ Partial Public Class frm不等沈下
         Next i
 
         Dim CNo As Integer
-        ' A For loop that finishes without Exit For leaves i at -1. So both "no crossing" and
-        ' "crossing at row 0" end the run here. Rows DN-2 and DN-1 always have column 8 = 0, so
+        ' A For loop that finishes without Exit For leaves i at -1, so "no crossing" ends the
+        ' run here. Rows DN-2 and DN-1 always have column 8 = 0, so
         ' while column 7 is not negative a found CNo is at most DN-3, which keeps rows CNo+1 and
         ' CNo+2 inside the grid.
-        If i > 0 Then
+        If i >= 0 Then
             CNo = i
             Me.Lbli.Text = CStr(i)
         Else
@@ -1401,6 +1402,9 @@ Partial Public Class frm不等沈下
             MsgBox("計算終了(鉄筋断面NG)", MsgBoxStyle.Information)
 
         End If
+        Finally
+            FileClose(pn)
+        End Try
 
     End Sub
 
