@@ -404,7 +404,7 @@ LblUp30.DoubleClick, LblUp40.DoubleClick
                         Ksw = Return_KSw(Ksw, gKOK(1), N7(LR1 + 1, UD1 + 1, T_Sw, H_Sw), SikiiV)
                         Ksw = Return_KSw(Ksw, gKOK(2), B4(LR1 + 1, UD1 + 1, T_Sw, H_Sw), SikiiV)
                         If T_Sw >= 43 And T_Sw <= 46 Then
-                            If Not ((T_Sw = 44 Or T_Sw = 46) And (k + 1) <> 1 And NukeRSw = 1) Then
+                            If Not ((T_Sw = 44 Or T_Sw = 46) And (LR1 + 1) <> 1 And NukeRSw = 1) Then
                                 Ksw = Return_KSw(Ksw, gKOK(1), σst(T_Sw - 42), SikiiV)
                             End If
                         End If
@@ -421,7 +421,7 @@ LblUp30.DoubleClick, LblUp40.DoubleClick
                         Ksw = Return_KSw(Ksw, WL(T_Sw, H_Sw), WWW(LR1 + 1, UD1 + 1, T_Sw, H_Sw), SikiiV) 'Kursw WL
                         Ksw = Return_KSw(Ksw, 0.4 * FCK, GiGc(LR1 + 1, UD1 + 1, T_Sw, H_Sw), SikiiV)
                         If T_Sw >= 43 And T_Sw <= 46 Then
-                            If Not ((T_Sw = 44 Or T_Sw = 46) And (k + 1) <> 1 And NukeRSw = 1) Then
+                            If Not ((T_Sw = 44 Or T_Sw = 46) And (LR1 + 1) <> 1 And NukeRSw = 1) Then
                                 Ksw = Return_KSw(Ksw, 1, NukeR(T_Sw - 42).HNT, SikiiV)
                             End If
                         End If
