@@ -222,7 +222,7 @@ Partial Module MdlComM
 						If HekiSw = 0 Then
 							MoCsvOut(Ph, "側谷", A1(0), A1(0), Syu, 0)
 						Else
-							MoCsvOut(Ph, "側谷", A1(0), A1(0), Syu, 0)
+							MoCsvOut(Ph, "前谷", A1(0), A1(0), Syu, 0)
 						End If
 					End If
 				End If
@@ -447,6 +447,8 @@ Partial Module MdlComM
 					End If
 
 					MoCsvOut(Ph, "波" & HekiName, A1(0), MSaveY, Syu, 1)
+					PU = SSK(Syu).H1(HekiSw).PU
+					PS = SSK(Syu).H1(HekiSw).PS
 
 				End If
 
@@ -504,7 +506,7 @@ Partial Module MdlComM
 				End If
 		End Select
 
-		' PU and PS are the last values assigned. In case 2 they are the 外端 (H2) loads. For JyoFlg
+		' PU and PS are the last values assigned. In case 2 they are the 中央版 (H1) loads. For JyoFlg
 		' values with no branch they are 0, so the result is decided by KPFlg alone.
 		If Abs(PU) > 0.0001 Or Abs(PS) > 0.0001 Or KPFlg = 1 Then
 			Ret = 1
