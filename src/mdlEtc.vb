@@ -1434,6 +1434,9 @@ Module MdlEtc
 
                     Sendan(1, J + 1, 1).d_ = zX - (gKaburi.FuUp + PlusYフーチング上側)
                     Sendan(2, J + 1, 1).d_ = zX - (gKaburi.FuDn + PlusYフーチング下側)
+                    If (H3Sw And 32768) > 0 Then
+                        Sendan(2, J + 1, 1).d_ += MarumeKoF(J)
+                    End If
                 End If
 
             End If
@@ -1866,7 +1869,7 @@ Module MdlEtc
 
                 ZZW = gAtu.FuSen(0, L0)
 
-                ZTA(J, L0, 0, 0) = ZZW
+                ZTA(J, L0 + 1, 0, 0) = ZZW
             Next
         Next
 
@@ -2543,7 +2546,8 @@ LNext:
     Public Function RunkUp1(ByVal SKin As Integer, ByVal FKin As Integer, ByVal FR As String) As Integer
 
         If SKin >= Soe(KMax) And FKin >= Soe(KMax) Or (FR = "F" Or FR = "f") And SKin >= Soe(KMax) Then
-            RunkUp1 = -2
+            If (FR = "F" Or FR = "f") Then RunkUp1 = -2 Else RunkUp1 = -1
+            Exit Function
         End If
 
         Dim M As Integer
