@@ -339,7 +339,7 @@ Partial Module mdlZuTei
                     ' Entries are numbered from 00 and start at index 1. Slots that were never set
                     ' print as blank lines, so the count of lines stays fixed whether or not an XW
                     ' level name is set.
-                    For n = 1 To 15
+                    For n = 1 To 11
                         PrintLine(PdtFNo, Format(n - 1, "00") & "            " & strKanLabel2(n))
                     Next n
                 Else
