@@ -625,7 +625,7 @@ Partial Module mdlZuTei
 
         If Math.Abs(F1.Max) > 0.0001 Then
             PT0 = ""
-            If Math.Abs(F2.Min) > 0.0001 Then
+            If Math.Abs(F2.Max) > 0.0001 Then
                 PT0 = "その１"
             End If
 
