@@ -220,10 +220,9 @@ Partial Module mdlZuTei
             If KanSw = 0 Then
                 For i = 0 To RNumA - 1
 
-                    ' Room rows need both P1 and P2 above 0.0001 in magnitude, whereas footing
-                    ' rows below need only one of them. RoomName holds 8 names, so RNumA and RNum1
-                    ' must not exceed 8.
-                    If Math.Abs(g他外力法直底.P1(i)) > 0.0001 And Math.Abs(g他外力法直底.P2(i)) > 0.0001 Then
+                    ' Room rows need P1 or P2 above 0.0001 in magnitude, as footing rows below do.
+                    ' RoomName holds 8 names, so RNumA and RNum1 must not exceed 8.
+                    If Math.Abs(g他外力法直底.P1(i)) > 0.0001 Or Math.Abs(g他外力法直底.P2(i)) > 0.0001 Then
                         PrintLine(PdtFno, "$0  完底他.pfm")
                         PrintLine(PdtFno, "00  " & RoomName(i))
                         PrintLine(PdtFno, "01  " & Format_DP(8, KetaKSw, g他外力法直底.P1(i)))
@@ -252,7 +251,7 @@ Partial Module mdlZuTei
                 '平底
                 For i = 0 To RNum1 - 1
 
-                    If Math.Abs(g他外力法平底.P1(i)) > 0.0001 And Math.Abs(g他外力法平底.P2(i)) > 0.0001 Then
+                    If Math.Abs(g他外力法平底.P1(i)) > 0.0001 Or Math.Abs(g他外力法平底.P2(i)) > 0.0001 Then
                         PrintLine(PdtFno, "$0  完底他.pfm")
                         PrintLine(PdtFno, "00  " & RoomName(i))
                         PrintLine(PdtFno, "01  " & Format_DP(8, KetaKSw, g他外力法平底.P1(i)))
@@ -350,9 +349,9 @@ Partial Module mdlZuTei
         End If
 
 
-        ' gTKI08.Min is added with its sign, so a negative minimum moves the combined load diagram
-        ' up.
-        Y2 = CInt(Y2 + gTKI08.Min * PTHi * DP)   '海水圧を３条２項(4)ロとする。(下限値)
+        ' gTKI08.Min is added as a magnitude, so a negative minimum moves the combined load diagram
+        ' down.
+        Y2 = CInt(Y2 + Math.Abs(gTKI08.Min) * PTHi * DP)   '海水圧を３条２項(4)ロとする。(下限値)
 
         '主働側なし
 
@@ -362,9 +361,9 @@ Partial Module mdlZuTei
             底荷図(Index, "+", X2, Y2, DP, RRP, PTHi, gTKI08, "", " 合成荷重", "Ｗ'=Ｄ+Ｆ+Ｒ+Ｕ", "", KanSw)
         End If
 
-        ' The gap adds the combined load maximum and the design load minimum, so both diagrams
-        ' clear each other before the 400 unit spacing.
-        Y2 = CInt(Y2 + gTKI08.Max * PTHi * DP + gTKI09.Min * PTHi * DP + 400 * DP)  '地盤面の反力は微小分を許容無しとした 海岸
+        ' The gap adds the combined load maximum and the size of the design load minimum, so both
+        ' diagrams clear each other before the 400 unit spacing.
+        Y2 = CInt(Y2 + gTKI08.Max * PTHi * DP + Math.Abs(gTKI09.Min) * PTHi * DP + 400 * DP)  '地盤面の反力は微小分を許容無しとした 海岸
 
         底荷図(Index, "+", X2, Y2, DP, RRP, PTHi, gTKI09, "", " 設計荷重", "   Ｗ ", "", KanSw)
 
