@@ -273,9 +273,9 @@ Partial Module mdlZuTei
             PrintLine(PdtFN, "$0  L1.pfm")
             PrintLine(PdtFN, "00      " + mdl変数IO設計条件外力.g他外力Name)
             For i = 0 To RNumA - 1
-                ' A compartment is listed only when both P1 and P2 exceed 0.0001; a footing below
+                ' A compartment is listed when either P1 or P2 exceeds 0.0001; a footing below
                 ' is listed when either one does.
-                If Math.Abs(mdl変数IO設計条件外力.g他外力法直底.P1(i)) > 0.0001 And Math.Abs(mdl変数IO設計条件外力.g他外力法直底.P2(i)) > 0.0001 Then
+                If Math.Abs(mdl変数IO設計条件外力.g他外力法直底.P1(i)) > 0.0001 Or Math.Abs(mdl変数IO設計条件外力.g他外力法直底.P2(i)) > 0.0001 Then
                     PrintLine(PdtFN, "$0  完底他.pfm")
                     PrintLine(PdtFN, "00  " + kaStr(i))
                     PrintLine(PdtFN, "01  " + Format_DP(8, mdl変数IO設計条件外力.KetaKSw, mdl変数IO設計条件外力.g他外力法直底.P1(i)))
