@@ -118,7 +118,7 @@ Partial Module mdlZuTei
         PrintLine(PdtFNo, "07" & Space(2) & Format_DP(6, 2, TTJ(1)))
         PrintLine(PdtFNo, "10" & Space(2) & Format_DP(8, KetaKSw, Math.Abs(U(20))))
 
-        For I = 0 To RNumA - 1
+        For I = 0 To If(KanSw = 0, RNumA, RNum1) - 1
 
             PrintLine(PdtFNo, "$0" & Space(2) & "L1.pfm")
 
@@ -255,7 +255,7 @@ Partial Module mdlZuTei
 
         ' Rows 16, 17 and 18 of gHanB hold the reaction for H.W.L, L.W.L and gWL.XWL, following
         ' the same Sw Mod 4 rule as PTi.
-        If Sw Mod 4 = 0 Then
+        If Sw Mod 4 = 0 Or Sw Mod 4 = 3 Then
             J = 16
         ElseIf Sw Mod 4 = 1 Then
             J = 17
@@ -292,9 +292,9 @@ Partial Module mdlZuTei
 
                 For I = 0 To RNumA - 1
 
-                    ' A chamber row is printed only when both P1 and P2 are nonzero. The footing
-                    ' rows below need only one of them to be nonzero.
-                    If (Math.Abs(g他外力法直底.P1(I)) > 0.0001 And Math.Abs(g他外力法直底.P2(I)) > 0.0001) Then
+                    ' A chamber row is printed when P1 or P2 is nonzero, as the footing rows below
+                    ' are.
+                    If (Math.Abs(g他外力法直底.P1(I)) > 0.0001 Or Math.Abs(g他外力法直底.P2(I)) > 0.0001) Then
 
                         PrintLine(PdtFNo, "$0" & Space(2) & "完底他.pfm")
                         PrintLine(PdtFNo, "00" & Space(2) & MSG1(I))
@@ -343,7 +343,7 @@ Partial Module mdlZuTei
                 ' place of 法直.
                 For I = 0 To RNum1 - 1
 
-                    If (Math.Abs(g他外力法平底.P1(I)) > 0.0001 And Math.Abs(g他外力法平底.P2(I)) > 0.0001) Then
+                    If (Math.Abs(g他外力法平底.P1(I)) > 0.0001 Or Math.Abs(g他外力法平底.P2(I)) > 0.0001) Then
 
                         PrintLine(PdtFNo, "$0" & Space(2) & "完底他.pfm")
                         PrintLine(PdtFNo, "00" & Space(2) & MSG1(I))
