@@ -114,7 +114,11 @@ Partial Module mdlZuTei
             底荷図(FNo, "+", G200, G1000, G100, fspc, PTHi, gBTKI(21 + (Sw - 1) * 4), "", " 上向き", "設計荷重", WHead(2), KanSw)
         End If
 
-        G1000 = CInt(G1000 + Math.Abs(gPTKI(21 + (Sw - 1) * 4).Max) * PTHi * G100 + fDY)
+        If KanSw = 0 Then
+            G1000 = CInt(G1000 + Math.Abs(gPTKI(21 + (Sw - 1) * 4).Max) * PTHi * G100 + fDY)
+        Else
+            G1000 = CInt(G1000 + Math.Abs(gBTKI(21 + (Sw - 1) * 4).Max) * PTHi * G100 + fDY)
+        End If
         If KanSw = 0 Then
             If gPTKI(22 + (Sw - 1) * 4).Max > 0.0001 Then
                 底荷図(FNo, "+", G200, G1000, G100, fspc, PTHi, gPTKI(22 + (Sw - 1) * 4), "", " 上向き", "設計荷重", WHead(3), KanSw)
