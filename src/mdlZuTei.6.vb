@@ -195,7 +195,7 @@ Partial Module mdlZuTei
             If (F2p = 0) Then
                 TMax = f底全
             Else
-                TMax = xZ(TargeterH + 1, 0) + (xZ(TargeterH + 2, 1) - xZ(TargeterH + 2, 0)) / 2
+                TMax = xZ(TargeterH + 1, 0) + (xZ(TargeterH + 1, 1) - xZ(TargeterH + 1, 0)) / 2
             End If
         Else
             If (F2p = 0) Then
