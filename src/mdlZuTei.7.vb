@@ -277,7 +277,7 @@ Partial Module mdlZuTei
         End If
 
         ' Labels exist only for chambers 1 to 8. A higher chamber number gets an empty label.
-        Dim SCName(10) As String
+        Dim SCName(Math.Max(NMax, 10)) As String
         If KanSw = 0 Then
             SCName(1) = "A室"
             If NMax >= 2 Then SCName(2) = "B室"
