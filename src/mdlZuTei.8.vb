@@ -109,7 +109,7 @@ Partial Module mdlZuTei
                 End If
                 '-----------------------------------
                 x = GX + (TKI.Z(i).L(0)) * Hi * Bai
-                If i = 1 Or (i = 1 And gAtu.Futype(KanSw, 0) = 1) Or (i = NMAX + 1 And gAtu.Futype(KanSw, 1) = 1) Then x = GX + (TKI.Z(i).L(0)) * Hi * Bai + i1
+                If (i = 1 And gAtu.Futype(KanSw, 0) = 1) Or (i = NMAX + 1 And gAtu.Futype(KanSw, 1) = 1) Then x = GX + (TKI.Z(i).L(0)) * Hi * Bai + i1
                 y = GY - dD
                 ' A negative value's label goes to the other side of the baseline, past it by half
                 ' the text length times i1 plus dD. For -1.250 ("0.000" gives six characters) with
@@ -370,7 +370,7 @@ Partial Module mdlZuTei
                     PrintLine(PZKFNo, "K " & Format(x, "0") & SPC & Format(y, "0") & sTenD)
                     PrintLine(PZKFNo, Format(TKI.Z(i).P(1), PFMT))
                     If InStr(Mk, "S") Then
-                        y = GY - 10 * i1 / 2 - Math.Abs(TKI.Min) * PHi * Bai + dD
+                        y = GY - 10 * i1 / 2 - Math.Abs(TKI.Min) * PHi * Bai
                         If i = TKI.Flag2 Then y = GY + 10 * i1 / 2 + 16 * i1 / 2 + (Math.Abs((TKI.Z(i).P(1))) * PHi) * Bai
 
                         If g他外力Name <> "" Then y = y + i1
