@@ -153,7 +153,7 @@ Partial Module mdlZuTei
         PrintLine(PdtFNo, "10  " & Format_DP(8, KetaKSw, Math.Abs(U(20))))
 
         'Ver9.4.3 上フに対応
-        For k = 0 To RNumA - 1
+        For k = 0 To If(KanSw = 0, RNumA, RNum1) - 1
 
             PrintLine(PdtFNo, "$0  L1.pfm")
 
@@ -264,9 +264,9 @@ Partial Module mdlZuTei
             'Ver13.0.1 対応 他外力は合成荷重の後で計算する
             If KanSw = 0 Then
                 For k = 0 To RNumA - 1
-                    ' A chamber row appears only when both P1 and P2 exceed 0.0001. The footing
+                    ' A chamber row appears when either P1 or P2 exceeds 0.0001. The footing
                     ' rows below appear when either one does.
-                    If (Math.Abs(g他外力法直底.P1(k)) > 0.0001) And (Math.Abs(g他外力法直底.P2(k)) > 0.0001) Then
+                    If (Math.Abs(g他外力法直底.P1(k)) > 0.0001) Or (Math.Abs(g他外力法直底.P2(k)) > 0.0001) Then
                         'Ver9.4.3 中間対応
                         PrintLine(PdtFNo, "$0  完底他.pfm")
                         PrintLine(PdtFNo, "00  " & KNum(k))
@@ -305,7 +305,7 @@ Partial Module mdlZuTei
 
             Else
                 For k = 0 To RNum1 - 1
-                    If (Math.Abs(g他外力法平底.P1(k)) > 0.0001) And (Math.Abs(g他外力法平底.P2(k)) > 0.0001) Then
+                    If (Math.Abs(g他外力法平底.P1(k)) > 0.0001) Or (Math.Abs(g他外力法平底.P2(k)) > 0.0001) Then
                         PrintLine(PdtFNo, "$0  完底他.pfm")
                         PrintLine(PdtFNo, "00  " & KNum(k))
                         PrintLine(PdtFNo, "01  " & Format_DP(8, KetaKSw, g他外力法平底.P1(k)))
