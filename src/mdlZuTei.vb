@@ -301,9 +301,9 @@ Partial Module mdlZuTei
             PrintLine(PdtFN, "$0  L1.pfm")
             PrintLine(PdtFN, "00      " & g他外力Name)
             For ii = 0 To RNumA - 1
-                ' A compartment is listed only when both ends exceed 0.0001 in size, while a
-                ' footing below is listed when either end does.
-                If Math.Abs(g他外力法直底.P1(ii)) > 0.0001 And Math.Abs(g他外力法直底.P2(ii)) > 0.0001 Then
+                ' A compartment is listed when either end exceeds 0.0001 in size, as a footing
+                ' below is.
+                If Math.Abs(g他外力法直底.P1(ii)) > 0.0001 Or Math.Abs(g他外力法直底.P2(ii)) > 0.0001 Then
                     PrintLine(PdtFN, "$0  完底他.pfm")
                     PrintLine(PdtFN, "00  " & Koubetu(ii))
                     PrintLine(PdtFN, "01  " & Format_DP(8, KetaKSw, g他外力法直底.P1(ii)))
