@@ -122,6 +122,7 @@ Partial Module mdl疲労
                 End If
                 PrintLine(PdtFno, "09  " & Format_DP(6, 3, Ni1) & "×10$U" & Keta1 & "$Z")
             Else
+                FuniΣ = ""
                 PrintLine(PdtFno, "09    ----×10$U--$Z ")
             End If
             PrintLine(PdtFno, "10  " & FuniΣ)
@@ -255,6 +256,7 @@ Partial Module mdl疲労
                 End If
                 PrintLine(PdtFno, Format(i + 6, "00  ") & Format_DP(6, 3, HNi1) & "×10$U" & Keta & "$Z")
             Else
+                HNifu = "＞"
                 PrintLine(PdtFno, Format(i + 6, "00  ") & "  ----×10$U--$Z ")
             End If
             PrintLine(PdtFno, Format(i + 8, "00  ") & HNifu & "2.0×10$U6$Z")
