@@ -345,7 +345,7 @@ Partial Module mdl疲労
         For uk = 1 To 2
             ' log10 N = 10·(0.85(fcd - σp) - σr)/(0.85(fcd - σp)). For example fcd 20, σp 5 and σr
             ' 3 give 7.647, so N ≈ 4.4×10^7. σp equal to HFcd divides by zero.
-            C_Ni(uk) = E3 * (E1 * (HFcd - R_Sir(uk)) - R_SirD(uk)) / (E1 * (HFcd - R_Sir(uk)))
+            C_Ni(uk) = E3 * (E1 * (HFcd - Abs(R_Sir(uk))) - R_SirD(uk)) / (E1 * (HFcd - Abs(R_Sir(uk))))
             C_Ni(uk) = 10.0 ^ (C_Ni(uk))        '?a=-(E2*(B28-E15)-B41)/(E1*(B28-E15))
         Next
 
@@ -358,6 +358,8 @@ Partial Module mdl疲労
             ' divisor.
             If R_SirD(k) < 0.0000001 Then
                 C_Ni(k) = -1.0
+            ElseIf (R_Sir(k) / HFwd) > 1.0 Then
+                C_Ni(k) = 1.0
             Else
                 ' N = (190·10^α/σr·(1 - σp/HFwd)/Fyd)^(1/0.12), where α = 0.81 - 0.003·HFai. Here
                 ' σp keeps its sign.
