@@ -404,7 +404,7 @@ Partial Module mdl疲労
                 Next
 
                 TKITool(TKI0, gTKI09, 2, KanSw)
-                For D = 0 To Ni_M
+                For D = 0 To Ni_M + 1
                     HP2(2, 1, 3, D) = TKI0.Z(D).P(0)
                     HP2(2, 2, 3, D) = TKI0.Z(D).P(1)
                 Next
@@ -475,17 +475,17 @@ Partial Module mdl疲労
                         Next
                     Next
                 Next
-            Next
 
-            If BSw = 1 And LSw = 0 Then
-                HirouR(D).Ti = HirouR(D).Ci
-                HirouR(D).TJ = HirouR(D).CJ
-                HirouR(D).TK = HirouR(D).CK + 2
-            ElseIf BSw = 0 And LSw = 1 Then
-                HirouR(D).Ci = HirouR(D).Ti
-                HirouR(D).CJ = HirouR(D).TJ
-                HirouR(D).CK = HirouR(D).TK - 2
-            End If
+                If BSw = 1 And LSw = 0 Then
+                    HirouR(D).Ti = HirouR(D).Ci
+                    HirouR(D).TJ = HirouR(D).CJ
+                    HirouR(D).TK = HirouR(D).CK + 2
+                ElseIf BSw = 0 And LSw = 1 Then
+                    HirouR(D).Ci = HirouR(D).Ti
+                    HirouR(D).CJ = HirouR(D).TJ
+                    HirouR(D).CK = HirouR(D).TK - 2
+                End If
+            Next
 
             ' FuS..FuE is the range of footing sides present. Side 1 is the Futype(KanSw, 0)
             ' footing at slot 0, and side 2 is the Futype(KanSw, 1) footing at slot Ni_M + 1.
