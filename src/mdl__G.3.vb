@@ -212,7 +212,7 @@ Partial Module mdl照査G
 
                     MB = Marume.funMarume(H * (YKA - (Math.Pow(YKA, 2) - 4 * Gb3 * GiJi * u2 / H) ^ 0.5) / (2 * F), 1, 0)
 
-                    If MUd < MB Then
+                    If U1 < MB Then
                         U1 = MB
                     End If
                 End If
