@@ -42,7 +42,7 @@ Partial Module mdl照査G
                 gc = GmM.C(1)      '引張鉄筋
             Else
                 gs = GmM.t(2)      'スターラップ
-                gc = GmM.t(2)      'スターラップ
+                gc = GmM.C(2)      'スターラップ
             End If
 
             If i = 1 Then                                             'コンクリート（現況）
@@ -561,8 +561,8 @@ Partial Module mdl照査G
         If C2 < WWW(J, K, L, KanSw) / WL(L, KanSw) Then
             C2 = WWW(J, K, L, KanSw) / WL(L, KanSw)
         End If
-        If C2 < GiGc(J, K, L, KanSw) / 0.4# * FCK Then
-            C2 = GiGc(J, K, L, KanSw) / 0.4# * FCK
+        If C2 < GiGc(J, K, L, KanSw) / (0.4# * FCK) Then
+            C2 = GiGc(J, K, L, KanSw) / (0.4# * FCK)
         End If
         If L = 0 Then
             ' The stirrup case is weighed at 0.7, in line with Vcd07.
