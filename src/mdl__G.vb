@@ -739,7 +739,7 @@ Partial Module mdl照査G
 
             FileOpen(Kf, APP_PATH & "\K50疲労.pdt", OpenMode.Output)
             PrintLine(Kf, "安全性(疲労破壊)の検討")
-            PrintLine(Kf, DateTimeforPrn2("K5.pdt"))
+            PrintLine(Kf, DateTimeforPrn2("K50疲労.pdt"))
 
             ' 函Sw decides both the section title and whether the second Hirou_New call, with 1, is
             ' made.
