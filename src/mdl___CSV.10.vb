@@ -55,7 +55,7 @@ Partial Module mdl配筋図CSV
                     Dim YC As Integer = 0
                     Dim OCD As Integer = 0
                     If ENPtn = 1 Then
-                        YC = GetLYNum(Y_YS1, TPNo_Y1, TPNo_Y, 0)
+                        YC = GetLYNum(TPNo_YM, TPNo_Y1, TPNo_Y, 0)
                         wMX = x
                         ' At the top band the sets come from band MomentVN + 1 when its TKR value
                         ' is larger. TKR, HKK1, HKK2 and STA therefore need a MomentVN + 1 row.
@@ -273,7 +273,7 @@ Partial Module mdl配筋図CSV
                     If ENPtn = 0 Then
                         HC1 = 0
                     ElseIf ENPtn = 1 Then
-                        YC = GetLYNum(Y_YS1, TPNo_Y1, TPNo_Y, 0)
+                        YC = GetLYNum(TPNo_YM, TPNo_Y1, TPNo_Y, 0)
                         wMX = x
                         If x = MomentVN Then
                             If TKR(x, YC, LNo, 0) < TKR(x + 1, YC, LNo, 0) Then
