@@ -102,7 +102,7 @@ Partial Module mdl配筋図CSV
                 X1 = CInt((gTKI0.Z(x).L(0) + (gTKI0.Z(x).L(1) - gTKI0.Z(x).L(0)) / 2) * 1000)
                 If ENPtn = 1 Then '堤幹(上側)
                     ' 延伸処理
-                    LYNum = GetLYNum(y, LY1, LY2, 0)
+                    LYNum = GetLYNum(X1, LY1, LY2, 0)
                     R = GenY
                     ' At the top band, row MomentVN + 1 is used when its TKR is larger, so TKR,
                     ' HKK1, HKK2 and STA must accept index MomentVN + 1.
@@ -321,7 +321,7 @@ Partial Module mdl配筋図CSV
                     Flg = 0
                 ElseIf ENPtn = 1 Then '堤幹
                     ' 延伸処理
-                    LYNum = GetLYNum(y, LY1, LY2, 0)
+                    LYNum = GetLYNum(X1, LY1, LY2, 0)
                     R = GenY
                     If GenY = MomentVN AndAlso TKR(GenY, LYNum, LNo, 0) < TKR(GenY + 1, LYNum, LNo, 0) Then
                         R = MomentVN + 1
