@@ -101,6 +101,7 @@ Partial Module mdl配筋図CSV
                 ' 3438 in Integer.
                 If ENPtn = 1 Then
 
+                    J = BRK1
                     k = GetLYNum(J, BLayer1, BLayer2, 0)
 
                     JJz = Jp
@@ -369,6 +370,7 @@ Partial Module mdl配筋図CSV
                 ElseIf ENPtn = 1 Then
 
 
+                    J = BRK1
                     k = GetLYNum(J, BLayer1, BLayer2, 0)
 
                     JJz = Jp
