@@ -91,7 +91,7 @@ Partial Module mdl配筋図CSV
                     ' spacing left and the rightward pass half a spacing right, so no bar sits on
                     ' the centre itself.
                     If (ENPtn = 1) Then
-                        iBK0 = GetLXNumTei(j, dSX, dEX, 4)
+                        iBK0 = GetLXNumTei(iX, dSX, dEX, 4)
                         LNo1 = HKK1(iBK0, ix1, RNGENS, 0)
                         Kap1 = HKK2(iBK0, ix1, RNGENS, 0)
 
@@ -372,7 +372,7 @@ Partial Module mdl配筋図CSV
                     If (ENPtn = 0) Then
                         Chk = 0
                     ElseIf (ENPtn = 1) Then
-                        iBK0 = GetLXNumTei(j, dSX, dEX, 4)
+                        iBK0 = GetLXNumTei(iX, dSX, dEX, 4)
                         LNo1 = HKK1(iBK0, ix1, RNGENS, 0)
                         Kap1 = HKK2(iBK0, ix1, RNGENS, 0)
 
