@@ -84,7 +84,7 @@ Partial Module mdl配筋図CSV
                     Xps = CInt((gBKI0.Z(kk).L(0) + (gBKI0.Z(kk).L(1) - gBKI0.Z(kk).L(0)) / 2) * 1000)
 
                     If ENPtn = 1 Then
-                        SebanB = GetLYNum(Dist, X1, Y1, 1)
+                        SebanB = GetLYNum(Xps, X1, Y1, 1)
                         Nag1 = HKK1(ns, SebanB, LNo, 0)
                         Nag2 = HKK2(ns, SebanB, LNo, 0)
                         If Nag2 = 0 Then
@@ -384,7 +384,7 @@ Partial Module mdl配筋図CSV
                     If ENPtn = 0 Then
                         ShuuryouFlg = 0
                     ElseIf ENPtn = 1 Then
-                        SebanB = GetLYNum(Dist, X1, Y1, 1)
+                        SebanB = GetLYNum(Xps, X1, Y1, 1)
                         Nag1 = HKK1(ns2, SebanB, LNo, 0)
                         Nag2 = HKK2(ns2, SebanB, LNo, 0)
 
