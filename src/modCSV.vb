@@ -408,8 +408,8 @@ Partial Module mdl配筋図CSV
 
                 PrintLine(FNumCSV, BW1)
 
-                ' The upward run restarts from the midpoint; with ENPtn = 1 it starts half a step
-                ' above it, mirroring the downward run.
+                ' The upward run starts one step above a midpoint bar already drawn by the downward
+                ' run; with ENPtn = 1 it starts half a step above it, mirroring the downward run.
                 B99 = CInt((gBKI0.Z(SwB).L(0) + (gBKI0.Z(SwB).L(1) - gBKI0.Z(SwB).L(0)) / 2.0R) * 1000.0R)
                 If ENPtn <> 0 Then
                     If ENPtn = 1 Then
@@ -436,6 +436,18 @@ Partial Module mdl配筋図CSV
 
                 B075 = B99
                 SwH1 = 0
+                If ENPtn <> 1 And Not (B99 < Sum + TekPit * 10 / 2) Then
+                    Dim TekPitW As Double
+                    If B020 = 0 Then
+                        TekPitW = 1
+                    Else : TekPitW = 0.5
+                    End If
+                    If (HensuForm.STA(Sw1, URSw, Sw4, 0) And 2) = 2 Then '2軸
+                        TekPitW = TekPitW * 2
+                    End If
+                    B075 = B99 + TekPit * TekPitW * 10
+                    SwH1 = 1
+                End If
                 ' Stops half a nominal pitch before B074, which leaves room for the end bar that
                 ' only the last section draws.
                 Do Until B075 > B074 - TekPit * 10 / 2
