@@ -107,6 +107,31 @@ Public Class FutouTests
     End Sub
 
     <Fact>
+    Public Sub FutouWrite_writes_each_base_slab_room_with_its_bars()
+        Dim f = TestApp.Main()
+        Dim oldDir = TorveLio.FULL_DATA_PATH, oldName = TorveLio.SIMPLE_FILE_NAME
+        TestApp.EnterDesign(f)
+        TestApp.Calculate(f)
+        Dim dir = UseDocument()
+        Try
+            TorveLio.IO.FutouWrite()
+            Dim ftr = System.IO.File.ReadAllLines(System.IO.Path.Combine(dir, "能ケーソン.FTR"), SJIS).ToList()
+            ' Two rooms across the line, A and B; room A's bars lie in planes 51 to 54.
+            Dim a = ftr.IndexOf("""A室""")
+            Assert.True(a > 0)
+            Assert.Contains("""B室""", ftr)
+            Assert.DoesNotContain("""C室""", ftr)
+            Assert.Equal("""法線直角方向上側配筋用""", ftr(a + 1))
+            Dim bars = Enumerable.Range(1, 5).Select(Function(i) TorveLio.HKK1(i, 1, 51, 0)).ToArray()
+            Assert.True(bars.Sum() > 0)
+            Assert.Equal(bars, ftr(a + 4).Split(","c).Skip(2).Select(Function(v) CInt(v)).ToArray())
+        Finally
+            TorveLio.FULL_DATA_PATH = oldDir : TorveLio.SIMPLE_FILE_NAME = oldName
+            System.IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub File比較_tells_same_from_different_text()
         Dim a = System.IO.Path.GetTempFileName(), b = System.IO.Path.GetTempFileName()
         Try
