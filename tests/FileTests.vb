@@ -135,6 +135,21 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub 旧データ_puts_each_extra_self_weight_in_its_own_column()
+        TestApp.Main()
+        ' In DFileReadOld_2 (version 51) the 189th to 192nd fields are the two extra self-weights:
+        ' flag and value for the first, then for the second.
+        Dim fields = Enumerable.Repeat("0", 2140).ToArray()
+        For k = 11 To 53 : fields(k) = "1" : Next
+        fields(0) = """旧ケーソン"""
+        fields(188) = "1" : fields(189) = "1.5" : fields(190) = "1" : fields(191) = "2.5"
+        System.IO.File.WriteAllLines(Temp("extra.wks"), {"51"}.Concat(fields), Sjis)
+        DFileRead旧データ(Work & "/", "extra.wks")
+        Assert.Equal(1.5, Extra自重改(0, 0))
+        Assert.Equal(2.5, Extra自重改(7, 1))
+    End Sub
+
+    <Fact>
     Public Sub 最近使ったファイル_opens_the_file_of_the_item()
         Dim f = TestApp.Main()
         Dim a = SaveSample(f, "mru.kv2")
