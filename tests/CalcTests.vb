@@ -123,4 +123,18 @@ Public Class CalcTests
         mdl帳票1.帳票1()
         Assert.Contains("R.W.L(XWL旧)" & vbLf & "01     +0.100(m)", Read("K10設計条件.pdt"))
     End Sub
+
+    ''' <summary>The input checklist prints the breakwater's side-wall floating factor from SeiSui2, and the seismic coefficient once.</summary>
+    <Fact>
+    Public Sub Checklist_prints_the_side_wall_floating_factor()
+        TestApp.Main()
+        Hensu.Syokika()
+        mdl変数IO設計条件外力.設計Sw = 1 : mdl変数IO設計条件外力.係防Sw = 2
+        Bo.S.SeiSui2(0) = 1.2 : Bo.S.SeiSui2(1) = 0.9
+        WriteCheckSheet()
+        Dim check = Read("00_checkD.pdt")
+        Assert.Contains("00  ◎施工時静水圧－側壁(浮遊時)" & vbLf & "01   1.2( 0.9)", check)
+        Assert.Single(System.Text.RegularExpressions.Regex.Matches(check, "◎設計震度k"))
+        Hensu.Syokika()
+    End Sub
 End Class
