@@ -34,4 +34,15 @@ Public Class KhyoTests
         TorveLio.M帳票(0, -1, 4.0, 8.0, 0.0, 20.0, "")
         Assert.True(narrow < 0 AndAlso TorveLio.A1(0).V(1, 1).Mo(1) < narrow)
     End Sub
+
+    <Fact>
+    Public Sub Panel_at_the_last_table_ratio_takes_that_row()
+        LoadTable()
+        ' LX / LY = 3.0 is the four-fixed table's last ratio; 3.1 is clamped to it.
+        TorveLio.M帳票(0, -2, 9.3, 3.0, 10.0, 10.0, "")
+        Dim clamped = TorveLio.A1(0).V(1, 1).Hyo(1)
+        TorveLio.M帳票(0, -2, 9.0, 3.0, 10.0, 10.0, "")
+        Assert.NotEqual(0.0, clamped)
+        Assert.Equal(clamped, TorveLio.A1(0).V(1, 1).Hyo(1))
+    End Sub
 End Class
