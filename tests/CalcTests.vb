@@ -137,4 +137,13 @@ Public Class CalcTests
         Assert.Single(System.Text.RegularExpressions.Regex.Matches(check, "◎設計震度k"))
         Hensu.Syokika()
     End Sub
+
+    ''' <summary>自動配筋 steps a main bar that already has the 上限 size no further.</summary>
+    <Fact>
+    Public Sub Main_bar_at_the_upper_limit_is_not_raised()
+        TestApp.Main()
+        Hensu.Syokika()
+        mdl変数IO設計条件外力.KMax = 6
+        Assert.Equal(-2, MdlEtc.RunkUp1(mdl変数IO設計条件外力.Soe(6), 0, "F"))
+    End Sub
 End Class
