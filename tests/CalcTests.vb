@@ -146,4 +146,28 @@ Public Class CalcTests
         mdl変数IO設計条件外力.KMax = 6
         Assert.Equal(-2, MdlEtc.RunkUp1(mdl変数IO設計条件外力.Soe(6), 0, "F"))
     End Sub
+
+    ''' <summary>
+    ''' Tei換算, rule 2 (凸部分を近い方の作用点に振る): a middle peak nearer the P(1) end goes there, and
+    ''' the end of opposite sign is kept as its cantilever load in PE.
+    ''' </summary>
+    <Fact>
+    Public Sub Base_rule_2_keeps_the_opposite_end_in_PE()
+        TestApp.Main()
+        Hensu.Syokika()
+        Hensu寸法潮位.RNumA = 2
+        mdl変数IO設計条件外力.凸TSw = 2
+        ' P(0), P(1), and the PE slot that pairs with the end of opposite sign
+        For Each c In {New Double() {-3, 4, 0}, New Double() {4, -3, 1}}
+            Dim T As HensuC.TKIBody
+            T.ini()
+            With T.Z(1)
+                .P(0) = c(0) : .P(1) = c(1) : .P(2) = 10
+                .L(0) = 0 : .L(2) = 3 : .L(1) = 4
+            End With
+            MdlKajyuCom.Tei換算(T, 1, -1, 0)
+            Assert.Equal(10.0, T.Z(1).P(1))
+            Assert.Equal(-3.0, T.Z(1).PE(CInt(c(2))))
+        Next
+    End Sub
 End Class
