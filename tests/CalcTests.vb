@@ -170,4 +170,24 @@ Public Class CalcTests
             Assert.Equal(-3.0, T.Z(1).PE(CInt(c(2))))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Tei換算 with 底換算Sw = 1 takes the uniform base load from SanKen_Henkan: ends 4 and 10, middle
+    ''' 6 at 3 m of 5 m give areas 16 + 15 = 31, averaged over 5 m.
+    ''' </summary>
+    <Fact>
+    Public Sub Base_conversion_by_SanKen_Henkan_returns_its_uniform_load()
+        TestApp.Main()
+        Hensu.Syokika()
+        Hensu寸法潮位.RNumA = 2
+        mdl変数IO設計条件外力.底換算Sw = 1
+        Dim T As HensuC.TKIBody
+        T.ini()
+        With T.Z(1)
+            .P(0) = 4 : .P(1) = 10 : .P(2) = 6
+            .L(0) = 0 : .L(2) = 3 : .L(1) = 5
+        End With
+        MdlKajyuCom.Tei換算(T, 1, -1, 0)
+        Assert.Equal({6.2, 6.2}, {T.Z(1).P(0), T.Z(1).P(1)})
+    End Sub
 End Class
