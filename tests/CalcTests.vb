@@ -190,4 +190,45 @@ Public Class CalcTests
         MdlKajyuCom.Tei換算(T, 1, -1, 0)
         Assert.Equal({6.2, 6.2}, {T.Z(1).P(0), T.Z(1).P(1)})
     End Sub
+
+    ''' <summary>
+    ''' 帳票2Slit, wave pressure on slit columns with five gap values: each line load is the pressure
+    ''' times the acting width B/2 + l + B/2, which field 10 shows.
+    ''' </summary>
+    <Fact>
+    Public Sub Slit_wave_loads_use_the_acting_width()
+        TestApp.Main()
+        Hensu.Syokika()
+        mdl変数IO設計条件外力.SlitSw = 1
+        mdl変数IO設計条件外力.係防Sw = 2 : mdl変数IO設計条件外力.gkntFnl.Fu = 0
+        Hensu寸法潮位.RNum1 = 2
+        With Hensu寸法潮位.SlitPar(0)
+            .N = 6
+            For k = 0 To 5
+                .B(k) = 0.6
+                If k > 0 Then .Kankaku(k) = 0.9 + 0.1 * k
+                .BSoutai(k) = If(k = 0, 0.5, .BSoutai(k - 1) + .B(k - 1) + .Kankaku(k))
+            Next
+        End With
+        With Hensu寸法潮位.SlitPar(1)
+            .N = 1 : .B(0) = 0.6 : .BSoutai(0) = 9.0
+        End With
+        Hensu寸法潮位.g底全(1) = 10.0 : Hensu寸法潮位.gKJotan = 2.0 : Hensu寸法潮位.gUsedYJotan = 2.0 : Hensu寸法潮位.gKKatan = -10.0
+        Hensu寸法潮位.SlitCom.UpHariH = 6.0 : Hensu寸法潮位.SlitCom.DnHariH = 1.0
+        For lv = 0 To 2
+            With mdl変数IO設計条件外力.gH_SlitOshi(lv)
+                .Iti(0) = 8.0 : .P(0) = 0 : .Iti(1) = -12.0 : .P(1) = 20
+            End With
+        Next
+        MdlKajyuCom.帳票2Slit(0)
+        ' Each column page: 02 gap l, 04/06 pressures, 10 acting width, 11/12 line loads.
+        Dim pages = Text.RegularExpressions.Regex.Matches(Read("K21荷重Slit.pdt"), "(?m)^02 +(\S+)\n04 +(\S+)\n06 +(\S+)\n\n?10 +(\S+)\n11 +(\S+)\n12 +(\S+)$")
+        Assert.Equal(60, pages.Count)   ' 5 gaps x 3 water levels x 2 cases, wave and backwash
+        For Each m As Text.RegularExpressions.Match In pages
+            Dim v = Enumerable.Range(1, 6).Select(Function(k) CDbl(m.Groups(k).Value)).ToArray()
+            Assert.Equal(v(0) + 0.6, v(3), 3)
+            Assert.Equal(v(1) * v(3), v(4), 0.02)
+            Assert.Equal(v(2) * v(3), v(5), 0.02)
+        Next
+    End Sub
 End Class
