@@ -872,8 +872,8 @@ Partial Module MdlKajyuG
         ReDim KST(19), sKSTS(19)
 
         ' All 37 case and combination slots of both sections are reset before the base-slab part.
-        ' Slots 1-16 receive cases and 21-36 combinations. gBTKI is cloned from gBKI0, and both
-        ' SEI tables from gTKI0.
+        ' Slots 1-16 receive cases and 21-36 combinations. gBTKI and gBTKISEI are cloned from
+        ' gBKI0, gPTKI and gPTKISEI from gTKI0.
         For Count = 0 To 36
             gPTKI(Count).ini()
             gPTKI(Count).Clone(gTKI0)
@@ -894,7 +894,7 @@ Partial Module MdlKajyuG
         For Count = 0 To 3
             For m = 0 To 2
                 gBTKISEI(Count, m).ini()
-                gBTKISEI(Count, m).Clone(gTKI0)
+                gBTKISEI(Count, m).Clone(gBKI0)
             Next
         Next
 
