@@ -231,4 +231,28 @@ Public Class CalcTests
             Assert.Equal(v(2) * v(3), v(5), 0.02)
         Next
     End Sub
+
+    ''' <summary>HKC sorts the wave-pressure rows by height: all ten rows give the same load in either order.</summary>
+    <Fact>
+    Public Sub Wave_load_of_ten_rows_does_not_depend_on_their_order()
+        TestApp.Main()
+        Hensu.Syokika()
+        Hensu寸法潮位.gKJotan = 2.0 : Hensu寸法潮位.gKKatan = -12.0 : Hensu寸法潮位.gAtu.Tei = 0.6
+        Hensu寸法潮位.gYukoH.TateA = 13.7 : Hensu寸法潮位.gYukoH.TateB = 13.7 : Hensu寸法潮位.RSzA(0) = 4.0
+        mdl変数IO設計条件外力.gWL.InsideWL = 1.5 : mdl変数IO設計条件外力.gWL.HWL = 1.5
+        Dim load = Function(rows As IEnumerable(Of Integer)) As Double()
+                       Dim k = 0
+                       For Each r In rows   '高さ +1.0 から 1m おきに -8.0 まで、波圧 50 から 3 ずつ減る
+                           mdl変数IO設計条件外力.gH_Soku(0, 0).Iti(k) = 1.0 - r
+                           mdl変数IO設計条件外力.gH_Soku(0, 0).P(k) = 50 - 3 * r
+                           k += 1
+                       Next
+                       MdlKajyuCom.HKC(0, 0, -1, 0)
+                       Return {HensuForm.U(70), HensuForm.U(71)}
+                   End Function
+        Dim fromTop = load(Enumerable.Range(0, 10))
+        Dim fromBottom = load(Enumerable.Range(0, 10).Reverse())
+        Assert.True(fromTop(0) + fromTop(1) > 0)
+        Assert.Equal(fromTop, fromBottom)
+    End Sub
 End Class
