@@ -255,4 +255,28 @@ Public Class CalcTests
         Assert.True(fromTop(0) + fromTop(1) > 0)
         Assert.Equal(fromTop, fromBottom)
     End Sub
+
+    ''' <summary>
+    ''' KSD_Kai without report (as the bar-pull check calls it) deducts the dynamic water pressure
+    ''' above its limit level, as the reported run does.
+    ''' </summary>
+    <Fact>
+    Public Sub Silent_dynamic_water_load_deducts_above_the_limit_level()
+        TestApp.Main()
+        Hensu.Syokika()
+        Hensu寸法潮位.gKJotan = 2.0 : Hensu寸法潮位.gKKatan = -12.0 : Hensu寸法潮位.gAtu.Tei = 0.6
+        Hensu寸法潮位.gYukoH.TateA = 13.7 : Hensu寸法潮位.gYukoH.TateB = 13.7
+        Hensu寸法潮位.RNumA = 2 : Hensu寸法潮位.RSzA(0) = 4.0 : Hensu寸法潮位.RSzA(1) = 4.0
+        With mdl変数IO設計条件外力.gWL
+            .InsideWL = 1.5 : .HWL = 1.5
+        End With
+        mdl変数IO設計条件外力.gDoS = 0.15 : mdl変数IO設計条件外力.gDoH = -12.0
+        mdl変数IO設計条件外力.gDoJogenSw = 1 : mdl変数IO設計条件外力.gDoJogenHM = 999.999   '上限なし
+        MdlKajyuG.KSD_Kai(0, 1, 1.5, -999)
+        Dim whole = {HensuForm.U(70), HensuForm.U(71)}
+        mdl変数IO設計条件外力.gDoJogenHM = -2.0   '-2.0m より上は作用範囲外
+        MdlKajyuG.KSD_Kai(0, 1, 1.5, -999)
+        Assert.Equal(whole(1), HensuForm.U(71))
+        Assert.True(HensuForm.U(70) < whole(0))
+    End Sub
 End Class
