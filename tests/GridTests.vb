@@ -51,6 +51,17 @@ Public Class GridTests
         Assert.Equal("0.500", g.Rows(2).Cells(0).Value)
     End Sub
 
+    ''' <summary>A slit count above the six slits the grid holds is read back as six.</summary>
+    <Fact>
+    Public Sub Slit_count_above_six_reads_back_as_six()
+        Dim f = TestApp.Main()
+        f.SetValue()
+        Dim g = f.AeC_GRID1
+        TestApp.TypeInto(g, 0, 0, "7")
+        f.Get_Grid_Slit(g)
+        Assert.Equal(6, SlitPar(0).N)
+    End Sub
+
     <Fact>
     Public Sub 各波高_dialog_fills_its_grid_and_OK_stores_the_typed_values()
         Syokika()
