@@ -240,6 +240,17 @@ Public Class ScreenTests
         Picture(f.PicDan)
     End Sub
 
+    ''' <summary>A slit count box left blank is read as no slits, and the later inputs are still read.</summary>
+    <Fact>
+    Public Sub Blank_slit_count_reads_as_zero()
+        Dim f = Fresh()
+        f.TxtSlitN.Text = ""
+        f.TxtSlitKyori.Text = "1.5"
+        f.GetValue(0)
+        Assert.Equal(0, SlitCom.N)
+        Assert.Equal(1.5, SlitCom.Kankaku(0))
+    End Sub
+
     ''' <summary>The Leave formatters, n = Es/Ec and select-all on mouse down.</summary>
     <Fact>
     Public Sub Leave_formatters_round_each_box_to_its_digits()
