@@ -97,6 +97,18 @@ Public Class CalcTests
         End With
     End Sub
 
+    ''' <summary>Checking a footing point again with its own bars keeps the concrete shear share and the excess shear.</summary>
+    <Fact>
+    Public Sub Footing_recheck_with_its_bars_keeps_the_shear_shares()
+        Run(False)
+        Dim j = SendanUseJ(1)
+        Dim vc = Sendan(j, 1, 1).Vc, vb = Sendan(j, 1, 1).VB
+        Assert.True(vc > 0)
+        mdl照査K.Get_σ1(j, 1, 0, HensuCal.HKK1(j, 1, 0, 0), HensuCal.HKK2(j, 1, 0, 0), 0)
+        Assert.Equal(vc, Sendan(j, 1, 1).Vc, 6)
+        Assert.Equal(vb, Sendan(j, 1, 1).VB, 6)
+    End Sub
+
     <Fact>
     Public Sub Point_offsets_follow_the_segment()
         Dim x, y As Single
