@@ -79,6 +79,43 @@ Public Class FutouTests
     End Sub
 
     <Fact>
+    Public Sub 不等沈下_計算_takes_a_crossing_in_the_first_row()
+        Dim f = TestApp.Main()
+        Dim oldDir = TorveLio.FULL_DATA_PATH, oldName = TorveLio.SIMPLE_FILE_NAME
+        TestApp.EnterDesign(f)
+        TestApp.Calculate(f)
+        Dim dir = UseDocument()
+        Try
+            TestApp.ByTitle("TorveLio") = DialogResult.OK
+            TestApp.ByTitle("保存確認") = DialogResult.No
+            Dim crossing = ""
+            Open(f, Sub(d)
+                        ' 3 rows of 400 cm, bars in the top row, concrete in the bottom one: column 8
+                        ' exceeds column 7 in row 0 only.
+                        d.txtDN.Text = "3"
+                        GetType(Control).GetMethod("OnLostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(d.txtDN, {EventArgs.Empty})
+                        For r = 0 To 2
+                            d.AeC_GRID不等沈下.Rows(r).Cells(0).Value = "400"
+                            d.AeC_GRID不等沈下.Rows(r).Cells(1).Value = If(r = 2, "1000", "0")
+                            d.AeC_GRID不等沈下.Rows(r).Cells(2).Value = If(r = 0, "50", "0")
+                        Next
+                        d.txtW_.Text = "100000"
+                        d.Radio方向2.Checked = True
+                        TestApp.Answer()
+                        d.Button1.PerformClick()
+                        crossing = d.Lbli.Text
+                        d.Button2.PerformClick()
+                    End Sub)
+            Assert.Equal("0", crossing)
+            Assert.Contains("10  OUT", System.IO.File.ReadAllLines(System.IO.Path.Combine(TorveLio.APP_PATH, "FT.pdt"), SJIS))
+        Finally
+            TestApp.ByTitle.Clear()
+            TorveLio.FULL_DATA_PATH = oldDir : TorveLio.SIMPLE_FILE_NAME = oldName
+            System.IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FutouRead_without_FTW_starts_from_the_design_in_the_FTR()
         Dim f = TestApp.Main()
         Dim oldDir = TorveLio.FULL_DATA_PATH, oldName = TorveLio.SIMPLE_FILE_NAME
