@@ -9,7 +9,7 @@ Public Class CalcTests
 
     Private Shared ReadOnly AppDir As String = GetAppPath()
 
-    Private Shared Function Run(gen As Boolean) As frmMain
+    Private Shared Function Run(gen As Boolean, Optional more As Action = Nothing) As frmMain
         Dim f = TestApp.Main()
         Hensu.Syokika()
         mdl変数IO設計条件外力.設計Sw = If(gen, 1, 0)
@@ -47,6 +47,7 @@ Public Class CalcTests
                 .Kin = 13 : .S = 250 : .αs = 90 : .Hon = 4
             End With
         Next
+        If more IsNot Nothing Then more()
         f.SetValue()
         TestApp.Calculate(f)
         Return f
@@ -107,6 +108,15 @@ Public Class CalcTests
         mdl照査K.Get_σ1(j, 1, 0, HensuCal.HKK1(j, 1, 0, 0), HensuCal.HKK2(j, 1, 0, 0), 0)
         Assert.Equal(vc, Sendan(j, 1, 1).Vc, 6)
         Assert.Equal(vb, Sendan(j, 1, 1).VB, 6)
+    End Sub
+
+    <Fact>
+    Public Sub Limit_state_run_lists_a_chambers_triangular_other_load()
+        Run(True, Sub()
+                      mdl変数IO設計条件外力.g他外力Name = "他外力"
+                      mdl変数IO設計条件外力.g他外力法直底.P1(0) = 0 : mdl変数IO設計条件外力.g他外力法直底.P2(0) = 10
+                  End Sub)
+        Assert.Contains("$0  完底他.pfm" & vbLf & "00  Ａ室" & vbLf, Read("K20荷重.pdt"))
     End Sub
 
     <Fact>
