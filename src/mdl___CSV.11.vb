@@ -91,7 +91,7 @@ Partial Module mdl配筋図CSV
                     BY2 = (gBKI0.Z(LX2).L(0) + (gBKI0.Z(LX2).L(1) - gBKI0.Z(LX2).L(0)) / 2) * 1000
 
                     If ENPtn = 1 Then
-                        LY1 = GetLYNum(Y1, BX1, BWid, 0)
+                        LY1 = GetLYNum(BY2, BX1, BWid, 0)
                         LV2 = LY
                         If LY = MomentVN Then
                             ' At the top level the row above is used instead when its TKR value is
@@ -345,7 +345,7 @@ Partial Module mdl配筋図CSV
                     If ENPtn = 0 Then
                         LN = 0
                     ElseIf ENPtn = 1 Then
-                        LY1 = GetLYNum(BY1, BX1, BWid, 0)
+                        LY1 = GetLYNum(BY2, BX1, BWid, 0)
                         LV2 = LY
                         If LY = MomentVN Then
                             If TKR(LY, LY1, LNo, 0) < TKR(LY + 1, LY1, LNo, 0) Then
