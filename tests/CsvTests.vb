@@ -19,6 +19,45 @@ Public Class CsvTests
         Assert.Equal("END", rows.Last())
     End Sub
 
+    ''' <summary>
+    ''' A footing section is filled from its midpoint down, then up: the bar at the midpoint is
+    ''' written once, so no two bars of a footing layer share a position.
+    ''' </summary>
+    <Fact>
+    Public Sub Footing_layers_write_each_bar_position_once()
+        Dim f = TestApp.Main()
+        TestApp.EnterDesign(f)
+        Dim given = {f.txtFuHaba1.Text, f.txtFuSen1.Text, f.txtFuTuke1.Text}
+        f.txtFuHaba1.Text = "1.5" : f.txtFuSen1.Text = "0.6" : f.txtFuTuke1.Text = "0.9"
+        Try
+            TestApp.Calculate(f)
+            TestApp.Answer(DialogResult.OK, DialogResult.OK)     ' 出力確認, 出力しました
+            GetType(frmMain).GetMethod("Button3_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.Button3, EventArgs.Empty})
+        Finally
+            f.txtFuHaba1.Text = given(0) : f.txtFuSen1.Text = given(1) : f.txtFuTuke1.Text = given(2)
+        End Try
+
+        Dim rows = System.IO.File.ReadAllLines(APP_PATH & "\CSV作図データ.CSV", System.Text.Encoding.Default)
+        Dim layers = 0
+        For Each start In Enumerable.Range(0, rows.Length).Where(Function(i) rows(i).StartsWith("LAYER,陸側フーチング"))
+            ' The third field of a bar's first point is its position along the footing.
+            Dim firsts As New List(Of String)
+            Dim open = False
+            For Each r In rows.Skip(start + 1).TakeWhile(Function(x) Not x.StartsWith("LAYER,") AndAlso x <> "END")
+                If r.StartsWith("DRAW-REINFORCES,") Then
+                    open = True
+                ElseIf open AndAlso r.StartsWith("DRAW-REINFORCE,") Then
+                    firsts.Add(r.Split(","c)(2))
+                    open = False
+                End If
+            Next
+            Assert.NotEmpty(firsts)
+            Assert.Equal(firsts.Count, firsts.Distinct().Count())
+            layers += 1
+        Next
+        Assert.Equal(2, layers)
+    End Sub
+
     <Fact>
     Public Sub Positions_map_to_the_rows_and_columns_of_the_bar_table()
         ' Wall 250..4250 mm in 8 bands counted from the bottom; the top band is MomentVN.
