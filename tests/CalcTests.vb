@@ -119,6 +119,23 @@ Public Class CalcTests
         Assert.Contains("$0  完底他.pfm" & vbLf & "00  Ａ室" & vbLf, Read("K20荷重.pdt"))
     End Sub
 
+    ''' <summary>
+    ''' Chk_米Sw1 (the ※ mark of the limit-state tables) weighs the concrete stress as GiGc over its
+    ''' limit 0.4·FCK against the strength ratio HNT.
+    ''' </summary>
+    <Fact>
+    Public Sub Crack_mark_weighs_concrete_stress_against_its_limit()
+        TestApp.Main()
+        Hensu.Syokika()
+        mdl変数IO設計条件外力.FCK = 24
+        HNT(1, 1, 1, 1, 0) = 0.5 : HNT(1, 1, 1, 3, 0) = 0.0
+        WWW(1, 1, 1, 0) = 0.0 : WL(1, 0) = 1.0
+        GiGc(1, 1, 1, 0) = 2.4     ' a quarter of 9.6
+        Assert.Equal(0, mdl照査G.Chk_米Sw1(1, 1, 1, 0))
+        GiGc(1, 1, 1, 0) = 7.2     ' three quarters
+        Assert.Equal(1, mdl照査G.Chk_米Sw1(1, 1, 1, 0))
+    End Sub
+
     <Fact>
     Public Sub Point_offsets_follow_the_segment()
         Dim x, y As Single
