@@ -25,7 +25,7 @@ Partial Module MdlKajyuCom
             '設計荷重－遊水部
             PrintLine(SlitFn, "設計荷重－遊水部")
 
-            PrintLine(SlitFn, CalTool.DateTimeforPrn2("K21荷重.pdt"))
+            PrintLine(SlitFn, CalTool.DateTimeforPrn2("K21荷重Slit.pdt"))
 
             PrintLine(SlitFn, "$M0 設計荷重－遊水部")
             PrintLine(SlitFn, "$1  L1.pfm")
