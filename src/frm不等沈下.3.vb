@@ -881,14 +881,14 @@ Partial Public Class frm不等沈下
         ' The strip heights FB.D1(1) to FB.D1(DN) must add up to A1 within 0.001, or the run
         ' stops. This check runs only after the plain-concrete check has failed.
         If Not (Math.Abs(A1 - A1_) < 0.001) Then
-            Dim Buf__ As String
+            Dim Buf As String
             If A1 > A1_ Then
-                Buf__ = "全高＞分割幅" & vbCr
+                Buf = "全高＞分割幅" & vbCr
             Else
-                Buf__ = "全高＜分割幅" & vbCr
+                Buf = "全高＜分割幅" & vbCr
             End If
-            Buf__ += "分割幅を再入力してください"
-            MsgBox(Buf__, MsgBoxStyle.Exclamation, FOUT)
+            Buf += "分割幅を再入力してください"
+            MsgBox(Buf, MsgBoxStyle.Exclamation, FOUT)
             FileClose(pn)
             Exit Sub
         End If
