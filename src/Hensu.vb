@@ -97,7 +97,7 @@ Module Hensu
         TTJ(10) = 22.6
         TTJ(8) = 22.6
 
-        ' This must be set before the J__ table further down, which reads MomentVN + 1 (9 with
+        ' This must be set before the J検討点 table further down, which reads MomentVN + 1 (9 with
         ' this default).
         MomentVN = 8
         TekSw = 3
@@ -402,24 +402,24 @@ Module Hensu
 
 
         ' Only indices 1 and 2 are filled here, and index 0 entries keep their earlier values.
-        ' Three of the J__ entries depend on MomentVN, so they follow its setting.
-        K__(1, 1, 1) = 1
-        J__(1, 1, 1) = MomentVN + 1
-        K__(1, 2, 1) = 1
-        J__(1, 2, 1) = 1
-        K__(2, 1, 1) = 1
-        J__(2, 1, 1) = MomentVN + 1
-        K__(2, 2, 1) = 3
-        J__(2, 2, 1) = MomentVN + 1
+        ' Three of the J検討点 entries depend on MomentVN, so they follow its setting.
+        K検討点(1, 1, 1) = 1
+        J検討点(1, 1, 1) = MomentVN + 1
+        K検討点(1, 2, 1) = 1
+        J検討点(1, 2, 1) = 1
+        K検討点(2, 1, 1) = 1
+        J検討点(2, 1, 1) = MomentVN + 1
+        K検討点(2, 2, 1) = 3
+        J検討点(2, 2, 1) = MomentVN + 1
 
-        K__(1, 1, 2) = 1
-        J__(1, 1, 2) = 3
-        K__(1, 2, 2) = 1
-        J__(1, 2, 2) = 5
-        K__(2, 1, 2) = 1
-        J__(2, 1, 2) = 3
-        K__(2, 2, 2) = 3
-        J__(2, 2, 2) = 3
+        K検討点(1, 1, 2) = 1
+        J検討点(1, 1, 2) = 3
+        K検討点(1, 2, 2) = 1
+        J検討点(1, 2, 2) = 5
+        K検討点(2, 1, 2) = 1
+        J検討点(2, 1, 2) = 3
+        K検討点(2, 2, 2) = 3
+        J検討点(2, 2, 2) = 3
 
         Dim ii, jj As Integer
         ' Columns 3 and 7 are switched off and all others are on. For example, each ii gets 1 in

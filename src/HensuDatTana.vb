@@ -131,8 +131,8 @@ Partial Module mdl疲労
 
             For i = 1 To 2
                 For j = 1 To 2
-                    l = J__(i, j, 1)
-                    k = K__(i, j, 1)
+                    l = J検討点(i, j, 1)
+                    k = K検討点(i, j, 1)
                     DanG(i, j, 1) = l : DanGh(i, j, 1) = k   'Put_HM の検討点表示
                     ' Folds the two results at each grid point into a positive slot HMM(i, j, 1)
                     ' and a negative slot HMM(i + 2, j, 1). If both have the same sign, the larger
@@ -182,8 +182,8 @@ Partial Module mdl疲労
             Call M帳票(PdtFno, NYP, XPoint, YPoint, Y1, X1, MoStr)
             For i = 1 To 2
                 For j = 1 To 2
-                    l = J__(i, j, 1)
-                    k = K__(i, j, 1)
+                    l = J検討点(i, j, 1)
+                    k = K検討点(i, j, 1)
                     ' Only one result exists here, so it goes whole into one slot: positive values
                     ' to row i, zero or negative values to row i + 2, with 0 in the other.
                     If A1(0).V(l, k).Mo(i) > 0 Then
@@ -207,8 +207,8 @@ Partial Module mdl疲労
             Call M帳票(PdtFno, NYP, XPoint, YPoint, Y1, X1, MoStr)
             For i = 1 To 2
                 For j = 1 To 2
-                    l = J__(i, j, 1)
-                    k = K__(i, j, 1)
+                    l = J検討点(i, j, 1)
+                    k = K検討点(i, j, 1)
                     If A1(0).V(l, k).Mo(i) > 0 Then
                         HMM(i, j, 3) = A1(0).V(l, k).Mo(i)
                         HMM(i + 2, j, 3) = 0
@@ -283,11 +283,11 @@ Partial Module mdl疲労
             A(2).Clone(A1(0))
             For i = 1 To 2
                 For j = 1 To 2
-                    l = J__(i, j, 2)
-                    k = K__(i, j, 2)
+                    l = J検討点(i, j, 2)
+                    k = K検討点(i, j, 2)
                     DanG(i, j, 2) = l : DanGh(i, j, 2) = k   'Put_HM の検討点表示
                     ' This is the same positive/negative folding as the slab case, here over the
-                    ' upward result A(1) and the downward result A(2). For rooms, J__ and K__ are
+                    ' upward result A(1) and the downward result A(2). For rooms, J検討点 and K検討点 are
                     ' read with third index 2.
                     If A(2).V(l, k).Mo(i) >= 0 And A(1).V(l, k).Mo(i) >= 0 Then
                         If Math.Abs(A(2).V(l, k).Mo(i)) > Math.Abs(A(1).V(l, k).Mo(i)) Then
@@ -347,8 +347,8 @@ Partial Module mdl疲労
             A(2).Clone(A1(0))
             For i = 1 To 2
                 For j = 1 To 2
-                    l = J__(i, j, 2)
-                    k = K__(i, j, 2)
+                    l = J検討点(i, j, 2)
+                    k = K検討点(i, j, 2)
                     If A(2).V(l, k).Mo(i) >= 0 And A(1).V(l, k).Mo(i) >= 0 Then
                         If Math.Abs(A(2).V(l, k).Mo(i)) > Math.Abs(A(1).V(l, k).Mo(i)) Then
                             HMM(i, j, 2) = A(2).V(l, k).Mo(i)
@@ -406,8 +406,8 @@ Partial Module mdl疲労
             A(2).Clone(A1(0))
             For i = 1 To 2
                 For j = 1 To 2
-                    l = J__(i, j, 2)
-                    k = K__(i, j, 2)
+                    l = J検討点(i, j, 2)
+                    k = K検討点(i, j, 2)
                     If A(2).V(l, k).Mo(i) >= 0 And A(1).V(l, k).Mo(i) >= 0 Then
                         If Math.Abs(A(2).V(l, k).Mo(i)) > Math.Abs(A(1).V(l, k).Mo(i)) Then
                             HMM(i, j, 3) = A(2).V(l, k).Mo(i)

@@ -87,8 +87,8 @@ Module HensuCal
     ''' Syokika fills only indices 1 and 2 of each dimension. Entries with any index 0 are not
     ''' assigned there.
     ''' </summary>
-    Public J__(2, 2, 2) As Integer '重複2020.04.18 追加
-    Public K__(2, 2, 2) As Integer
+    Public J検討点(2, 2, 2) As Integer '重複2020.04.18 追加
+    Public K検討点(2, 2, 2) As Integer
 
     Public HP2(2, 2, 3, 11) As Double '重複2020.04.18 追加
     Public HMM(4, 2, 3) As Double   '非重複

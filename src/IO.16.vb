@@ -22,7 +22,7 @@ Partial Module IO
         Dim wYoP(,) As Double = gYoP.Clone(), wYoP2(,) As Double = gYoP2.Clone()
         Dim wYoKei1 = YoKei1.Clone(), wYoKei2 = YoKei2.Clone(), wHanK = gHanK.Clone(), wKeiKento = KeiKento.Clone()
         Dim wHanB(,) As HensuC.底版反力 = gHanB.Clone()
-        Dim wCHakou = CHakou.Clone(), wK = K__.Clone(), wJ = J__.Clone()
+        Dim wCHakou = CHakou.Clone(), wK = K検討点.Clone(), wJ = J検討点.Clone()
         Dim wH(,) As HensuC.G波力 = gH_Soku.Clone()
         Dim wHi As HensuC.疲労事例集 = Hi_Item(0)
         For i As Integer = 0 To 7
@@ -35,7 +35,7 @@ Partial Module IO
 
         YoSw = wYoSw : YoDaiSw = wYoDaiSw : 疲労Sw = w疲労Sw
         YoKei1 = wYoKei1 : YoKei2 = wYoKei2 : gHanK = wHanK : KeiKento = wKeiKento
-        CHakou = wCHakou : K__ = wK : J__ = wJ
+        CHakou = wCHakou : K検討点 = wK : J検討点 = wJ
         For i As Integer = 0 To UBound(gYoP)
             gYoP(i, 0) = wYoP(i, 0)
             gYoP2(i, 0) = wYoP2(i, 0)

@@ -584,9 +584,9 @@ Partial Module IO
         For II = 1 To 2
             For JJ = 1 To 2
                 For KK = 1 To 2
-                    Input(FNum, K__(JJ, KK, II))
+                    Input(FNum, K検討点(JJ, KK, II))
 
-                    Input(FNum, J__(JJ, KK, II))
+                    Input(FNum, J検討点(JJ, KK, II))
                 Next KK
             Next JJ
         Next II

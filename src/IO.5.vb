@@ -554,12 +554,12 @@ Partial Module IO
             Input(FNum, Hi_Item(0).THHaba(jj))
             Input(FNum, Hi_Item(0).THMuki(jj))
         Next
-        ' The file order is jj outer, then L, then GL, with K__ before J__ at each position.
+        ' The file order is jj outer, then L, then GL, with K検討点 before J検討点 at each position.
         For jj = 1 To 2
             For L = 1 To 2
                 For GL = 1 To 2
-                    Input(FNum, K__(L, GL, jj))
-                    Input(FNum, J__(L, GL, jj))
+                    Input(FNum, K検討点(L, GL, jj))
+                    Input(FNum, J検討点(L, GL, jj))
                 Next
             Next
         Next

@@ -1028,13 +1028,13 @@ Partial Module IO
                 Next
 
                 sw.WriteLine("疲労破壊-検討点")
-                ' This writes eight "K__,J__" lines with indices running from 1 to 2. i1 is the
+                ' This writes eight "K検討点,J検討点" lines with indices running from 1 to 2. i1 is the
                 ' outer loop, then j, and k changes fastest.
                 For i1 = 1 To 2
                     For j = 1 To 2
                         For k = 1 To 2
-                            sw.Write(K__(j, k, i1)) : sw.Write(",")
-                            sw.WriteLine(J__(j, k, i1))
+                            sw.Write(K検討点(j, k, i1)) : sw.Write(",")
+                            sw.WriteLine(J検討点(j, k, i1))
                         Next
                     Next
                 Next

@@ -1452,13 +1452,13 @@ Partial Module IO
                             Input(V1, Hi_Item(0).THMuki(N))
                         Next
 
-                        ' There are 2 × 2 × 2 pairs of K__ and J__, all indexed from 1.
+                        ' There are 2 × 2 × 2 pairs of K検討点 and J検討点, all indexed from 1.
                         wStr = LineInput(V1)
                         For k = 1 To 2
                             For j = 1 To 2
                                 For i = 1 To 2
-                                    Input(V1, K__(j, i, k))
-                                    Input(V1, J__(j, i, k))
+                                    Input(V1, K検討点(j, i, k))
+                                    Input(V1, J検討点(j, i, k))
                                 Next
                             Next
                         Next

@@ -2271,10 +2271,10 @@ Partial Module IO
                 For Ichi2 As Integer = 1 To 2
                     For Ichi3 As Integer = 1 To 2
                         ' The field codes run from 07 to 14 as 4·Ichi1 + 2·Ichi2 + Ichi3, with
-                        ' each index 1 or 2: (1,1,1) gives 7 and (2,2,2) gives 14. K__ and J__ are
-                        ' indexed (Ichi2, Ichi3, Ichi1), not in loop order. K__ must hold 1, 2 or
+                        ' each index 1 or 2: (1,1,1) gives 7 and (2,2,2) gives 14. K検討点 and J検討点 are
+                        ' indexed (Ichi2, Ichi3, Ichi1), not in loop order. K検討点 must hold 1, 2 or
                         ' 3 to pick one of the Roman numerals set just before.
-                        PrintLine(FileN, Format(4 * Ichi1 + 2 * Ichi2 + Ichi3, "00") & "  " & Wstr(K__(Ichi2, Ichi3, Ichi1)) & "-" & Format(J__(Ichi2, Ichi3, Ichi1), ""))  '115
+                        PrintLine(FileN, Format(4 * Ichi1 + 2 * Ichi2 + Ichi3, "00") & "  " & Wstr(K検討点(Ichi2, Ichi3, Ichi1)) & "-" & Format(J検討点(Ichi2, Ichi3, Ichi1), ""))  '115
 
                     Next
 
@@ -2372,7 +2372,7 @@ Partial Module IO
                 For Ichi1 As Integer = 1 To 2
                     For Ichi2 As Integer = 1 To 2
                         For Ichi3 As Integer = 1 To 2
-                            PrintLine(FileN, Format(4 * Ichi1 + 2 * Ichi2 + Ichi3, "00") & "  " & Wstr(K__(Ichi2, Ichi3, Ichi1)) & "-" & Format(J__(Ichi2, Ichi3, Ichi1), ""))
+                            PrintLine(FileN, Format(4 * Ichi1 + 2 * Ichi2 + Ichi3, "00") & "  " & Wstr(K検討点(Ichi2, Ichi3, Ichi1)) & "-" & Format(J検討点(Ichi2, Ichi3, Ichi1), ""))
 
                         Next
 

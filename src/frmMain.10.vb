@@ -268,12 +268,12 @@ Partial Public Class frmMain
 		Call WriteCheckSheet()
 		Call KSyokika()
 		
-		' In this design case with MomentVN 6, these four entries of J__ are capped at 7.
+		' In this design case with MomentVN 6, these four entries of J検討点 are capped at 7.
 		If 設計Sw = 1 And 係防Sw = 2 Then
-			If MomentVN = 6 And J__(1, 1, 1) > 7 Then J__(1, 1, 1) = 7
-			If MomentVN = 6 And J__(1, 2, 1) > 7 Then J__(1, 2, 1) = 7
-			If MomentVN = 6 And J__(2, 1, 1) > 7 Then J__(2, 1, 1) = 7
-			If MomentVN = 6 And J__(2, 2, 1) > 7 Then J__(2, 2, 1) = 7
+			If MomentVN = 6 And J検討点(1, 1, 1) > 7 Then J検討点(1, 1, 1) = 7
+			If MomentVN = 6 And J検討点(1, 2, 1) > 7 Then J検討点(1, 2, 1) = 7
+			If MomentVN = 6 And J検討点(2, 1, 1) > 7 Then J検討点(2, 1, 1) = 7
+			If MomentVN = 6 And J検討点(2, 2, 1) > 7 Then J検討点(2, 2, 1) = 7
 		End If
 		
 		Call TeiSI()

@@ -456,16 +456,16 @@ Partial Module mdl疲労
                 For j = 1 To 2
                     If i = 1 Or i = 3 Then
                         If Sw = 11 Then
-                            i000 = J__(1, j, 1)
-                            j000 = K__(1, j, 1)
+                            i000 = J検討点(1, j, 1)
+                            j000 = K検討点(1, j, 1)
                         Else
-                            i000 = J__(1, j, 2)
-                            j000 = K__(1, j, 2)
+                            i000 = J検討点(1, j, 2)
+                            j000 = K検討点(1, j, 2)
                         End If
                     Else
                         If Sw = 11 Then
-                            i000 = J__(2, j, 1)
-                            j000 = K__(2, j, 1)
+                            i000 = J検討点(2, j, 1)
+                            j000 = K検討点(2, j, 1)
                             ' For Sw = 11 the second group maps j000 1 to 4 and 3 to 5; other
                             ' values pass through unchanged.
                             If j000 = 1 Then
@@ -474,8 +474,8 @@ Partial Module mdl疲労
                                 j000 = 5
                             End If
                         Else
-                            i000 = J__(2, j, 2)
-                            j000 = K__(2, j, 2)
+                            i000 = J検討点(2, j, 2)
+                            j000 = K検討点(2, j, 2)
                         End If
 
                     End If

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Module mdl疲労
 
     ' Get_HM で断面力を拾った検討点（Put_HM の表示用）。添字は (方向, スパン部/支点部, 1:側壁 2:底版)
-    ' DanG は段（J__）、DanGh は断面要素 Ⅰ～Ⅲ（K__）
+    ' DanG は段（J検討点）、DanGh は断面要素 Ⅰ～Ⅲ（K検討点）
     Public DanG(2, 2, 2) As Integer
     Public DanGh(2, 2, 2) As Integer
 

@@ -32,12 +32,12 @@ Public Class FormTests
                                d.Button1.PerformClick()
                            End Sub
         ' Side wall, direction 1, support: shown as the report prints it, e.g. "Ⅰ-1".
-        Dim expected = {"", "Ⅰ", "Ⅱ", "Ⅲ"}(TorveLio.K__(1, 2, 1)) & "-" & TorveLio.J__(1, 2, 1)
+        Dim expected = {"", "Ⅰ", "Ⅱ", "Ⅲ"}(TorveLio.K検討点(1, 2, 1)) & "-" & TorveLio.J検討点(1, 2, 1)
         t.Start()
         Raise(f.Button6, "Click")
         Assert.Equal(expected, before)
-        Assert.Equal(2, TorveLio.K__(2, 2, 2))
-        Assert.Equal(7, TorveLio.J__(2, 2, 2))
+        Assert.Equal(2, TorveLio.K検討点(2, 2, 2))
+        Assert.Equal(7, TorveLio.J検討点(2, 2, 2))
         Assert.Equal(1, TorveLio.DataFlg)
     End Sub
 
