@@ -70,8 +70,6 @@ Partial Module IO
         If FInfo.Exists = False Then
             Return 1
         End If
-        FullDir = ""
-        SimpleFName = ""
 
         FullDir = FInfo.DirectoryName
 
