@@ -33,12 +33,18 @@ Public Class FormTests
                            End Sub
         ' Side wall, direction 1, support: shown as the report prints it, e.g. "Ⅰ-1".
         Dim expected = {"", "Ⅰ", "Ⅱ", "Ⅲ"}(TorveLio.K検討点(1, 2, 1)) & "-" & TorveLio.J検討点(1, 2, 1)
-        t.Start()
-        Raise(f.Button6, "Click")
-        Assert.Equal(expected, before)
-        Assert.Equal(2, TorveLio.K検討点(2, 2, 2))
-        Assert.Equal(7, TorveLio.J検討点(2, 2, 2))
-        Assert.Equal(1, TorveLio.DataFlg)
+        ' The point chosen here is put back: later tests' calculations use the default one.
+        Dim kept = {TorveLio.K検討点(2, 2, 2), TorveLio.J検討点(2, 2, 2)}
+        Try
+            t.Start()
+            Raise(f.Button6, "Click")
+            Assert.Equal(expected, before)
+            Assert.Equal(2, TorveLio.K検討点(2, 2, 2))
+            Assert.Equal(7, TorveLio.J検討点(2, 2, 2))
+            Assert.Equal(1, TorveLio.DataFlg)
+        Finally
+            TorveLio.K検討点(2, 2, 2) = kept(0) : TorveLio.J検討点(2, 2, 2) = kept(1)
+        End Try
     End Sub
 
     ''' <summary>
