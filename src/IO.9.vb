@@ -370,7 +370,7 @@ Partial Module IO
         Wstr(2) = "2:H.W.Lとの水位差"
         PrintLine(FileN, "$0  CS1.pfm")                                                                      '197
         PrintLine(FileN, "00  ◎法平側壁陸側の内部水圧(係船岸)")                                      '198
-        PrintLine(FileN, "01  " & Wstr(側MSw))                                                            '199
+        PrintLine(FileN, "01  " & Wstr(内部水圧Sw + 1))                                                      '199
 
         Wstr(0) = "0:最大の室幅(従来)"
         Wstr(1) = "1:最小の室幅"

@@ -163,17 +163,19 @@ Public Class CalcTests
         Assert.Contains("R.W.L(XWL旧)" & vbLf & "01     +0.100(m)", Read("K10設計条件.pdt"))
     End Sub
 
-    ''' <summary>The input checklist prints the breakwater's side-wall floating factor from SeiSui2, and the seismic coefficient once.</summary>
+    ''' <summary>The input checklist prints the breakwater's side-wall floating factor from SeiSui2, the seismic coefficient once, and the internal water pressure row from 内部水圧Sw.</summary>
     <Fact>
     Public Sub Checklist_prints_the_side_wall_floating_factor()
         TestApp.Main()
         Hensu.Syokika()
         mdl変数IO設計条件外力.設計Sw = 1 : mdl変数IO設計条件外力.係防Sw = 2
         Bo.S.SeiSui2(0) = 1.2 : Bo.S.SeiSui2(1) = 0.9
+        mdl変数IO設計条件外力.側MSw = 2 : mdl変数IO設計条件外力.内部水圧Sw = 0
         WriteCheckSheet()
         Dim check = Read("00_checkD.pdt")
         Assert.Contains("00  ◎施工時静水圧－側壁(浮遊時)" & vbLf & "01   1.2( 0.9)", check)
         Assert.Single(System.Text.RegularExpressions.Regex.Matches(check, "◎設計震度k"))
+        Assert.Contains("00  ◎法平側壁陸側の内部水圧(係船岸)" & vbLf & "01  1:L.W.Lとの水位差", check)
         Hensu.Syokika()
     End Sub
 
