@@ -358,7 +358,7 @@ Partial Module IO
         For k = 43 To 46
             If k = 43 Then
                 WriteLine(fileNo, "法線直角方向隔壁")
-            ElseIf k = 16 Then
+            ElseIf k = 45 Then
                 WriteLine(fileNo, "法線平行方向隔壁")
             End If
             ' An odd k is labelled horizontal and an even k vertical. For k = 43..46 this

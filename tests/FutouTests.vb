@@ -162,6 +162,10 @@ Public Class FutouTests
             Dim bars = Enumerable.Range(1, 5).Select(Function(i) TorveLio.HKK1(i, 1, 51, 0)).ToArray()
             Assert.True(bars.Sum() > 0)
             Assert.Equal(bars, ftr(a + 4).Split(","c).Skip(2).Select(Function(v) CInt(v)).ToArray())
+            ' The partition walls: planes 43 and 44 across the line, then 45 and 46 along it.
+            Dim p = ftr.IndexOf("""法線平行方向隔壁""")
+            Assert.Equal(ftr.IndexOf("""法線直角方向隔壁""") + 35, p)
+            Assert.Equal("""水平方向鉄筋""", ftr(p + 1))
         Finally
             TorveLio.FULL_DATA_PATH = oldDir : TorveLio.SIMPLE_FILE_NAME = oldName
             System.IO.Directory.Delete(dir, True)
