@@ -56,10 +56,10 @@ Partial Public Class frmMain
 			配筋編集ToolStripButton.Enabled = False
 		End If
 		
-		' These patterns are relative to the current directory, which Sub自動配筋 sets to APP_PATH.
-		If Dir("*.pdt") <> "" Then Kill("*.pdt")
+		' The report files are written in APP_PATH (Sub自動配筋), so the patterns name that folder.
+		If Dir(APP_PATH & "\*.pdt") <> "" Then Kill(APP_PATH & "\*.pdt")
 		
-		If Dir("*.pzk") <> "" Then Kill("*.pzk")
+		If Dir(APP_PATH & "\*.pzk") <> "" Then Kill(APP_PATH & "\*.pzk")
 		
 	End Sub
 	

@@ -33,10 +33,10 @@ Partial Public Class frmMain
         配筋編集ToolStripMenuItem.Enabled = False
         配筋編集ToolStripButton.Enabled = False
         ' Kill raises an error when nothing matches, so Dir checks for a match first. Both
-        ' patterns are relative to the current directory, which 帳票印刷 sets to APP_PATH. Removing
+        ' patterns name APP_PATH, where the report files are written. Removing
         ' leftover report files means printing reports no report until a new one is written.
-        If Dir("*.pdt") <> "" Then Kill("*.pdt")
-        If Dir("*.pzk") <> "" Then Kill("*.pzk")
+        If Dir(APP_PATH & "\*.pdt") <> "" Then Kill(APP_PATH & "\*.pdt")
+        If Dir(APP_PATH & "\*.pzk") <> "" Then Kill(APP_PATH & "\*.pzk")
 
     End Sub
 
@@ -71,8 +71,8 @@ Partial Public Class frmMain
             配筋編集ToolStripButton.Enabled = False
         End If
         ' Leftover report files are removed here as in 新規作成, after the file has been opened.
-        If Dir("*.pdt") <> "" Then Kill("*.pdt")
-        If Dir("*.pzk") <> "" Then Kill("*.pzk")
+        If Dir(APP_PATH & "\*.pdt") <> "" Then Kill(APP_PATH & "\*.pdt")
+        If Dir(APP_PATH & "\*.pzk") <> "" Then Kill(APP_PATH & "\*.pzk")
     End Sub
 
     ''' <summary>
@@ -105,8 +105,8 @@ Partial Public Class frmMain
             配筋編集ToolStripButton.Enabled = False
         End If
         ' Leftover report files are removed here as in 開く.
-        If Dir("*.pdt") <> "" Then Kill("*.pdt")
-        If Dir("*.pzk") <> "" Then Kill("*.pzk")
+        If Dir(APP_PATH & "\*.pdt") <> "" Then Kill(APP_PATH & "\*.pdt")
+        If Dir(APP_PATH & "\*.pzk") <> "" Then Kill(APP_PATH & "\*.pzk")
     End Sub
 
     ''' <summary>

@@ -428,8 +428,8 @@ Partial Public Class frmMain
 
         ' The Dir test is needed because Kill raises an error when no file matches the wildcard.
         ' Every matching file in the application folder is removed.
-        If Dir("*.pdt") <> "" Then Kill("*.pdt")
-        If Dir("*.pzk") <> "" Then Kill("*.pzk")
+        If Dir(APP_PATH & "\*.pdt") <> "" Then Kill(APP_PATH & "\*.pdt")
+        If Dir(APP_PATH & "\*.pzk") <> "" Then Kill(APP_PATH & "\*.pzk")
 
 
         Label468.Text = "　←港外側　港内側→" & vbCrLf & _

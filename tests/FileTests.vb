@@ -162,6 +162,25 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub 最近使ったファイル_removes_the_reports_in_the_application_folder_only()
+        Dim f = TestApp.Main()
+        Dim a = SaveSample(f, "mru.kv2")
+        UpdateFileMenu(a)
+        NewDesign(f)
+        Dim x = Temp("x.pdt"), y = APP_PATH & "\y.pdt"
+        System.IO.File.WriteAllText(x, "") : System.IO.File.WriteAllText(y, "")
+        Dim cwd = CurDir()
+        Try
+            ChDir(Work)
+            f.MenuItem_RecentFile02.PerformClick()
+        Finally
+            ChDir(cwd)
+        End Try
+        Assert.True(System.IO.File.Exists(x))
+        Assert.False(System.IO.File.Exists(y))
+    End Sub
+
+    <Fact>
     Public Sub A_listed_file_that_is_gone_is_removed_and_the_later_keys_move_up()
         Dim f = TestApp.Main()
         Dim a = Temp("a1.kv2"), c = Temp("c1.kv2")
