@@ -549,13 +549,13 @@ ExitSub:
 	Public Sub KzToGz(ByVal Kx As Double, ByVal Ky As Double, ByRef Gx As Integer, ByRef Gy As Integer, ByVal ZuIndex As Integer)
 		
 		' Fix truncates toward zero, so a point converted back can be off by up to one pixel.
-		Gx = CInt(Fix((Kx - x_min) * z_scl))
+		Gx = CInt(Fix((Kx - x_min) * z_scl)) + zx_min
 		
 		'Mod No.3 97/08/18　STARTS　　----------------------------------------------
 		If ZuIndex <> 2 And 函Sw = 1 And 堤方Sw = 1 Then
-			Gy = CInt(Fix((Ky - y_min) * z_scl))
+			Gy = CInt(Fix((Ky - y_min) * z_scl)) + zy_min
 		Else
-			Gy = CInt(Fix((y_max - Ky) * z_scl))
+			Gy = CInt(Fix((y_max - Ky) * z_scl)) + zy_min
 		End If
 		'Mod No.3 97/08/18　ENDS　　------------------------------------------------
 		
