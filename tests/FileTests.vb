@@ -156,17 +156,7 @@ Public Class FileTests
         UpdateFileMenu(a)
         NewDesign(f)
         Assert.Equal(a, f.MenuItem_RecentFile02.Text)
-        f.MenuItem_RecentFile02.PerformClick()
-        Assert.EndsWith(" - mru", f.Text)
-        Assert.Equal("ケーソン設計,第２工区", S業務名称)
-    End Sub
-
-    <Fact>
-    Public Sub 最近使ったファイル_removes_the_reports_in_the_application_folder_only()
-        Dim f = TestApp.Main()
-        Dim a = SaveSample(f, "mru.kv2")
-        UpdateFileMenu(a)
-        NewDesign(f)
+        ' Opened from another working folder, it removes the reports of APP_PATH and no other.
         Dim x = Temp("x.pdt"), y = APP_PATH & "\y.pdt"
         System.IO.File.WriteAllText(x, "") : System.IO.File.WriteAllText(y, "")
         Dim cwd = CurDir()
@@ -176,6 +166,8 @@ Public Class FileTests
         Finally
             ChDir(cwd)
         End Try
+        Assert.EndsWith(" - mru", f.Text)
+        Assert.Equal("ケーソン設計,第２工区", S業務名称)
         Assert.True(System.IO.File.Exists(x))
         Assert.False(System.IO.File.Exists(y))
     End Sub
